@@ -1,0 +1,259 @@
+Partial Class FRMCSDAAP
+    Inherits SytaVan.FRM__CHIL
+
+    Private components As System.ComponentModel.IContainer
+
+    Public WithEvents pnDaco As SOLNONEXPanel
+    Public WithEvents lbDEscr As SOLNONEXLabel
+    Public WithEvents lbCodtaco As SOLNONEXLabel
+    Public WithEvents lbDescodtaco As SOLNONEXLabel
+    Public WithEvents edCodtaco As SOLNONEXTextBoxNum
+    Public WithEvents pnPulsanti As SOLNONEXPanel
+    Public WithEvents cmdOk As SOLNONEXButton
+    Public WithEvents cmdAnnulla As SOLNONEXButton
+    Public WithEvents lbOggetto As SOLNONEXLabel
+    Public WithEvents pnControlli As SOLNONEXPanel
+    Public WithEvents edOggetto As SOLNONEXTextBoxStr
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+#Region "Codice generato da Progettazione Windows Form"
+
+    'NOTA: la procedura che segue è richiesta da Progettazione Windows Form
+    'Può essere modificata in Progettazione Windows Form.  
+    'Non modificarla nell'editor del codice.
+    Public Overridable Sub InitializeComponent()
+        Me.pnDaco = New SytaVan.SOLNONEXPanel()
+        Me.pnControlli = New SytaVan.SOLNONEXPanel()
+        Me.lbOggetto = New SytaVan.SOLNONEXLabel()
+        Me.edOggetto = New SytaVan.SOLNONEXTextBoxStr()
+        Me.pnPulsanti = New SytaVan.SOLNONEXPanel()
+        Me.cmdOk = New SytaVan.SOLNONEXButton()
+        Me.cmdAnnulla = New SytaVan.SOLNONEXButton()
+        Me.lbCodtaco = New SytaVan.SOLNONEXLabel()
+        Me.lbDescodtaco = New SytaVan.SOLNONEXLabel()
+        Me.edCodtaco = New SytaVan.SOLNONEXTextBoxNum()
+        Me.lbDEscr = New SytaVan.SOLNONEXLabel()
+        CType(Me.dttSmartArt, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.pnDaco, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnDaco.SuspendLayout()
+        CType(Me.pnControlli, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.edOggetto.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.pnPulsanti, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnPulsanti.SuspendLayout()
+        CType(Me.edCodtaco.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'frmPopup
+        '
+        Me.frmPopup.Appearance.BackColor = System.Drawing.SystemColors.Info
+        Me.frmPopup.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.frmPopup.Appearance.Options.UseBackColor = True
+        Me.frmPopup.Appearance.Options.UseImage = True
+        '
+        'frmAuto
+        '
+        Me.frmAuto.Appearance.BackColor = System.Drawing.Color.Black
+        Me.frmAuto.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.Vertical
+        Me.frmAuto.Appearance.Options.UseBackColor = True
+        Me.frmAuto.Appearance.Options.UseImage = True
+        '
+        'pnDaco
+        '
+        Me.pnDaco.AllowDrop = True
+        Me.pnDaco.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.pnDaco.Appearance.Options.UseBackColor = True
+        Me.pnDaco.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.pnDaco.Controls.Add(Me.pnControlli)
+        Me.pnDaco.Controls.Add(Me.lbOggetto)
+        Me.pnDaco.Controls.Add(Me.edOggetto)
+        Me.pnDaco.Controls.Add(Me.pnPulsanti)
+        Me.pnDaco.Controls.Add(Me.lbCodtaco)
+        Me.pnDaco.Controls.Add(Me.lbDescodtaco)
+        Me.pnDaco.Controls.Add(Me.edCodtaco)
+        Me.pnDaco.Controls.Add(Me.lbDEscr)
+        Me.pnDaco.Cursor = System.Windows.Forms.Cursors.Default
+        Me.pnDaco.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnDaco.Location = New System.Drawing.Point(0, 0)
+        Me.pnDaco.Name = "pnDaco"
+        Me.pnDaco.SOLNONEXActiveTrasparency = True
+        Me.pnDaco.Size = New System.Drawing.Size(715, 113)
+        Me.pnDaco.TabIndex = 1
+        Me.pnDaco.Text = "SolnonexPanel1"
+        '
+        'pnControlli
+        '
+        Me.pnControlli.AllowDrop = True
+        Me.pnControlli.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.pnControlli.Appearance.Options.UseBackColor = True
+        Me.pnControlli.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.pnControlli.Cursor = System.Windows.Forms.Cursors.Default
+        Me.pnControlli.Location = New System.Drawing.Point(450, 25)
+        Me.pnControlli.Name = "pnControlli"
+        Me.pnControlli.SOLNONEXActiveTrasparency = True
+        Me.pnControlli.Size = New System.Drawing.Size(81, 23)
+        Me.pnControlli.TabIndex = 116
+        Me.pnControlli.Text = "SolnonexPanel1"
+        Me.pnControlli.Visible = False
+        '
+        'lbOggetto
+        '
+        Me.lbOggetto.AutoSize = True
+        Me.lbOggetto.BackColor = System.Drawing.Color.Transparent
+        Me.lbOggetto.Location = New System.Drawing.Point(13, 85)
+        Me.lbOggetto.Name = "lbOggetto"
+        Me.lbOggetto.SOLNONEXDbField = ""
+        Me.lbOggetto.Size = New System.Drawing.Size(47, 13)
+        Me.lbOggetto.TabIndex = 115
+        Me.lbOggetto.Text = "Oggetto"
+        Me.lbOggetto.Tooltip = ""
+        Me.lbOggetto.UseMnemonic = False
+        '
+        'edOggetto
+        '
+        Me.edOggetto.Cursor = System.Windows.Forms.Cursors.Default
+        Me.edOggetto.Location = New System.Drawing.Point(83, 82)
+        Me.edOggetto.Name = "edOggetto"
+        Me.edOggetto.SOLNONEXDbField = ""
+        Me.edOggetto.SOLNONEXForzaVisZoom = False
+        Me.edOggetto.SOLNONEXOldValue = ""
+        Me.edOggetto.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
+        Me.edOggetto.Properties.AppearanceDisabled.Options.UseForeColor = True
+        Me.edOggetto.Properties.AutoHeight = False
+        Me.edOggetto.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.edOggetto.Properties.MaxLength = 65536
+        Me.edOggetto.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.edOggetto.Size = New System.Drawing.Size(448, 20)
+        Me.edOggetto.TabIndex = 114
+        '
+        'pnPulsanti
+        '
+        Me.pnPulsanti.AllowDrop = True
+        Me.pnPulsanti.Appearance.BackColor = System.Drawing.Color.Transparent
+        Me.pnPulsanti.Appearance.Options.UseBackColor = True
+        Me.pnPulsanti.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.NoBorder
+        Me.pnPulsanti.Controls.Add(Me.cmdOk)
+        Me.pnPulsanti.Controls.Add(Me.cmdAnnulla)
+        Me.pnPulsanti.Cursor = System.Windows.Forms.Cursors.Default
+        Me.pnPulsanti.Location = New System.Drawing.Point(547, 41)
+        Me.pnPulsanti.Name = "pnPulsanti"
+        Me.pnPulsanti.SOLNONEXActiveTrasparency = True
+        Me.pnPulsanti.Size = New System.Drawing.Size(154, 61)
+        Me.pnPulsanti.TabIndex = 113
+        Me.pnPulsanti.Text = "SolnonexPanel1"
+        '
+        'cmdOk
+        '
+        Me.cmdOk.ImagePath = ""
+        Me.cmdOk.ImageText = ""
+        Me.cmdOk.Location = New System.Drawing.Point(3, 3)
+        Me.cmdOk.Name = "cmdOk"
+        Me.cmdOk.SOLNONEXContextMenu = Nothing
+        Me.cmdOk.Size = New System.Drawing.Size(146, 24)
+        Me.cmdOk.TabIndex = 4
+        Me.cmdOk.Text = "OK"
+        '
+        'cmdAnnulla
+        '
+        Me.cmdAnnulla.ImagePath = ""
+        Me.cmdAnnulla.ImageText = ""
+        Me.cmdAnnulla.Location = New System.Drawing.Point(3, 32)
+        Me.cmdAnnulla.Name = "cmdAnnulla"
+        Me.cmdAnnulla.SOLNONEXContextMenu = Nothing
+        Me.cmdAnnulla.Size = New System.Drawing.Size(146, 24)
+        Me.cmdAnnulla.TabIndex = 5
+        Me.cmdAnnulla.Text = "Annulla"
+        '
+        'lbCodtaco
+        '
+        Me.lbCodtaco.AutoSize = True
+        Me.lbCodtaco.BackColor = System.Drawing.Color.Transparent
+        Me.lbCodtaco.Location = New System.Drawing.Point(13, 63)
+        Me.lbCodtaco.Name = "lbCodtaco"
+        Me.lbCodtaco.SOLNONEXDbField = ""
+        Me.lbCodtaco.Size = New System.Drawing.Size(64, 13)
+        Me.lbCodtaco.TabIndex = 26
+        Me.lbCodtaco.Text = "Tipo attività"
+        Me.lbCodtaco.Tooltip = ""
+        Me.lbCodtaco.UseMnemonic = False
+        '
+        'lbDescodtaco
+        '
+        Me.lbDescodtaco.BackColor = System.Drawing.Color.Transparent
+        Me.lbDescodtaco.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lbDescodtaco.Location = New System.Drawing.Point(163, 60)
+        Me.lbDescodtaco.Name = "lbDescodtaco"
+        Me.lbDescodtaco.SOLNONEXDbField = ""
+        Me.lbDescodtaco.Size = New System.Drawing.Size(368, 20)
+        Me.lbDescodtaco.TabIndex = 25
+        Me.lbDescodtaco.Tooltip = ""
+        Me.lbDescodtaco.UseMnemonic = False
+        '
+        'edCodtaco
+        '
+        Me.edCodtaco.Cursor = System.Windows.Forms.Cursors.Default
+        Me.edCodtaco.Location = New System.Drawing.Point(83, 60)
+        Me.edCodtaco.Name = "edCodtaco"
+        Me.edCodtaco.SOLNONEXDbField = ""
+        Me.edCodtaco.SOLNONEXFormat = "0"
+        Me.edCodtaco.SOLNONEXForzaVisZoom = False
+        Me.edCodtaco.SOLNONEXOldValue = ""
+        Me.edCodtaco.Properties.Appearance.Options.UseTextOptions = True
+        Me.edCodtaco.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
+        Me.edCodtaco.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
+        Me.edCodtaco.Properties.AppearanceDisabled.Options.UseForeColor = True
+        Me.edCodtaco.Properties.AutoHeight = False
+        Me.edCodtaco.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton()})
+        Me.edCodtaco.Properties.MaxLength = 65536
+        Me.edCodtaco.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.edCodtaco.Size = New System.Drawing.Size(74, 20)
+        Me.edCodtaco.TabIndex = 24
+        '
+        'lbDEscr
+        '
+        Me.lbDEscr.AutoSize = True
+        Me.lbDEscr.BackColor = System.Drawing.Color.Transparent
+        Me.lbDEscr.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lbDEscr.Location = New System.Drawing.Point(12, 9)
+        Me.lbDEscr.Name = "lbDEscr"
+        Me.lbDEscr.SOLNONEXDbField = ""
+        Me.lbDEscr.Size = New System.Drawing.Size(689, 13)
+        Me.lbDEscr.TabIndex = 23
+        Me.lbDEscr.Text = "Indicare in dati mancanti per la creazione automatica dell'Attività da svolgere i" & _
+            "n aggiornamento della Chiamata corrente"
+        Me.lbDEscr.Tooltip = ""
+        Me.lbDEscr.UseMnemonic = False
+        '
+        'FRMCSDAAP
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.ClientSize = New System.Drawing.Size(715, 113)
+        Me.Controls.Add(Me.pnDaco)
+        Me.Cursor = System.Windows.Forms.Cursors.Default
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FRMCSDAAP"
+        Me.Text = "DATI PER INSERIMENTO ATTIVITA' DA SVOLGERE"
+        CType(Me.dttSmartArt, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.pnDaco, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnDaco.ResumeLayout(False)
+        Me.pnDaco.PerformLayout()
+        CType(Me.pnControlli, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.edOggetto.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.pnPulsanti, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnPulsanti.ResumeLayout(False)
+        CType(Me.edCodtaco.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+#End Region
+    
+End Class

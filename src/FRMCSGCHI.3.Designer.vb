@@ -1,0 +1,65 @@
+Partial Class FRMCSGCHI
+    Inherits SytaVan.FRM__CHIL
+
+    Public WithEvents ri_scontfa4 As SytaVan.NTSGridColumn
+    Public WithEvents ri_scontfa5 As SytaVan.NTSGridColumn
+    Public WithEvents ri_scontfa6 As SytaVan.NTSGridColumn
+    Public WithEvents pnTabPag5 As SytaVan.NTSPanel
+    Public WithEvents edOp_note As SytaVan.NTSMemoBox
+    Public WithEvents pnTabPag6 As SytaVan.NTSPanel
+    Public WithEvents fmFrame8 As SytaVan.NTSGroupBox
+    Public WithEvents ckOp_apcomm As SytaVan.NTSCheckBox
+    Public WithEvents lbXx_opcommeca As SytaVan.NTSLabel
+    Public WithEvents edOp_commeca As SytaVan.NTSTextBoxNum
+    Public WithEvents cmdGeneraCommessa As SytaVan.NTSButton
+    Public WithEvents edOp_contofat As SytaVan.NTSTextBoxNum
+    Public WithEvents lbXx_opcontofat As SytaVan.NTSLabel
+    Public WithEvents lbOp_contofat As SytaVan.NTSLabel
+    Public WithEvents edOp_contofatf As SytaVan.NTSTextBoxNum
+    Public WithEvents lbXx_opcontofatf As SytaVan.NTSLabel
+    Public WithEvents lbOp_contofatf As SytaVan.NTSLabel
+    Public WithEvents edOp_numcontrp As SytaVan.NTSTextBoxNum
+    Public WithEvents lbOp_numcontrp As SytaVan.NTSLabel
+    Public WithEvents edOp_codcena As SytaVan.NTSTextBoxNum
+    Public WithEvents lbXx_opcodcena As SytaVan.NTSLabel
+    Public WithEvents lbOp_codcena As SytaVan.NTSLabel
+    Public WithEvents lbXx_opcodcfam As SytaVan.NTSLabel
+    Public WithEvents edOp_codcfam As SytaVan.NTSTextBoxStr
+    Public WithEvents lbOp_codcfam As SytaVan.NTSLabel
+    Public WithEvents fmFrame9 As SytaVan.NTSGroupBox
+    Public WithEvents ckOp_restmat As SytaVan.NTSCheckBox
+    Public WithEvents ckOp_arrmat As SytaVan.NTSCheckBox
+    Public WithEvents ckOp_rma As SytaVan.NTSCheckBox
+    Public WithEvents edAp_note As SytaVan.NTSMemoBox
+    Public WithEvents edAc_note As SytaVan.NTSMemoBox
+    Public WithEvents grVisAttprevc As SytaVan.NTSGrid
+    Public WithEvents grvVisAttprevc As SytaVan.NTSGridView
+    Public WithEvents ap_codattp As SytaVan.NTSGridColumn
+    Public WithEvents ap_dataprev As SytaVan.NTSGridColumn
+    Public WithEvents ap_oggetto As SytaVan.NTSGridColumn
+    Public WithEvents ap_opinc As SytaVan.NTSGridColumn
+    Public WithEvents xx_apopinc As SytaVan.NTSGridColumn
+    Public WithEvents ap_flevas As SytaVan.NTSGridColumn
+    Public WithEvents tlbFile As SytaVan.NTSBarSubItem
+    Public WithEvents tlbRecord As SytaVan.NTSBarSubItem
+    Public WithEvents tlbOffertaDaChiamata As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbApriOfferta As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbApriDistintaBase As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbVisualizza As SytaVan.NTSBarSubItem
+    Public WithEvents tlbDatiMatricola As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbStoriaMov As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbDatiContratto As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbDatiPrepagato As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbElenco As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbElencoImpegni As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbDcst As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbArrivoMat As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbRestituzioneMat As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbOle As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbContatori As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbRecordNuovaEmail As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbRecordApriEmail As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbRecordApriAttprevc As SytaVan.NTSBarMenuItem
+    Public WithEvents tlbRecordApriAttconsc As SytaVan.NTSBarMenuItem
+
+End Class
