@@ -3,17 +3,17 @@ Partial Class FRMCSDAAP
 
     Private components As System.ComponentModel.IContainer
 
-    Public WithEvents pnDaco As SOLNONEXPanel
-    Public WithEvents lbDEscr As SOLNONEXLabel
-    Public WithEvents lbCodtaco As SOLNONEXLabel
-    Public WithEvents lbDescodtaco As SOLNONEXLabel
-    Public WithEvents edCodtaco As SOLNONEXTextBoxNum
-    Public WithEvents pnPulsanti As SOLNONEXPanel
-    Public WithEvents cmdOk As SOLNONEXButton
-    Public WithEvents cmdAnnulla As SOLNONEXButton
-    Public WithEvents lbOggetto As SOLNONEXLabel
-    Public WithEvents pnControlli As SOLNONEXPanel
-    Public WithEvents edOggetto As SOLNONEXTextBoxStr
+    Public WithEvents pnDaco As NTSPanel
+    Public WithEvents lbDEscr As NTSLabel
+    Public WithEvents lbCodtaco As NTSLabel
+    Public WithEvents lbDescodtaco As NTSLabel
+    Public WithEvents edCodtaco As NTSTextBoxNum
+    Public WithEvents pnPulsanti As NTSPanel
+    Public WithEvents cmdOk As NTSButton
+    Public WithEvents cmdAnnulla As NTSButton
+    Public WithEvents lbOggetto As NTSLabel
+    Public WithEvents pnControlli As NTSPanel
+    Public WithEvents edOggetto As NTSTextBoxStr
 
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
@@ -29,17 +29,17 @@ Partial Class FRMCSDAAP
     'Può essere modificata in Progettazione Windows Form.  
     'Non modificarla nell'editor del codice.
     Public Overridable Sub InitializeComponent()
-        Me.pnDaco = New SytaVan.SOLNONEXPanel()
-        Me.pnControlli = New SytaVan.SOLNONEXPanel()
-        Me.lbOggetto = New SytaVan.SOLNONEXLabel()
-        Me.edOggetto = New SytaVan.SOLNONEXTextBoxStr()
-        Me.pnPulsanti = New SytaVan.SOLNONEXPanel()
-        Me.cmdOk = New SytaVan.SOLNONEXButton()
-        Me.cmdAnnulla = New SytaVan.SOLNONEXButton()
-        Me.lbCodtaco = New SytaVan.SOLNONEXLabel()
-        Me.lbDescodtaco = New SytaVan.SOLNONEXLabel()
-        Me.edCodtaco = New SytaVan.SOLNONEXTextBoxNum()
-        Me.lbDEscr = New SytaVan.SOLNONEXLabel()
+        Me.pnDaco = New SytaVan.NTSPanel()
+        Me.pnControlli = New SytaVan.NTSPanel()
+        Me.lbOggetto = New SytaVan.NTSLabel()
+        Me.edOggetto = New SytaVan.NTSTextBoxStr()
+        Me.pnPulsanti = New SytaVan.NTSPanel()
+        Me.cmdOk = New SytaVan.NTSButton()
+        Me.cmdAnnulla = New SytaVan.NTSButton()
+        Me.lbCodtaco = New SytaVan.NTSLabel()
+        Me.lbDescodtaco = New SytaVan.NTSLabel()
+        Me.edCodtaco = New SytaVan.NTSTextBoxNum()
+        Me.lbDEscr = New SytaVan.NTSLabel()
         CType(Me.dttSmartArt, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.pnDaco, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnDaco.SuspendLayout()
@@ -82,7 +82,7 @@ Partial Class FRMCSDAAP
         Me.pnDaco.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnDaco.Location = New System.Drawing.Point(0, 0)
         Me.pnDaco.Name = "pnDaco"
-        Me.pnDaco.SOLNONEXActiveTrasparency = True
+        Me.pnDaco.NTSActiveTrasparency = True
         Me.pnDaco.Size = New System.Drawing.Size(715, 113)
         Me.pnDaco.TabIndex = 1
         Me.pnDaco.Text = "SolnonexPanel1"
@@ -96,7 +96,7 @@ Partial Class FRMCSDAAP
         Me.pnControlli.Cursor = System.Windows.Forms.Cursors.Default
         Me.pnControlli.Location = New System.Drawing.Point(450, 25)
         Me.pnControlli.Name = "pnControlli"
-        Me.pnControlli.SOLNONEXActiveTrasparency = True
+        Me.pnControlli.NTSActiveTrasparency = True
         Me.pnControlli.Size = New System.Drawing.Size(81, 23)
         Me.pnControlli.TabIndex = 116
         Me.pnControlli.Text = "SolnonexPanel1"
@@ -108,7 +108,7 @@ Partial Class FRMCSDAAP
         Me.lbOggetto.BackColor = System.Drawing.Color.Transparent
         Me.lbOggetto.Location = New System.Drawing.Point(13, 85)
         Me.lbOggetto.Name = "lbOggetto"
-        Me.lbOggetto.SOLNONEXDbField = ""
+        Me.lbOggetto.NTSDbField = ""
         Me.lbOggetto.Size = New System.Drawing.Size(47, 13)
         Me.lbOggetto.TabIndex = 115
         Me.lbOggetto.Text = "Oggetto"
@@ -120,9 +120,9 @@ Partial Class FRMCSDAAP
         Me.edOggetto.Cursor = System.Windows.Forms.Cursors.Default
         Me.edOggetto.Location = New System.Drawing.Point(83, 82)
         Me.edOggetto.Name = "edOggetto"
-        Me.edOggetto.SOLNONEXDbField = ""
-        Me.edOggetto.SOLNONEXForzaVisZoom = False
-        Me.edOggetto.SOLNONEXOldValue = ""
+        Me.edOggetto.NTSDbField = ""
+        Me.edOggetto.NTSForzaVisZoom = False
+        Me.edOggetto.NTSOldValue = ""
         Me.edOggetto.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
         Me.edOggetto.Properties.AppearanceDisabled.Options.UseForeColor = True
         Me.edOggetto.Properties.AutoHeight = False
@@ -143,7 +143,7 @@ Partial Class FRMCSDAAP
         Me.pnPulsanti.Cursor = System.Windows.Forms.Cursors.Default
         Me.pnPulsanti.Location = New System.Drawing.Point(547, 41)
         Me.pnPulsanti.Name = "pnPulsanti"
-        Me.pnPulsanti.SOLNONEXActiveTrasparency = True
+        Me.pnPulsanti.NTSActiveTrasparency = True
         Me.pnPulsanti.Size = New System.Drawing.Size(154, 61)
         Me.pnPulsanti.TabIndex = 113
         Me.pnPulsanti.Text = "SolnonexPanel1"
@@ -154,7 +154,7 @@ Partial Class FRMCSDAAP
         Me.cmdOk.ImageText = ""
         Me.cmdOk.Location = New System.Drawing.Point(3, 3)
         Me.cmdOk.Name = "cmdOk"
-        Me.cmdOk.SOLNONEXContextMenu = Nothing
+        Me.cmdOk.NTSContextMenu = Nothing
         Me.cmdOk.Size = New System.Drawing.Size(146, 24)
         Me.cmdOk.TabIndex = 4
         Me.cmdOk.Text = "OK"
@@ -165,7 +165,7 @@ Partial Class FRMCSDAAP
         Me.cmdAnnulla.ImageText = ""
         Me.cmdAnnulla.Location = New System.Drawing.Point(3, 32)
         Me.cmdAnnulla.Name = "cmdAnnulla"
-        Me.cmdAnnulla.SOLNONEXContextMenu = Nothing
+        Me.cmdAnnulla.NTSContextMenu = Nothing
         Me.cmdAnnulla.Size = New System.Drawing.Size(146, 24)
         Me.cmdAnnulla.TabIndex = 5
         Me.cmdAnnulla.Text = "Annulla"
@@ -176,7 +176,7 @@ Partial Class FRMCSDAAP
         Me.lbCodtaco.BackColor = System.Drawing.Color.Transparent
         Me.lbCodtaco.Location = New System.Drawing.Point(13, 63)
         Me.lbCodtaco.Name = "lbCodtaco"
-        Me.lbCodtaco.SOLNONEXDbField = ""
+        Me.lbCodtaco.NTSDbField = ""
         Me.lbCodtaco.Size = New System.Drawing.Size(64, 13)
         Me.lbCodtaco.TabIndex = 26
         Me.lbCodtaco.Text = "Tipo attività"
@@ -189,7 +189,7 @@ Partial Class FRMCSDAAP
         Me.lbDescodtaco.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.lbDescodtaco.Location = New System.Drawing.Point(163, 60)
         Me.lbDescodtaco.Name = "lbDescodtaco"
-        Me.lbDescodtaco.SOLNONEXDbField = ""
+        Me.lbDescodtaco.NTSDbField = ""
         Me.lbDescodtaco.Size = New System.Drawing.Size(368, 20)
         Me.lbDescodtaco.TabIndex = 25
         Me.lbDescodtaco.Tooltip = ""
@@ -200,10 +200,10 @@ Partial Class FRMCSDAAP
         Me.edCodtaco.Cursor = System.Windows.Forms.Cursors.Default
         Me.edCodtaco.Location = New System.Drawing.Point(83, 60)
         Me.edCodtaco.Name = "edCodtaco"
-        Me.edCodtaco.SOLNONEXDbField = ""
-        Me.edCodtaco.SOLNONEXFormat = "0"
-        Me.edCodtaco.SOLNONEXForzaVisZoom = False
-        Me.edCodtaco.SOLNONEXOldValue = ""
+        Me.edCodtaco.NTSDbField = ""
+        Me.edCodtaco.NTSFormat = "0"
+        Me.edCodtaco.NTSForzaVisZoom = False
+        Me.edCodtaco.NTSOldValue = ""
         Me.edCodtaco.Properties.Appearance.Options.UseTextOptions = True
         Me.edCodtaco.Properties.Appearance.TextOptions.HAlignment = DevExpress.Utils.HorzAlignment.Far
         Me.edCodtaco.Properties.AppearanceDisabled.ForeColor = System.Drawing.Color.Black
@@ -222,7 +222,7 @@ Partial Class FRMCSDAAP
         Me.lbDEscr.Font = New System.Drawing.Font("Tahoma", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lbDEscr.Location = New System.Drawing.Point(12, 9)
         Me.lbDEscr.Name = "lbDEscr"
-        Me.lbDEscr.SOLNONEXDbField = ""
+        Me.lbDEscr.NTSDbField = ""
         Me.lbDEscr.Size = New System.Drawing.Size(689, 13)
         Me.lbDEscr.TabIndex = 23
         Me.lbDEscr.Text = "Indicare in dati mancanti per la creazione automatica dell'Attività da svolgere i" & _

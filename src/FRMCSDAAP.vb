@@ -38,10 +38,10 @@ Partial Public Class FRMCSDAAP
         Me.InitControlsBeginEndInit(Me, False)
 
         Try
-            edCodtaco.SOLNONEXSetParamTabe(oMenu, oApp.Tr(Me, 129930367374345326, "Tipo attività"), 268)
-            edOggetto.SOLNONEXSetParam(oMenu, oApp.Tr(Me, 129930367866218141, "Oggetto"), 255, True)
+            edCodtaco.NTSSetParamTabe(oMenu, oApp.Tr(Me, 129930367374345326, "Tipo attività"), 268)
+            edOggetto.NTSSetParam(oMenu, oApp.Tr(Me, 129930367866218141, "Oggetto"), 255, True)
 
-            Me.SOLNONEXScriptExec("InitControls", Me, Nothing)
+            Me.NTSScriptExec("InitControls", Me, Nothing)
 
 
         Catch ex As Exception

@@ -114,6 +114,7 @@ Public Class FRMCSDCHI
             ' Cleared so that closing without a pick hands back an empty serial. Only
             ' tlbPrelevaMatr sets it.
             oCleGchi.strDchiMatricOut = ""
+            oCleGchi.strDchiCodartOut = ""
 
             lbDescr.Text = oApp.Tr(Me, 130990776420622719, "Chiamata: ") & CStrSQL(NTSCStr(oCleGchi.lCodchia)) & " - " & NTSCStr(oCleGchi.dsShared.Tables("NNCHIAM").Rows(0)("op_oggetto"))
 

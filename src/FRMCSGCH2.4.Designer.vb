@@ -29,7 +29,7 @@ Partial Class FRMCSGCH2
         Me.xxx_quantfa.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
         Me.xxx_quantfa.Caption = "Qtà fatt."
         Me.xxx_quantfa.Enabled = True
-        Me.xxx_quantfa.FieldName = "xx_quantfa"
+        Me.xxx_quantfa.FieldName = "xxx_quantfa"
         Me.xxx_quantfa.FilterMode = DevExpress.XtraGrid.ColumnFilterMode.DisplayText
         Me.xxx_quantfa.Name = "xxx_quantfa"
         Me.xxx_quantfa.NTSRepositoryComboBox = Nothing

@@ -128,7 +128,7 @@ Partial Public Class FRMCSGCH2
 
     Public Overridable Sub tlbRecordNuovo_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRecordNuovo.ItemClick
         Try
-            grvNnricambi.SOLNONEXNuovo("")
+            grvNnricambi.NTSNuovo("")
         Catch ex As Exception
             Dim strRis As String = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
@@ -145,10 +145,10 @@ Partial Public Class FRMCSGCH2
     Public Overridable Sub tlbRecordCancella_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRecordCancella.ItemClick
         Try
 
-            If Not grvNnricambi.SOLNONEXGetCurrentDataRow Is Nothing Then
+            If Not grvNnricambi.NTSGetCurrentDataRow Is Nothing Then
                 ' A non-zero ri_mmanno marks a material already unloaded or charged. Such a row
                 ' must stay, so the delete stops before touching the grid.
-                If NTSCInt(grvNnricambi.SOLNONEXGetCurrentDataRow.Item("ri_mmanno")) <> 0 Then
+                If NTSCInt(grvNnricambi.NTSGetCurrentDataRow.Item("ri_mmanno")) <> 0 Then
                     oApp.MsgBoxInfo(oApp.Tr(Me, 129877021865019531, _
                                         "Attenzione!" & vbCrLf & _
                                         "Il materiale che si vuole cancellare è stato scaricato o addebitato." & vbCrLf & _
@@ -159,7 +159,7 @@ Partial Public Class FRMCSGCH2
 
             ' If the grid refuses or the operator declines, nothing is saved. Otherwise the
             ' deletion is written at once.
-            If grvNnricambi.SOLNONEXDeleteRigaCorrente(dcNnricambi, True, Nothing) = False Then
+            If grvNnricambi.NTSDeleteRigaCorrente(dcNnricambi, True, Nothing) = False Then
                 Exit Sub
             End If
             oCleGchi.RicambiSalva(True)
@@ -171,12 +171,12 @@ Partial Public Class FRMCSGCH2
 
     Public Overridable Sub tlbRecordRipristina_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRecordRipristina.ItemClick
         Try
-            If Not grvNnricambi.SOLNONEXRipristinaRigaCorrenteBefore(dcNnricambi, True) Then Exit Sub
+            If Not grvNnricambi.NTSRipristinaRigaCorrenteBefore(dcNnricambi, True) Then Exit Sub
 
             ' Position and filter are passed so the restore hits the row the operator sees in the
             ' filtered view.
             oCleGchi.RicambiRipristina(dcNnricambi.Position, dcNnricambi.Filter)
-            grvNnricambi.SOLNONEXRipristinaRigaCorrenteAfter()
+            grvNnricambi.NTSRipristinaRigaCorrenteAfter()
         Catch ex As Exception
             Dim strRis As String = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
@@ -186,25 +186,25 @@ Partial Public Class FRMCSGCH2
         Dim strRitorno As String = ""
         Dim dtZoomMatr As New DataTable
         Try
-            If SOLNONEXFindControlForZoom() Is Nothing Then Exit Sub
+            If NTSFindControlForZoom() Is Nothing Then Exit Sub
             Dim cleLocalPatb As New CLE__PATB
             'ZOOM DELLE MATRICOLE
             If grvNnricambi.Focused AndAlso _
             DirectCast(grvNnricambi, DevExpress.XtraGrid.Views.Base.ColumnView).FocusedColumn.Name = "ri_matric" Then
 
-                If Not grvNnricambi.SOLNONEXGetCurrentDataRow Is Nothing Then
+                If Not grvNnricambi.NTSGetCurrentDataRow Is Nothing Then
 
                     ' dtZoomMatr is filled only when the article is found, so Rows(0) is read only
                     ' after a True result. The serial lookup opens only for articles with
                     ' ar_gestmatr = "S".
-                    If oMenu.ValCodiceDb(NTSCStr(grvNnricambi.SOLNONEXGetCurrentDataRow.Item("ri_codart")), DittaCorrente, "ARTICO", "S", "", dtZoomMatr, "", "", "") Then
+                    If oMenu.ValCodiceDb(NTSCStr(grvNnricambi.NTSGetCurrentDataRow.Item("ri_codart")), DittaCorrente, "ARTICO", "S", "", dtZoomMatr, "", "", "") Then
                         If NTSCStr(dtZoomMatr.Rows(0).Item("ar_gestmatr")) = "S" Then
                             ' The parameter list is positional and separated by ";". ar_ultfase
                             ' goes into two consecutive fields, so the number of empty fields
                             ' before it must be kept exactly.
                             strRitorno = "BNVEBOLL;" & _
-                                        NTSCStr(grvNnricambi.SOLNONEXGetCurrentDataRow.Item("ri_codart")) & ";" & _
-                                       NTSCStr(grvNnricambi.SOLNONEXGetCurrentDataRow.Item("ri_codmaga")) & _
+                                        NTSCStr(grvNnricambi.NTSGetCurrentDataRow.Item("ri_codart")) & ";" & _
+                                       NTSCStr(grvNnricambi.NTSGetCurrentDataRow.Item("ri_codmaga")) & _
                                        ";2;TTSTMATR;TTSTMATS;;;;;;;;;;;;;;" & NTSCStr(dtZoomMatr.Rows(0).Item("ar_ultfase")) & _
                                        ";" & NTSCStr(dtZoomMatr.Rows(0).Item("ar_ultfase")) & ";"
                             cleLocalPatb.strTipo = strRitorno
@@ -214,14 +214,14 @@ Partial Public Class FRMCSGCH2
                                 ' The first ";" field of the result is the serial. It is written
                                 ' to the data row and to the focused grid cell so the open editor
                                 ' shows it too.
-                                grvNnricambi.SOLNONEXGetCurrentDataRow.Item("ri_matric") = cleLocalPatb.strOut.Split(";"c)(0)
+                                grvNnricambi.NTSGetCurrentDataRow.Item("ri_matric") = cleLocalPatb.strOut.Split(";"c)(0)
                                 DirectCast(grvNnricambi, DevExpress.XtraGrid.Views.Base.ColumnView).SetFocusedRowCellValue(ri_matric, cleLocalPatb.strOut.Split(";"c)(0))
                             End If
                         End If
                     End If
                 End If
             Else
-                SOLNONEXCallStandardZoom()
+                NTSCallStandardZoom()
             End If
 
         Catch ex As Exception
@@ -268,7 +268,7 @@ Partial Public Class FRMCSGCH2
     Public Overridable Sub grvChia_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grvChia.DoubleClick
         Try
             ' A double-click on empty space, with no current row, does nothing.
-            If Me.grvChia.SOLNONEXGetCurrentDataRow Is Nothing Then Exit Sub
+            If Me.grvChia.NTSGetCurrentDataRow Is Nothing Then Exit Sub
             Me.cmdEvadiChiamata_Click(Me, Nothing)
         Catch ex As Exception
             Dim strRis As String = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
@@ -277,7 +277,7 @@ Partial Public Class FRMCSGCH2
 
     Public Overridable Sub grvAttprevc_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grvAttprevc.DoubleClick
         Try
-            If Me.grvAttprevc.SOLNONEXGetCurrentDataRow Is Nothing Then Exit Sub
+            If Me.grvAttprevc.NTSGetCurrentDataRow Is Nothing Then Exit Sub
             Me.cmdEvadiAttprevc_Click(Me, Nothing)
         Catch ex As Exception
             Dim strRis As String = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
@@ -313,7 +313,7 @@ Partial Public Class FRMCSGCH2
 
     Public Overridable Sub cmdEvadiAttprevc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEvadiAttprevc.Click
         Try
-            oCleGchi.nCodiceAttivita = NTSCInt(grvAttprevc.SOLNONEXGetCurrentDataRow.Item("ap_codattp"))
+            oCleGchi.nCodiceAttivita = NTSCInt(grvAttprevc.NTSGetCurrentDataRow.Item("ap_codattp"))
             EvadiAttivita(True)
         Catch ex As Exception
             Dim strRis As String = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
@@ -323,12 +323,12 @@ Partial Public Class FRMCSGCH2
 
     Public Overridable Sub cmdEvadiChiamata_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEvadiChiamata.Click
         Try
-            oCleGchi.nCodiceChiamata = NTSCInt(grvChia.SOLNONEXGetCurrentDataRow.Item("op_codchia"))
+            oCleGchi.nCodiceChiamata = NTSCInt(grvChia.NTSGetCurrentDataRow.Item("op_codchia"))
             ' A result of 1 opens that call's single activity directly. Any other value shows the
             ' activity list and switches to state 1.
-            Dim nRit As Integer = oCleGchi.AttivitaDaSvolgere(NTSCInt(grvChia.SOLNONEXGetCurrentDataRow.Item("op_codchia")))
+            Dim nRit As Integer = oCleGchi.AttivitaDaSvolgere(NTSCInt(grvChia.NTSGetCurrentDataRow.Item("op_codchia")))
             If nRit = 1 Then
-                oCleGchi.nCodiceAttivita = oCleGchi.RitornaAttprevcDaChiamata(NTSCInt(grvChia.SOLNONEXGetCurrentDataRow.Item("op_codchia")))
+                oCleGchi.nCodiceAttivita = oCleGchi.RitornaAttprevcDaChiamata(NTSCInt(grvChia.NTSGetCurrentDataRow.Item("op_codchia")))
                 EvadiAttivita(True)
             Else
                 ApriElencoAttprevc()
@@ -409,7 +409,7 @@ Partial Public Class FRMCSGCH2
                 Exit Sub
             End If
 
-            frmFatturaChiamata = CType(SOLNONEXNewFormModal("FRMCSFATT"), FRMCSFATT)
+            frmFatturaChiamata = CType(NTSNewFormModal("FRMCSFATT"), FRMCSFATT)
             frmFatturaChiamata.Init(oMenu, Nothing, DittaCorrente, Nothing)
             frmFatturaChiamata.InitEntity(oCleGchi)
 

@@ -202,18 +202,18 @@ Partial Public Class FRMCSGCH2
                     ' stays. If strChiamante is neither value, the notes panel opens empty.
                     Select Case strChiamante
                         Case "NNCHIAM"
-                            If NTSCStr(grvChia.SOLNONEXGetCurrentDataRow.Item("op_note")).Trim = "" Then
+                            If NTSCStr(grvChia.NTSGetCurrentDataRow.Item("op_note")).Trim = "" Then
                                 oApp.MsgBoxInfo(oApp.Tr(Me, 129848273064743526, "Attenzione!" & vbCrLf & "Non ci sono note da visualizzare per la Chiamata corrente."))
                                 Exit Sub
                             Else
-                                strNote = NTSCStr(grvChia.SOLNONEXGetCurrentDataRow.Item("op_note")).Trim
+                                strNote = NTSCStr(grvChia.NTSGetCurrentDataRow.Item("op_note")).Trim
                             End If
                         Case "ATTPREVC"
-                            If NTSCStr(Me.grvAttprevc.SOLNONEXGetCurrentDataRow.Item("ap_note")).Trim = "" Then
+                            If NTSCStr(Me.grvAttprevc.NTSGetCurrentDataRow.Item("ap_note")).Trim = "" Then
                                 oApp.MsgBoxInfo(oApp.Tr(Me, 129848321352354803, "Attenzione!" & vbCrLf & "Non ci sono note da visualizzare per l'Attività corrente."))
                                 Exit Sub
                             Else
-                                strNote = NTSCStr(Me.grvAttprevc.SOLNONEXGetCurrentDataRow.Item("ap_note")).Trim
+                                strNote = NTSCStr(Me.grvAttprevc.NTSGetCurrentDataRow.Item("ap_note")).Trim
                             End If
                     End Select
                     GctlSetVisEnab(Me.pnTab5, True)
@@ -298,7 +298,7 @@ Partial Public Class FRMCSGCH2
         Try
             ' This reads the focused row of grvChia, not dsChia's NNCHIAM row 0. On success dtVal
             ' holds that call's stored row.
-            If Not oMenu.ValCodiceDb(CLN__STD.NTSCStr(Me.grvChia.SOLNONEXGetCurrentDataRow.Item("op_codchia")), DittaCorrente, "NNCHIAM", "N", "", dtVal, "", "", "") Then
+            If Not oMenu.ValCodiceDb(CLN__STD.NTSCStr(Me.grvChia.NTSGetCurrentDataRow.Item("op_codchia")), DittaCorrente, "NNCHIAM", "N", "", dtVal, "", "", "") Then
                 SettaStatusChiamata = False
                 Exit Function
             End If
@@ -307,7 +307,7 @@ Partial Public Class FRMCSGCH2
             dtVal.Clear()
             dtVal.Dispose()
 
-            frmAsst = DirectCast(Me.SOLNONEXNewFormModal("FRMCSASST"), FRMCSASST)
+            frmAsst = DirectCast(Me.NTSNewFormModal("FRMCSASST"), FRMCSASST)
             frmAsst.Init(oMenu, oChilContr, DittaCorrente, Nothing)
             frmAsst.InitEntity(oCleGchi)
             frmAsst.ShowDialog()

@@ -99,7 +99,7 @@ Partial Public Class FRMCSGCHI
     End Sub
 
     Public Overridable Sub tlbFatturaChiamata_ItemClick(ByVal sender As System.Object,
-                                            ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+                                            ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbFatturaChiamata.ItemClick
         Dim Errore As String
         Dim strParam As String = ""
         Dim oFrmFatt As FRMCSFATT = Nothing

@@ -68,7 +68,7 @@ Partial Public Class FRMCSGCHI
       ' The key pads the year to 4 digits and the number to 9 with leading zeros, keeping only the
       ' rightmost digits. Year 7 gives "0007" and number 57 gives "000000057", so a longer value
       ' loses its leading digits.
-      strChiave = "APRI;" & strTiporeg & ";" & Right("".PadLeft(4, "0"c) & NTSCStr(nAnno), 4) & ";" & strSerie & ";" & Right("".PadLeft(9, "0"c) & NTSCStr(nNumdoc), 9) & ";"
+      strChiave = "APRI;" & strTiporeg & ";" & Strings.Right("".PadLeft(4, "0"c) & NTSCStr(nAnno), 4) & ";" & strSerie & ";" & Strings.Right("".PadLeft(9, "0"c) & NTSCStr(nNumdoc), 9) & ";"
       Me.oMenu.RunChild("BSVEBOLL", "CLSVEBOLL", oApp.Tr(Me, 129483085426201682, "Gestione Documenti"), DittaCorrente, String.Empty, String.Empty, Nothing, strChiave, True, True)
     Catch excErr As Exception
       Dim strMsgErr As String = GestError(excErr, Me, String.Empty, oApp.InfoError, oApp.ErrorLogFile, True)
@@ -111,7 +111,7 @@ Partial Public Class FRMCSGCHI
       End If
       ' This uses the same key layout as for delivery documents. Order 1234 becomes "000001234",
       ' and a number of more than 9 digits keeps only its last 9.
-      strChiave = "APRI;" & strTiporeg & ";" & Right("".PadLeft(4, "0"c) & NTSCStr(nAnno), 4) & ";" & strSerie & ";" & Right("".PadLeft(9, "0"c) & NTSCStr(nNumord), 9) & ";"
+      strChiave = "APRI;" & strTiporeg & ";" & Strings.Right("".PadLeft(4, "0"c) & NTSCStr(nAnno), 4) & ";" & strSerie & ";" & Strings.Right("".PadLeft(9, "0"c) & NTSCStr(nNumord), 9) & ";"
       Me.oMenu.RunChild("BSORGSOR", "CLSORGSOR", oApp.Tr(Me, 129483058429730850, "Gestione Ordini"), DittaCorrente, String.Empty, String.Empty, Nothing, strChiave, True, True)
     Catch excErr As Exception
       Dim strMsgErr As String = GestError(excErr, Me, String.Empty, oApp.InfoError, oApp.ErrorLogFile, True)
@@ -245,7 +245,7 @@ Partial Public Class FRMCSGCHI
     End Try
   End Sub
 
-  Public Overridable Sub tlbRecordNote_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+  Public Overridable Sub tlbRecordNote_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRecordNote.ItemClick
 
     Dim frmD As FRMDBMSGB = Nothing
     Dim oPar As New CLE__CLDP()
@@ -281,7 +281,7 @@ Partial Public Class FRMCSGCHI
     End Try
   End Sub
 
-  Public Overridable Sub tlbRecordZoomOperatore_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+  Public Overridable Sub tlbRecordZoomOperatore_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRecordZoomOperatore.ItemClick
     Dim oParsG As New CLE__PATB()
     Dim nTestata As Integer = 0
     Try
@@ -317,7 +317,7 @@ Partial Public Class FRMCSGCHI
     End Try
   End Sub
 
-  Public Overridable Sub tlbRecordRicercaLeadApp_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+  Public Overridable Sub tlbRecordRicercaLeadApp_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRecordRicercaLeadApp.ItemClick
     Dim strMatric As String = ""
     Dim strCodart As String = ""
     Dim nCoddest As Integer
@@ -406,7 +406,7 @@ GetMatricola:
     End Try
   End Sub
 
-  Public Overridable Sub tlbRecordOffertaDaChiamata_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+  Public Overridable Sub tlbRecordOffertaDaChiamata_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRecordOffertaDaChiamata.ItemClick
 
     Dim oRec As DataRow = Nothing
     Dim nAttprevc As Integer = 0
@@ -434,7 +434,7 @@ GetMatricola:
 
   End Sub
 
-  Public Overridable Sub tlbRecordApriOfferta_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+  Public Overridable Sub tlbRecordApriOfferta_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRecordApriOfferta.ItemClick
     Try
 
       If grvVisAttprevc.NTSGetCurrentDataRow() Is Nothing Then

@@ -18,7 +18,7 @@ Partial Public Class FRMCSGCHI
   'Panel Tipo operazione
 #End Region
 
-  Public Sub tlbRecordAggancia_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+  Public Sub tlbRecordAggancia_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbRecordAggancia.ItemClick
 
     Dim dsOfferte As DataSet = Nothing
     Dim nApOpinc As Integer
@@ -427,39 +427,39 @@ uscita:
     End Try
   End Sub
 
-  Public Sub tlbStampaIntStampante_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+  Public Sub tlbStampaIntStampante_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbStampaIntStampante.ItemClick
     bChiudiAfterStampa = False
     ' The second argument selects the report (1, 2 or 3); the first is 1 in the printer handlers
     ' and 0 in the video handlers.
     Stampa(1, 1)
   End Sub
 
-  Public Sub tlbStampaIntVideo_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+  Public Sub tlbStampaIntVideo_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbStampaIntVideo.ItemClick
     bChiudiAfterStampa = False
     Stampa(0, 1)
   End Sub
 
-  Public Sub tlbStampaIntStampanteTutti_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+  Public Sub tlbStampaIntStampanteTutti_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbStampaIntStampanteTutti.ItemClick
     bChiudiAfterStampa = False
     Stampa(1, 2)
   End Sub
 
-  Public Sub tlbStampaIntVideoTutti_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+  Public Sub tlbStampaIntVideoTutti_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbStampaIntVideoTutti.ItemClick
     bChiudiAfterStampa = False
     Stampa(0, 2)
   End Sub
 
-  Public Sub tlbStampaConStampante_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+  Public Sub tlbStampaConStampante_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbStampaConStampante.ItemClick
     bChiudiAfterStampa = False
     Stampa(1, 3)
   End Sub
 
-  Public Sub tlbStampaConVideo_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+  Public Sub tlbStampaConVideo_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbStampaConVideo.ItemClick
     bChiudiAfterStampa = False
     Stampa(0, 3)
   End Sub
 
-  Public Sub tlbPropRespRepTec_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+  Public Sub tlbPropRespRepTec_CheckedChanged(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbPropRespRepTec.CheckedChanged
     Try
 
       ' Checked stores "0" and unchecked stores "-1", the numeric value of True in VB, under

@@ -97,7 +97,7 @@ Partial Public Class FRMCSGCHI
     End Sub
 
 
-    Public Overridable Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Overridable Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Try
             ' The expiry check only runs once the call is no longer in mode N. Salva switches
             ' to "M" after a full save.
@@ -580,9 +580,8 @@ Partial Public Class FRMCSGCHI
 
                 AttivitNuovo()
 
-                ' This writes the activity type read from TABTCHI, which is 0 when none was
-                ' found, not oCleGchi.nDaapCodtaco.
-                edAp_codtaco.Text = nDaapCodtaco.ToString
+                ' The activity type found in TABTCHI or chosen in FRMCSDAAP.
+                edAp_codtaco.Text = oCleGchi.nDaapCodtaco.ToString
 
                 ' Non essendoci una gestione "conclusioni attività" qui la facciamo partire in ogni caso
                 If Not oCleGchi.AttivitSalva(False) Then Return False

@@ -3,7 +3,7 @@ Partial Public Class FRMCSGCHI
 
 #Region "Specifici"
 
-    Public Overridable Sub cmdZoomOpopinc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Overridable Sub cmdZoomOpopinc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdZoomOpopinc.Click
         Try
             edOp_opinc.Focus()
             tlbRecordZoomOperatore_ItemClick(tlbRecordZoomOperatore, Nothing)
@@ -295,7 +295,7 @@ Partial Public Class FRMCSGCHI
         End Try
     End Function
 
-    Public Overridable Sub grvAttivitd_NTSBeforeRowUpdate(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowAllowEventArgs)
+    Public Overridable Sub grvAttivitd_NTSBeforeRowUpdate(ByVal sender As System.Object, ByVal e As DevExpress.XtraGrid.Views.Base.RowAllowEventArgs) Handles grvAttivitd.NTSBeforeRowUpdate
 
         Try
             ' When the save fails, the grid is refused the row update, so the row stays in edit.
@@ -306,7 +306,7 @@ Partial Public Class FRMCSGCHI
 
     End Sub
 
-    Public Overridable Sub grvAttivitd_NTSCellValueChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs)
+    Public Overridable Sub grvAttivitd_NTSCellValueChanged(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles grvAttivitd.NTSCellValueChanged
         Try
             Dim r As System.Data.DataRow = grvAttivitd.NTSGetCurrentDataRow
 
@@ -404,7 +404,7 @@ Partial Public Class FRMCSGCHI
 
     End Sub
 
-    Public Overridable Sub cmdZoomApopinc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Overridable Sub cmdZoomApopinc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdZoomApopinc.Click
         Try
             edAp_opinc.Focus()
             tlbRecordZoomOperatore_ItemClick(tlbRecordZoomOperatore, Nothing)

@@ -16,7 +16,7 @@ Partial Public Class FRMCSGCHI
 
         Try
 
-            If grvNnricambi.SOLNONEXGetCurrentDataRow Is Nothing Then
+            If grvNnricambi.NTSGetCurrentDataRow Is Nothing Then
                 lbXx_esist.Text = Format(0, oApp.FormatQta)
                 lbXx_dispon.Text = Format(0, oApp.FormatQta)
                 lbXx_ordin.Text = Format(0, oApp.FormatQta)
@@ -24,7 +24,7 @@ Partial Public Class FRMCSGCHI
                 Return False
             End If
 
-            oCleGchi.LeggiDisponibilitaArticolo(NTSCStr(grvNnricambi.SOLNONEXGetCurrentDataRow("RI_CODART")), NTSCStr(grvNnricambi.SOLNONEXGetCurrentDataRow("RI_CODMAGA")), oDs)
+            oCleGchi.LeggiDisponibilitaArticolo(NTSCStr(grvNnricambi.NTSGetCurrentDataRow("RI_CODART")), NTSCStr(grvNnricambi.NTSGetCurrentDataRow("RI_CODMAGA")), oDs)
             If oDs.Tables("ARTPRO").Rows.Count = 0 Then
                 lbXx_esist.Text = Format(0, oApp.FormatQta)
                 lbXx_dispon.Text = Format(0, oApp.FormatQta)
@@ -76,7 +76,7 @@ Partial Public Class FRMCSGCHI
             If nRes = DialogResult.No Then Exit Sub
 
             ' The new number is derived from the call date in edOp_datchia.
-            edOp_commeca.SOLNONEXTextDB = NTSCStr(oCleGchi.GetNumCommeca(edOp_datchia.Text))
+            edOp_commeca.NTSTextDB = NTSCStr(oCleGchi.GetNumCommeca(edOp_datchia.Text))
 
 
             ' Only a nonzero number marks the order as open. The checked box then makes later
@@ -117,7 +117,7 @@ Partial Public Class FRMCSGCHI
             ' --- Controllo se esistono i riferimenti nelle Attivita schedulate (ATTPREVC)
             Select Case nReport
                 Case 1, 2
-                    If grvVisAttprevc.SOLNONEXGetCurrentDataRow Is Nothing Then
+                    If grvVisAttprevc.NTSGetCurrentDataRow Is Nothing Then
                         oApp.MsgBoxErr(oApp.Tr(Me, 129483692767550308, _
                             "Attenzione!" & vbCrLf & _
                             "La chiamata corrente |" & CStrSQL(NTSCStr(oCleGchi.lCodchia)) & "| - |" & edOp_oggetto.Text & "|" & vbCrLf & _
@@ -127,8 +127,8 @@ Partial Public Class FRMCSGCHI
                         Exit Sub
                     End If
                 Case 3
-                    If grvVisAttprevc.SOLNONEXGetCurrentDataRow Is Nothing OrElse _
-                        NTSCStr(grvVisAttprevc.SOLNONEXGetCurrentDataRow("ap_flevas")) <> "S" Then
+                    If grvVisAttprevc.NTSGetCurrentDataRow Is Nothing OrElse _
+                        NTSCStr(grvVisAttprevc.NTSGetCurrentDataRow("ap_flevas")) <> "S" Then
                         oApp.MsgBoxErr(oApp.Tr(Me, 129483692724630948, _
                             "Attenzione!" & vbCrLf & _
                             "La chiamata corrente |" & CStrSQL(NTSCStr(oCleGchi.lCodchia)) & "| - |" & edOp_oggetto.Text & "|" & vbCrLf & _
@@ -153,7 +153,7 @@ Partial Public Class FRMCSGCHI
                         ' --- Rapporto intervento
                         strSelez = "{nnchiam.codditt} = " & CStrSQL(DittaCorrente) & _
                                     " And {nnchiam.op_codchia} = " & oCleGchi.lCodchia & _
-                                    " And {attprevc.ap_codattp} = " & NTSCStr(grvVisAttprevc.SOLNONEXGetCurrentDataRow("ap_codattp"))
+                                    " And {attprevc.ap_codattp} = " & NTSCStr(grvVisAttprevc.NTSGetCurrentDataRow("ap_codattp"))
                     Else
                         ' --- Elenco attivita di intervento
                         strSelez = "{nnchiam.codditt} = " & CStrSQL(DittaCorrente) & _
@@ -167,7 +167,7 @@ Partial Public Class FRMCSGCHI
 
                     ' The summary is filtered on the ac_codattc of the first ATTCONSC row for the
                     ' current activity.
-                    rowsAttconsc = dsGchi.Tables("ATTCONSC").Select("ac_codattp = " & NTSCStr(grvVisAttprevc.SOLNONEXGetCurrentDataRow("ap_codattp")))
+                    rowsAttconsc = dsGchi.Tables("ATTCONSC").Select("ac_codattp = " & NTSCStr(grvVisAttprevc.NTSGetCurrentDataRow("ap_codattp")))
                     strSelez = "{nnchiam.codditt} = " & CStrSQL(DittaCorrente) & _
                                     " And {nnchiam.op_codchia} = " & oCleGchi.lCodchia & _
                                     " And {attconsc.ac_codattc} = " & NTSCStr(rowsAttconsc(0)("ac_codattc"))
@@ -251,14 +251,14 @@ Partial Public Class FRMCSGCHI
                     ' The operator is proposed only when the field was disabled, so an operator
                     ' already entered is never overwritten.
                     GctlSetVisEnab(edOp_opinc, False)
-                    edOp_opinc.SOLNONEXTextDB = NTSCStr(oCleGchi.lCodorgaoperat)
+                    edOp_opinc.NTSTextDB = NTSCStr(oCleGchi.lCodorgaoperat)
                     edOp_opinc.Focus()
                 End If
             Else
                 ' --- Se E' abilitato, Azzero il campo e lo disabilito
                 If edOp_opinc.Enabled Then
                     ' Unassigning stores operator 0 before the field is disabled.
-                    edOp_opinc.SOLNONEXTextDB = "0"
+                    edOp_opinc.NTSTextDB = "0"
                     edOp_opinc.Enabled = False
                 End If
             End If
@@ -272,7 +272,7 @@ Partial Public Class FRMCSGCHI
     End Sub
 
 
-    Public Overridable Sub cmdSelezionaMatr_Click(sender As Object, e As EventArgs)
+    Public Overridable Sub cmdSelezionaMatr_Click(sender As Object, e As EventArgs) Handles cmdSelezionaMatr.Click
         Dim bp As New CLE__PATB
         Dim oDsMatr As DataSet = Nothing
         Dim nConto As Integer
@@ -338,7 +338,7 @@ Partial Public Class FRMCSGCHI
                 If oMenu.ValCodiceDb(sCodart, DittaCorrente, "ARTICO", "S", sDesart, Nothing, "", "", "") Then
                     sCodarea = sDesart
                 End If
-                edOp_codart.SOLNONEXTextDB = sCodart
+                edOp_codart.NTSTextDB = sCodart
                 lbXx_codart.Text = sCodarea
             End If
             For i = 0 To oRows.Length - 1
@@ -353,7 +353,7 @@ Partial Public Class FRMCSGCHI
             bSaltaInizializzaCampiDaMatrprod = True
             ' The first selected serial goes into matric1 only when that field is empty.
             If oRows.Length > 0 And edOp_matric1.Text = "" Then
-                edOp_matric1.SOLNONEXTextDB = NTSCStr(oRows(0)("rl_matric"))
+                edOp_matric1.NTSTextDB = NTSCStr(oRows(0)("rl_matric"))
             End If
 
         Catch ex As Exception
@@ -363,7 +363,7 @@ Partial Public Class FRMCSGCHI
         End Try
     End Sub
 
-    Public Overridable Sub cmdSvolPrec_Click(sender As Object, e As EventArgs)
+    Public Overridable Sub cmdSvolPrec_Click(sender As Object, e As EventArgs) Handles cmdSvolPrec.Click
         Try
 
             ' The current activity is saved before moving. If the save fails, the position does
@@ -387,7 +387,7 @@ Partial Public Class FRMCSGCHI
         End Try
     End Sub
 
-    Public Overridable Sub cmdSvolSucc_Click(sender As Object, e As EventArgs)
+    Public Overridable Sub cmdSvolSucc_Click(sender As Object, e As EventArgs) Handles cmdSvolSucc.Click
         Try
             ' The current activity is saved before moving. If the save fails, the position does
             ' not change.

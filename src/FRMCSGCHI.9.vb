@@ -213,8 +213,8 @@ Partial Public Class FRMCSGCHI
 
             ' The item is hidden only when bit 128 is missing from both the supplementary and the
             ' main module mask.
-            If Not CBool(oCleGchi.ModuliSupDittaDitt(DittaCorrente) And 128) And _
-               Not CBool(oCleGchi.ModuliDittaDitt(DittaCorrente) And 128) Then
+            If Not CBool(oMenu.ModuliSupDittaDitt(DittaCorrente) And 128) And _
+               Not CBool(oMenu.ModuliDittaDitt(DittaCorrente) And 128) Then
                 tlbAddebitaMaterialiaCli.Visible = False
             End If
 
@@ -497,7 +497,7 @@ Partial Public Class FRMCSGCHI
         End Try
     End Sub
 
-    Public Overridable Sub tlbSalvaApri_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs)
+    Public Overridable Sub tlbSalvaApri_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbSalvaApri.ItemClick
         Dim strErrMess As String
         Try
             ' The result is not checked and no reset follows, so the call stays open after saving.

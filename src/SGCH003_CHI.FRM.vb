@@ -290,7 +290,7 @@ Partial Public Class FRMCSGCH2
 		Me.ap_oraprev.AppearanceCell.TextOptions.WordWrap = DevExpress.Utils.WordWrap.NoWrap
 		Me.ap_oraprev.Caption = "Ora"
 		Me.ap_oraprev.Enabled = True
-		Me.ap_oraprev.FieldName = "at_oraprev"
+		Me.ap_oraprev.FieldName = "ap_oraprev"
 		Me.ap_oraprev.FilterMode = DevExpress.XtraGrid.ColumnFilterMode.DisplayText
 		Me.ap_oraprev.Name = "ap_oraprev"
 		Me.ap_oraprev.NTSRepositoryComboBox = Nothing
