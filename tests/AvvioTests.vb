@@ -1,0 +1,34 @@
+Imports System.IO
+Imports Mono.Data.Sqlite
+
+Public Class AvvioTests
+    <Fact>
+    Public Sub Avvio_SuFileAssente_CreaIlDatabaseEApreLaGestioneChiamate()
+        Dim strDb As String = Path.Combine(Path.GetTempPath(), "sytavan-avvio-" & Guid.NewGuid().ToString("N") & ".db")
+        CLE__APP.RisposteTest = New Queue(Of Object)
+        Try
+            Dim frm As Form = Program.Avvia({"/db:" & strDb, "/ditta:PROVA"})
+            Assert.IsType(Of FRMCSGCHI)(frm)
+            Assert.Equal("PROVA", CType(frm, FRMCSGCHI).DittaCorrente)
+            frm.Dispose()
+            CLE__APP.Corrente.Conn.Close()
+            Using oConn As New SqliteConnection("Data Source=" & strDb)
+                oConn.Open()
+                Using cmd As New SqliteCommand("SELECT COUNT(*) FROM sqlite_master WHERE name = 'nnchiam'", oConn)
+                    Assert.Equal(1L, CLng(cmd.ExecuteScalar()))
+                End Using
+            End Using
+        Finally
+            CLE__APP.RisposteTest = Nothing
+            File.Delete(strDb)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Avvio_FRMCSGCH2_ApreLaChiusuraVeloceSulDatabaseIndicato()
+        Using amb As New Ambiente
+            Dim frm As FRMCSGCH2 = amb.Avvia(Of FRMCSGCH2)()
+            Assert.Equal(Ambiente.DITTA, frm.DittaCorrente)
+        End Using
+    End Sub
+End Class
