@@ -41,7 +41,6 @@ Partial Public Class CLECSGCHI
     Public bChiusuraChiamata As Boolean = False
     Public strDataTmp As String = ""
 
-    Private strTabellaChia As String = "NNCHIAM"
     Private bChiaCaricamento As Boolean = False
     Private bChiaInterno As Boolean = False
 
@@ -75,7 +74,6 @@ Partial Public Class CLECSGCHI
                                      ByVal bRemoting As Boolean, ByVal strServer As String, ByVal strPort As String) As Boolean
         Me.oApp = oApp
         strDittaCorrente = oApp.Ditta
-        strTabellaChia = strTabella
         dsShared = New DataSet("GCHI")
         Return True
     End Function

@@ -362,6 +362,12 @@ Namespace SytaVan
         Public Sub NTSSetParam(ByVal strCaption As String)
             NTSCaption = strCaption
         End Sub
+
+        ' While a code list is being bound (DataSource set before ValueMember) the value is a whole row, not a code: not raised.
+        Protected Overrides Sub OnSelectedValueChanged(ByVal e As EventArgs)
+            If DataSource IsNot Nothing AndAlso ValueMember = "" Then Return
+            MyBase.OnSelectedValueChanged(e)
+        End Sub
     End Class
 #End Region
 

@@ -132,6 +132,7 @@ Namespace DevExpress.XtraGrid.Columns
                 Return m_strFieldName
             End Get
             Set(ByVal value As String)
+                If m_strFieldName = value Then Exit Property
                 m_strFieldName = value
                 Changed()
             End Set
@@ -141,6 +142,7 @@ Namespace DevExpress.XtraGrid.Columns
                 Return m_bVisible
             End Get
             Set(ByVal value As Boolean)
+                If m_bVisible = value Then Exit Property
                 m_bVisible = value
                 Changed()
             End Set
@@ -150,6 +152,7 @@ Namespace DevExpress.XtraGrid.Columns
                 Return m_nVisibleIndex
             End Get
             Set(ByVal value As Integer)
+                If m_nVisibleIndex = value Then Exit Property
                 m_nVisibleIndex = value
                 Changed()
             End Set
@@ -681,9 +684,6 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public Function GetFocusedRowCellValue(ByVal oColumn As GridColumn) As Object
             Return GetRowCellValue(FocusedRowHandle, oColumn.FieldName)
-        End Function
-        Public Function GetFocusedRowCellValue(ByVal strName As String) As Object
-            Return GetRowCellValue(FocusedRowHandle, FieldOf(strName))
         End Function
 
         Public Sub SetRowCellValue(ByVal nRowHandle As Integer, ByVal strName As String, ByVal oValue As Object)

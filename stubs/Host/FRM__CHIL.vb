@@ -88,11 +88,11 @@ Namespace SytaVan
         End Function
 
         ''' <summary>Entity events reach every open form that shares the entity; only the form on top (the one whose
-        ''' action made the entity call) handles them. A form never shown handles them unless a dialog is open.</summary>
+        ''' action made the entity call) handles them. A form not (yet) shown handles them unless a dialog is open.</summary>
         Public Function IsMyThrowRemoteEvent() As Boolean
             Dim f As FRM__CHIL = FormInCima()
             If f Is Nothing OrElse f Is Me Then Return True
-            If Not Visible Then Return Not f.Modal
+            If Not Visible OrElse Not lForms.Contains(Me) Then Return Not f.Modal
             Return False
         End Function
 

@@ -42,7 +42,7 @@ Namespace SytaVan
                 If strTab = "organig" Then
                     ' staff ("I") or a lead's people ("L", lContoCF = lead), where the table has those columns
                     Dim strColTipo As String = lCol.FirstOrDefault(Function(c) c.ToLower.EndsWith("_tipo"))
-                    Dim strColLead As String = lCol.FirstOrDefault(Function(c) c.ToLower.EndsWith("codlead"))
+                    Dim strColLead As String = lCol.FirstOrDefault(Function(c) c.ToLower.EndsWith("codlead") OrElse c.ToLower.EndsWith("_conto"))
                     If strColTipo IsNot Nothing AndAlso oPatb.strTipo.Trim <> "" Then strFiltro = strColTipo & " = @p1" : args.Add(oPatb.strTipo.Trim)
                     If strColLead IsNot Nothing AndAlso oPatb.lContoCF <> 0 Then
                         strFiltro &= If(strFiltro = "", "", " AND ") & strColLead & " = @p" & args.Count : args.Add(oPatb.lContoCF)
