@@ -73,7 +73,7 @@ Partial Public Class CLECSGCHI
         dr("xx_mmtiporkf") = NTSCStr(dr("ri_mmtiporkf"))
         dr("xx_codcena") = NTSCStr(DbScalar("SELECT tb_descena FROM tabcena WHERE codditt = @p0 AND tb_codcena = @p1", strDittaCorrente, NTSCInt(dr("ri_codcena"))))
         dr("xx_codcfam") = NTSCStr(DbScalar("SELECT tb_descfam FROM tabcfam WHERE codditt = @p0 AND tb_codcfam = @p1", strDittaCorrente, NTSCStr(dr("ri_codcfam"))))
-        dr("xx_commeca") = NTSCStr(DbScalar("SELECT co_descr FROM commeca WHERE codditt = @p0 AND co_commeca = @p1", strDittaCorrente, NTSCInt(dr("ri_commeca"))))
+        dr("xx_commeca") = NTSCStr(DbScalar("SELECT co_descr FROM commess WHERE codditt = @p0 AND co_commeca = @p1", strDittaCorrente, NTSCInt(dr("ri_commeca"))))
         bRicNoTrack = b
     End Sub
 

@@ -48,9 +48,6 @@ Namespace SytaVan
             Return MessageBox.Show(strMsg, "SytaVan", btn, icon, defBtn)
         End Function
 
-        Public Sub MsgBox(ByVal strMsg As String)
-            Chiedi(strMsg, MessageBoxButtons.OK, MessageBoxIcon.None, MessageBoxDefaultButton.Button1, DialogResult.OK)
-        End Sub
         Public Sub MsgBoxErr(ByVal strMsg As String)
             Chiedi(strMsg, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1, DialogResult.OK)
         End Sub

@@ -35,9 +35,6 @@ Namespace SytaVan
         Public Function NTSCDec(ByVal o As Object) As Decimal
             Return ToDec(o)
         End Function
-        Public Function NTSCDbl(ByVal o As Object) As Double
-            Return CDbl(ToDec(o))
-        End Function
         Public Function NTSCStr(ByVal o As Object) As String
             If o Is Nothing OrElse TypeOf o Is DBNull Then Return ""
             Return CStr(o)

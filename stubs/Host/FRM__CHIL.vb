@@ -183,7 +183,6 @@ Namespace SytaVan
 
         Public edMess As New TextBox With {.Multiline = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill, .Name = "edMess"}
         Public bOk As Boolean
-        Public oCallParams As CLE__CLDP
         Private ReadOnly pnBottoni As New Panel With {.Dock = DockStyle.Bottom, .Height = 36}
         Private WithEvents cmdOk As New Button With {.Text = "OK", .Width = 80}
         Private WithEvents cmdAnnulla As New Button With {.Text = "Annulla", .Width = 80}
@@ -204,7 +203,6 @@ Namespace SytaVan
                              Optional ByRef SharedControls As CLE__EVNT = Nothing) As Boolean
             oMenu = Menu
             oApp = Menu.App
-            oCallParams = Param
             DittaCorrente = Ditta
             Return True
         End Function
