@@ -180,6 +180,32 @@ Partial Public Class CLECSGCHI
         End Try
     End Function
 
+    ' Rows changed or never stored; Nothing (after the message) when one lacks strReqCol.
+    Private Function RicDaSalvare(ByVal dtt As DataTable, ByVal hsDirty As HashSet(Of DataRow), ByVal strKeyCol As String, ByVal strReqCol As String, ByVal strMsg As String) As List(Of DataRow)
+        Dim lst As New List(Of DataRow)
+        For Each dr As DataRow In dtt.Rows
+            If dr.RowState = DataRowState.Deleted Then Continue For
+            If dr.RowState = DataRowState.Added OrElse dr.RowState = DataRowState.Modified OrElse hsDirty.Contains(dr) OrElse NTSCInt(dr(strKeyCol)) = 0 Then
+                If NTSCStr(dr(strReqCol)).Trim = "" Then
+                    oApp.MsgBoxErr(strMsg)
+                    Return Nothing
+                End If
+                lst.Add(dr)
+            End If
+        Next
+        Return lst
+    End Function
+
+    ' Hooks of SalvaChiamata: check before its transaction, then store the call's pending parts and serials in it.
+    Friend Function ControllaDettagliRicambi() As Boolean
+        Return RicDaSalvare(dsShared.Tables("RICAMBI"), hsRicDirty, "ri_codrica", "ri_codart", "Indicare il codice articolo del ricambio.") IsNot Nothing AndAlso
+            RicDaSalvare(dsShared.Tables("NNCHIMAT"), hsDchiDirty, "instid", "cm_matric", "Indicare la matricola.") IsNot Nothing
+    End Function
+
+    Friend Sub SalvaDettagliRicambi()
+        If RicambiSalva(False) Then DchiSalva(False)
+    End Sub
+
     Private Function RicRigaVista(ByVal dtt As DataTable, ByVal nPos As Integer, ByVal strFilter As String) As DataRow
         Dim dv As New DataView(dtt, strFilter, dtt.DefaultView.Sort, DataViewRowState.CurrentRows)
         If nPos < 0 OrElse nPos >= dv.Count Then Return Nothing
@@ -190,17 +216,8 @@ Partial Public Class CLECSGCHI
 #Region "Spare parts"
     Public Overridable Function RicambiSalva(ByVal bDelete As Boolean) As Boolean
         Dim dtt As DataTable = dsShared.Tables("RICAMBI")
-        Dim lstSave As New List(Of DataRow)
-        For Each dr As DataRow In dtt.Rows
-            If dr.RowState = DataRowState.Deleted Then Continue For
-            If dr.RowState = DataRowState.Added OrElse dr.RowState = DataRowState.Modified OrElse hsRicDirty.Contains(dr) OrElse NTSCInt(dr("ri_codrica")) = 0 Then
-                If NTSCStr(dr("ri_codart")).Trim = "" Then
-                    oApp.MsgBoxErr("Indicare il codice articolo del ricambio.")
-                    Return False
-                End If
-                lstSave.Add(dr)
-            End If
-        Next
+        Dim lstSave As List(Of DataRow) = RicDaSalvare(dtt, hsRicDirty, "ri_codrica", "ri_codart", "Indicare il codice articolo del ricambio.")
+        If lstSave Is Nothing Then Return False
         ' A new call has no code yet: its parts stay pending until it is saved.
         If lCodchia = 0 Then Return True
 
@@ -482,22 +499,20 @@ Partial Public Class CLECSGCHI
 #End Region
 
 #Region "Serial numbers"
-    ' Query of the ZOOMMATRICOLE zoom (the zoom takes the whole text, so the values are written in it, codes quoted).
-    Private Function RicCondMatr(ByVal nConto As Integer, ByVal nDest As Integer, ByVal strCodart As String) As String
-        Dim str As String = "SELECT rl_codart, rl_matric, rl_matrprod, COALESCE(ar_descr, '') AS ar_descr, rl_conto, rl_coddest, rl_dtrilascio FROM nnmatrics " &
+    ' Query of the ZOOMMATRICOLE zoom; it binds @p0 company, @p1 account (lContoCF), @p2 article (strCodart).
+    Private Function RicCondMatr(ByVal nDest As Integer) As String
+        Return "SELECT rl_codart, rl_matric, rl_matrprod, COALESCE(ar_descr, '') AS ar_descr, rl_conto, rl_coddest, rl_dtrilascio FROM nnmatrics " &
             "LEFT JOIN artico ON artico.codditt = nnmatrics.codditt AND ar_codart = rl_codart " &
-            "WHERE nnmatrics.codditt = '" & strDittaCorrente.Replace("'", "''") & "' AND rl_conto = " & nConto
-        If nDest <> 0 Then str &= " AND rl_coddest = " & nDest
-        If NTSCStr(strCodart).Trim <> "" Then str &= " AND rl_codart = '" & strCodart.Replace("'", "''") & "'"
-        Return str & " ORDER BY rl_codart, rl_matric"
+            "WHERE nnmatrics.codditt = @p0 AND rl_conto = @p1" & If(nDest <> 0, " AND rl_coddest = " & nDest, "") &
+            " AND (TRIM(@p2) = '' OR rl_codart = @p2) ORDER BY rl_codart, rl_matric"
     End Function
 
     Public Overridable Function GetQuerySelezMatricole(ByVal nConto As Integer, ByVal nDest As Integer, ByVal strCodart As String) As String
-        Return RicCondMatr(nConto, nDest, strCodart)
+        Return RicCondMatr(nDest)
     End Function
 
     Public Overridable Function GetQueryMatricoleFromContoCoddestcodart(ByVal lConto As Integer, ByVal lCoddest As Integer, ByVal strCodart As String) As String
-        Return RicCondMatr(lConto, lCoddest, strCodart)
+        Return RicCondMatr(lCoddest)
     End Function
 
     ' Serials of the register held by a customer.
@@ -566,17 +581,8 @@ Partial Public Class CLECSGCHI
 
     Public Overridable Function DchiSalva(ByVal bDelete As Boolean) As Boolean
         Dim dtt As DataTable = dsShared.Tables("NNCHIMAT")
-        Dim lstSave As New List(Of DataRow)
-        For Each dr As DataRow In dtt.Rows
-            If dr.RowState = DataRowState.Deleted Then Continue For
-            If dr.RowState = DataRowState.Added OrElse dr.RowState = DataRowState.Modified OrElse hsDchiDirty.Contains(dr) OrElse NTSCInt(dr("instid")) = 0 Then
-                If NTSCStr(dr("cm_matric")).Trim = "" Then
-                    oApp.MsgBoxErr("Indicare la matricola.")
-                    Return False
-                End If
-                lstSave.Add(dr)
-            End If
-        Next
+        Dim lstSave As List(Of DataRow) = RicDaSalvare(dtt, hsDchiDirty, "instid", "cm_matric", "Indicare la matricola.")
+        If lstSave Is Nothing Then Return False
         If lCodchia = 0 Then Return True
         Dim hsKeep As New HashSet(Of Integer)
         For Each dr As DataRow In dtt.Rows

@@ -206,6 +206,7 @@ Partial Public Class CLECSGCHI
         If NTSCStr(dtr!op_oggetto).Trim = "" Then oApp.MsgBoxErr("Oggetto chiamata obbligatorio.") : Return False
         If NTSCInt(dtr!op_codtchi) = 0 Then oApp.MsgBoxErr("Indicare un codice Tipo chiamata valido.") : Return False
         If IsDBNull(dtr!op_datchia) Then oApp.MsgBoxErr("Indicare la data della chiamata.") : Return False
+        If Not ControllaDettagliRicambi() Then Return False
 
         DbBegin()
         bChiaInterno = True
@@ -221,6 +222,7 @@ Partial Public Class CLECSGCHI
             ElseIf bHasChanges Or dtr.RowState <> DataRowState.Unchanged Then
                 ChiaScrivi(dtr, False)
             End If
+            SalvaDettagliRicambi()
             DbCommit()
             bHasChanges = False
             Return True

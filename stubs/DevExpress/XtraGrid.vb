@@ -395,6 +395,14 @@ Namespace DevExpress.XtraGrid.Views.Base
             CheckFocusedRow(False)
         End Sub
 
+        ' Mono keeps the old position through a reset of the list (a new DataSource with fewer rows), and its grid fails on it:
+        ' the position is brought within the list directly (the Position setter itself reads the old row).
+        Private Shared ReadOnly fiListPos As Reflection.FieldInfo = GetType(CurrencyManager).GetField("listposition", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+        Private Sub Cm_ListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs)
+            Dim cm As CurrencyManager = DirectCast(sender, CurrencyManager)
+            If fiListPos IsNot Nothing AndAlso cm.Position >= cm.Count Then fiListPos.SetValue(cm, cm.Count - 1)
+        End Sub
+
         Friend Sub LayoutChanged()
             If Not bInit AndAlso Not m_bBuilding AndAlso GridControl IsNot Nothing AndAlso Bs IsNot Nothing Then BuildColumns()
         End Sub
@@ -428,6 +436,9 @@ Namespace DevExpress.XtraGrid.Views.Base
                 Dim strSort As String = String.Join(",", Columns.Where(Function(x) x.nGroupIndex >= 0 AndAlso props IsNot Nothing AndAlso props.Find(x.FieldName, True) IsNot Nothing).OrderBy(Function(x) x.nGroupIndex).Select(Function(x) x.FieldName))
                 If strSort <> "" AndAlso Bs.SupportsSorting Then Bs.Sort = strSort
                 If Bs IsNot Nothing Then
+                    ' Ahead of the grid's own handler (it was unbound above).
+                    RemoveHandler Bs.CurrencyManager.ListChanged, AddressOf Cm_ListChanged
+                    AddHandler Bs.CurrencyManager.ListChanged, AddressOf Cm_ListChanged
                     Dgv.DataSource = Bs
                     If nPos >= 0 AndAlso nPos < Bs.Count Then Bs.Position = nPos
                 End If

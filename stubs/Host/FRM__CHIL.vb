@@ -146,7 +146,17 @@ Namespace SytaVan
 
         ''' <summary>Validates the focused control so its value reaches the bound data.</summary>
         Public Sub ValidaLastControl()
-            Me.Validate()
+            ' Mono's ContainerControl.Validate does nothing: there the focused control and its parents are validated through Mono's own ValidateControl.
+            Dim mi As Reflection.MethodInfo = GetType(ContainerControl).GetMethod("ValidateControl", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic, Nothing, {GetType(Control)}, Nothing)
+            If mi Is Nothing Then Me.Validate() : Return
+            Dim c As Control = Me.ActiveControl
+            While TypeOf c Is ContainerControl AndAlso CType(c, ContainerControl).ActiveControl IsNot Nothing
+                c = CType(c, ContainerControl).ActiveControl
+            End While
+            While c IsNot Nothing AndAlso c IsNot Me
+                If Not CBool(mi.Invoke(Me, New Object() {c})) Then Return
+                c = c.Parent
+            End While
         End Sub
 
         ''' <summary>The focused editor (inside nested containers), else the last one focused.</summary>

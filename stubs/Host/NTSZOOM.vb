@@ -24,7 +24,7 @@ Namespace SytaVan
                 Case "ZOOMTESTMAG" : strTab = "testmag" : strFiltro = oPatb.strDescr
                 Case "ZOOMTESTORD" : strTab = "testord" : strFiltro = oPatb.strDescr
                 Case "ZOOMTESTOFF" : strSql = oPatb.strDescr
-                Case "ZOOMMATRICOLE" : strSql = oPatb.strCodPdc
+                Case "ZOOMMATRICOLE" : strSql = oPatb.strCodPdc : args.Add(oPatb.lContoCF) : args.Add(CLN__STD.NTSCStr(oPatb.strCodart))
                 Case "ZOOMSCHEDEARTMATR"
                     strTab = "nnmatrics"
                     Dim s() As String = oPatb.strTipo.Split(";"c)
@@ -50,7 +50,7 @@ Namespace SytaVan
                 End If
                 strSql = "SELECT * FROM " & strTab & " WHERE " & strTab & "." & lCol(0) & " = @p0" &
                          If(CLN__STD.NTSCStr(strFiltro).Trim <> "", " AND (" & strFiltro & ")", "") & " ORDER BY " & lCol(1)
-            Else
+            ElseIf strZoom <> "ZOOMMATRICOLE" AndAlso strZoom <> "ZOOMTESTOFF" Then
                 args.Clear()
             End If
             Dim dt As DataTable = oMenu.Riempi(New DataTable(If(strZoom = "ZOOMMATRICOLE", "NNMATRICS", strTab.ToUpper)), strSql, args.ToArray)
