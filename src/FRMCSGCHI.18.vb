@@ -329,10 +329,10 @@ Partial Public Class FRMCSGCHI
             For i As Integer = 0 To oCleGchi.dsShared.Tables("ATTPREVC").Rows.Count - 1
 
                 ' Only ap_conferm from the matching ATTPREVC row is copied onto the current
-                ' activity.
+                ' activity, when one is open (ATTIVIT is empty on the call's page).
                 With oCleGchi.dsShared.Tables("ATTPREVC").Rows(i)
                     ' Aggiorna offertattp con i dati dell'offerta (Legata)
-                    If NTSCInt(.Item("ap_codattp")) = NTSCInt(oCleGchi.dsShared.Tables("ATTIVIT").Rows(0).Item("ap_codattp")) Then
+                    If oCleGchi.dsShared.Tables("ATTIVIT").Rows.Count > 0 AndAlso NTSCInt(.Item("ap_codattp")) = NTSCInt(oCleGchi.dsShared.Tables("ATTIVIT").Rows(0).Item("ap_codattp")) Then
 
                         oCleGchi.dsShared.Tables("ATTIVIT").Rows(0).Item("ap_conferm") = NTSCStr(.Item("ap_conferm"))
 
