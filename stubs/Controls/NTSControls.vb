@@ -307,9 +307,10 @@ Namespace SytaVan
             NTSUnCheckValue = strUnCheckValue
         End Sub
 
+        ' The bound column takes the value before the form's CheckedChanged handlers run (they may re-read the row).
         Protected Overrides Sub OnCheckedChanged(ByVal e As EventArgs)
-            MyBase.OnCheckedChanged(e)
             RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+            MyBase.OnCheckedChanged(e)
         End Sub
 
         Protected Overrides Sub OnCreateControl()
@@ -367,6 +368,12 @@ Namespace SytaVan
         Protected Overrides Sub OnSelectedValueChanged(ByVal e As EventArgs)
             If DataSource IsNot Nothing AndAlso ValueMember = "" Then Return
             MyBase.OnSelectedValueChanged(e)
+        End Sub
+
+        ' Once the code column is set the value turns from a row into a code: raised then, as the list control does.
+        Protected Overrides Sub OnValueMemberChanged(ByVal e As EventArgs)
+            MyBase.OnValueMemberChanged(e)
+            If DataSource IsNot Nothing AndAlso ValueMember <> "" Then OnSelectedValueChanged(EventArgs.Empty)
         End Sub
     End Class
 #End Region
