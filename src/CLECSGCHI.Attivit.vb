@@ -12,8 +12,8 @@ Partial Public Class CLECSGCHI
     Public strDaapOggetto As String = ""
     Public bDaapAnnullato As Boolean = False
 
-    ' FRMCSASAT hand-off: calendar slots {data, oriniz, qtaore} (table made by the form), operator, start date, year
-    Public dttAsatDate As DataTable = Nothing
+    ' FRMCSASAT hand-off: calendar slots {data, oriniz, qtaore} (the dialog empties and fills it), operator, start date, year
+    Public dttAsatDate As DataTable = AttTabella("ASATDATE", "data:D oriniz:N qtaore:N")
     Public lAsatOpinc As Integer = 0
     Public strAsatDatini As String = ""
     Public nAsatAnno As Integer = 0
@@ -93,6 +93,16 @@ Partial Public Class CLECSGCHI
         bAttNuova = False
         bAttivitHasChanges = False
         lAttdCodattp = 0
+    End Sub
+
+    ' From SalvaChiamata: the invoiced flag FRMCSGCH2 sets in ATTCONSC when it closes a call after invoicing ('S' only, never undone here).
+    Friend Sub SalvaFatturatoAttivita(ByVal ds As DataSet)
+        If Not ds.Tables.Contains("ATTCONSC") Then Return
+        For Each dtr As DataRow In ds.Tables("ATTCONSC").Rows
+            If dtr.RowState <> DataRowState.Deleted AndAlso NTSCStr(dtr!ac_fatturato) = "S" Then
+                DbExec("UPDATE attconsc SET ac_fatturato = 'S' WHERE codditt = @p0 AND ac_codattc = @p1", strDittaCorrente, NTSCInt(dtr!ac_codattc))
+            End If
+        Next
     End Sub
 
     ''' <summary>Deletes the activities of call lCodchia (planned, executed and their lines) in the database.</summary>

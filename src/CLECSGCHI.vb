@@ -223,6 +223,7 @@ Partial Public Class CLECSGCHI
                 ChiaScrivi(dtr, False)
             End If
             SalvaDettagliRicambi()
+            SalvaFatturatoAttivita(ds)
             DbCommit()
             bHasChanges = False
             Return True

@@ -63,10 +63,12 @@ Public Class RicambiTests
     <Fact>
     Public Sub Ricambi_AggiungeDueRigheSalvaCancellaUnaERipristinaUnaModifica()
         Using amb As New Ambiente
+            amb.Esegui("INSERT INTO artpro (codditt, ap_codart, ap_magaz, ap_esist, ap_prenot, ap_ordin) VALUES (@p0, 'R2', 0, 12, 4.25, 3)", D)
             Dim frm As FRMCSGCHI = Apri(amb)
             NuovoRicambio(frm, "R1", 2)
             NuovoRicambio(frm, "R2", 3)
             Assert.Equal(2, Righe(amb, "1 = 1"))
+            Assert.Equal(Format(7.75, "#,##0.000"), Membro(frm, "lbXx_dispon").Text)
             Assert.Equal("Rullo", amb.Valore("SELECT ri_descr FROM nnricambi WHERE ri_codart = 'R2'"))
 
             frm.grvNnricambi.FocusedRowHandle = 0
@@ -85,6 +87,7 @@ Public Class RicambiTests
             Assert.Equal(3D, CDec(amb.Valore("SELECT ri_quant FROM nnricambi WHERE ri_codart = 'R2'")))
         End Using
     End Sub
+
     <Fact>
     Public Sub Modello_CaricaIRicambiDelModelloDellaChiamataDaFRMCSHLRI()
         Using amb As New Ambiente
@@ -106,8 +109,8 @@ Public Class RicambiTests
         End Using
     End Sub
 
-    ' Parts R1, R2 stored on call 1; the rows of RICAMBI whose article is in strSel get ticked.
-    Private Sub Seleziona(ByVal frm As Object, ByVal dtt As DataTable, ByVal ParamArray strSel() As String)
+    ' Ticks the parts whose article is in strSel (as the grid's "Selezione" check box does).
+    Private Sub Seleziona(ByVal dtt As DataTable, ByVal ParamArray strSel() As String)
         For Each dr As DataRow In dtt.Rows
             If strSel.Contains(CStr(dr("ri_codart"))) Then dr("xx_seleziona") = "S"
         Next
@@ -129,7 +132,7 @@ Public Class RicambiTests
             Dim frm As FRMCSGCHI = Apri(amb)
             NuovoRicambio(frm, "R1", 2)
             NuovoRicambio(frm, "R2", 3)
-            Seleziona(frm, frm.dsGchi.Tables("RICAMBI"), "R1")
+            Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1")
             RispondiNuos("B", 2026, "A")
             frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
 
@@ -148,6 +151,7 @@ Public Class RicambiTests
             Assert.Equal(2, frm.dsGchi.Tables("RICAMBI").Select("", "", DataViewRowState.CurrentRows).Length)
         End Using
     End Sub
+
     <Fact>
     Public Sub Console_ScaricaMaterialiEAddebitaMaterialeCreanoIDocumentiDeiRicambiSelezionati()
         Using amb As New Ambiente
@@ -159,12 +163,12 @@ Public Class RicambiTests
             frm.cmdEvadiChiamata_Click(frm, Nothing)
             frm.grvAttconscd.SetRowCellValue(0, "xxx_quant", 1D)
             frm.cmdRicambi_Click(frm, Nothing)
-            Seleziona(frm, frm.dsChia.Tables("RICAMBI"), "R1")
+            Seleziona(frm.dsChia.Tables("RICAMBI"), "R1")
             RispondiNuos("B", 2026, " ")
             frm.cmdScaricaMateriali.PerformClick()
             Assert.Equal(1, Righe(amb, "ri_codart = 'R1' AND ri_scamat = 'S' AND ri_mmtipork = 'B' AND ri_mmnumdoc = 1"))
 
-            Seleziona(frm, frm.dsChia.Tables("RICAMBI"), "R2")
+            Seleziona(frm.dsChia.Tables("RICAMBI"), "R2")
             Dim bAddebito As Boolean
             AlDialogo(Of FRMCSNUOS)(Sub(f)
                                         bAddebito = f.bCa2AddebitaRicambi
@@ -216,6 +220,7 @@ Public Class RicambiTests
             Assert.Equal(2, frm.dsGchi.Tables("NNCHIMAT").Rows.Count)
         End Using
     End Sub
+
     <Fact>
     Public Sub Scarico_PrendeSoloLeRigheSelezionateNonAncoraScaricateESenzaRigheNonChiedeIlDocumento()
         Using amb As New Ambiente
@@ -223,7 +228,7 @@ Public Class RicambiTests
             amb.Esegui("UPDATE nnricambi SET ri_scamat = 'S', ri_mmtipork = 'B', ri_mmanno = 2025, ri_mmserie = 'A', ri_mmnumdoc = 7 WHERE ri_codart = 'R2'")
             amb.Esegui("INSERT INTO nnricambi (codditt, ri_codrica, ri_codchia, ri_codart, ri_quant) VALUES (@p0, 3, 1, 'R3', 1)", D)
             Dim frm As FRMCSGCHI = Apri(amb)
-            Seleziona(frm, frm.dsGchi.Tables("RICAMBI"), "R1", "R2")
+            Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1", "R2")
             RispondiNuos("B", 2026, "A")
             frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
             Assert.Equal("R1", amb.Valore("SELECT group_concat(mm_codart) FROM movmag WHERE mm_anno = 2026"))
@@ -231,7 +236,7 @@ Public Class RicambiTests
             Assert.Equal(1, Righe(amb, "ri_codart = 'R3' AND ri_scamat = 'N'"))
 
             ' Everything selected is already unloaded: a message, no dialog, no document.
-            Seleziona(frm, frm.dsGchi.Tables("RICAMBI"), "R1", "R2")
+            Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1", "R2")
             Dim bChiesto As Boolean
             Using tm As Timer = AlDialogo(Of FRMCSNUOS)(Sub(f)
                                                             bChiesto = True
@@ -250,7 +255,7 @@ Public Class RicambiTests
         Using amb As New Ambiente
             RicambiSalvati(amb)
             Dim frm As FRMCSGCHI = Apri(amb)
-            Seleziona(frm, frm.dsGchi.Tables("RICAMBI"), "R1", "R2")
+            Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1", "R2")
             AlDialogo(Of FRMCSNUOS)(Sub(f) f.cmdAnnulla.PerformClick())
             frm.tlbAddebitaMaterialiaCli_ItemClick(frm, Nothing)
             Assert.Equal(0L, amb.Valore("SELECT COUNT(*) FROM testmag"))
@@ -267,12 +272,12 @@ Public Class RicambiTests
             amb.Esegui("INSERT INTO testmag (codditt, tm_tipork, tm_anno, tm_serie, tm_numdoc) VALUES (@p0, 'B', 2026, 'A', 1), (@p0, 'B', 2026, 'A', 2), " &
                        "(@p0, 'B', 2026, 'C', 5), (@p0, 'A', 2026, 'A', 9), (@p0, 'B', 2025, 'A', 4)", D)
             Dim frm As FRMCSGCHI = Apri(amb)
-            Seleziona(frm, frm.dsGchi.Tables("RICAMBI"), "R1")
+            Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1")
             RispondiNuos("B", 2026, "a")
             frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
             Assert.Equal(1, Righe(amb, "ri_codart = 'R1' AND ri_mmserie = 'A' AND ri_mmnumdoc = 3"))
 
-            Seleziona(frm, frm.dsGchi.Tables("RICAMBI"), "R2")
+            Seleziona(frm.dsGchi.Tables("RICAMBI"), "R2")
             RispondiNuos("B", 2027, "A")
             frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
             Assert.Equal(1, Righe(amb, "ri_codart = 'R2' AND ri_mmanno = 2027 AND ri_mmnumdoc = 1"))
@@ -289,12 +294,13 @@ Public Class RicambiTests
             Assert.Equal(1, frm.dsGchi.Tables("RICAMBI").Rows.Count)
         End Using
     End Sub
+
     <Fact>
     Public Sub Impegno_CreaLOrdineDeiRicambiSelezionatiDaFRMCSNUOF()
         Using amb As New Ambiente
             RicambiSalvati(amb)
             Dim frm As FRMCSGCHI = Apri(amb)
-            Seleziona(frm, frm.dsGchi.Tables("RICAMBI"), "R1", "R2")
+            Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1", "R2")
             AlDialogo(Of FRMCSNUOF)(Sub(f) f.cmdOk.PerformClick())
             frm.tlbImpegnaRicambi_ItemClick(frm, Nothing)
             Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testord WHERE td_tipork = '#' AND td_anno = 2026 AND td_numord = 1 AND td_codchia = 1"))
@@ -314,6 +320,7 @@ Public Class RicambiTests
             Assert.Equal("S", amb.Valore("SELECT op_arrmat FROM nnchiam WHERE op_codchia = 1"))
         End Using
     End Sub
+
     <Fact>
     Public Sub Matricole_SceltaDallaTestataOffreSoloQuelleDelClienteESiSalvaConLaChiamata()
         Using amb As New Ambiente
@@ -325,6 +332,36 @@ Public Class RicambiTests
             amb.Risposte.Enqueue(DialogResult.Yes)
             frm.tlbSalva_ItemClick(frm, Nothing)
             Assert.Equal("M001,M002", amb.Valore("SELECT group_concat(cm_matric) FROM (SELECT cm_matric FROM nnchimat WHERE codditt = @p0 AND cm_codchia = 1 AND cm_codart = 'MOD1' ORDER BY cm_matric)", D))
+        End Using
+    End Sub
+    ' Types a value into a form control as the user would (focus, text, validation).
+    Private Shared Sub Digita(ByVal frm As FRM__CHIL, ByVal strCtl As String, ByVal strVal As String)
+        Dim c As Control = Membro(frm, strCtl)
+        c.Focus()
+        c.Text = strVal
+        frm.ValidaLastControl()
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub Salvataggio_RicambiDiUnaChiamataNuovaSiSalvanoConLaChiamata()
+        Using amb As New Ambiente
+            Prepara(amb)
+            amb.Esegui("UPDATE tabtchi SET tb_apcodtaco = 1, tb_apoggetto = 'Intervento' WHERE codditt = @p0", D)
+            amb.Esegui("INSERT INTO tabtaco (codditt, tb_codtaco, tb_destaco) VALUES (@p0, 1, 'Intervento')", D)
+            Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)()
+            frm.tlbNuovo_ItemClick(frm, Nothing)
+            Digita(frm, "edOp_codlead", "7")
+            Digita(frm, "edOp_oggetto", "Nuova")
+            Digita(frm, "edOp_codtchi", "1")
+            Membro(frm, "tsGchi").SelectedTabPageIndex = 1
+            Application.DoEvents()
+            frm.grNnricambi.Focus()
+            NuovoRicambio(frm, "R1", 4)
+            Assert.Equal(0, CInt(amb.Valore("SELECT COUNT(*) FROM nnricambi")))
+            amb.Risposte.Enqueue(DialogResult.Yes)
+            frm.tlbSalva_ItemClick(frm, Nothing)
+            Assert.Equal("2:R1", amb.Valore("SELECT group_concat(ri_codchia || ':' || ri_codart) FROM nnricambi"))
         End Using
     End Sub
 End Class
