@@ -113,13 +113,10 @@ Namespace SytaVan
             Return CType(Activator.CreateInstance(t), Form)
         End Function
 
-        ''' <summary>Visible (bVisible) or enabled (Not bVisible) again; no user-profile rules restrict it here.</summary>
+        ' Opens a control (no user-profile rule forbids it here): enabled, and shown too when bVisible.
         Public Sub GctlSetVisEnab(ByVal obj As Object, ByVal bVisible As Boolean)
-            If bVisible Then
-                obj.Visible = True
-            Else
-                obj.Enabled = True
-            End If
+            If bVisible Then obj.Visible = True
+            obj.Enabled = True
         End Sub
 
         Public Sub GctlSetEnable(ByVal obj As Object)
