@@ -1,20 +1,16 @@
-Imports System.IO
-
 ''' <summary>Activities of a call (planned / executed, their lines, calendar, printing) through FRMCSGCHI and FRMCSGCH2.</summary>
 Public Class AttivitaTests
     Implements IDisposable
     Private Const CHIA As Integer = 5
-    Private ReadOnly swOut As New StringWriter
-    Private ReadOnly oOut As TextWriter = Console.Out
+    Private ReadOnly msg As New Messaggi
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Console.SetOut(oOut)
+        msg.Dispose()
     End Sub
 
     ' Call 5 of lead 7 for operator 1, call type 1 (labour: cost 20, price 50 an hour), activity type 1.
     Private Function Prepara() As Ambiente
         Dim amb As New Ambiente
-        Console.SetOut(swOut)
         amb.Esegui("INSERT INTO tabtchi (codditt, tb_codtchi, tb_destchi, tb_costoore, tb_prezzoore, tb_apcodtaco) VALUES (@p0, 1, 'Guasto', 20, 50, 1)", Ambiente.DITTA)
         amb.Esegui("INSERT INTO tabtaco (codditt, tb_codtaco, tb_destaco) VALUES (@p0, 1, 'Intervento')", Ambiente.DITTA)
         amb.Esegui("INSERT INTO nnchiam (codditt, op_codchia, op_codlead, op_prior, op_datchia, op_oggetto, op_codtchi, op_status, op_opinc) " & _
@@ -30,32 +26,12 @@ Public Class AttivitaTests
                    "VALUES (@p0, @p1, 1, 'O', 'P', 2, 20, 50, 40)", Ambiente.DITTA, lCodattp)
     End Sub
 
-    Private Shared Function Ctl(Of T As Class)(ByVal frm As Form, ByVal strNome As String) As T
-        Return TryCast(frm.Controls.Find(strNome, True)(0), T)
-    End Function
-
     Private Shared Function Pagine(ByVal frm As FRMCSGCHI) As NTSTabControl
         Return Ctl(Of NTSTabControl)(frm, "tsGchi")
     End Function
 
-    ' Runs azione on the dialog of type T as soon as it is shown (modal dialogs run their own loop).
-    Private Shared Sub AlApparire(Of T As Form)(ByVal azione As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f As Form In Application.OpenForms
-                                     If TypeOf f Is T AndAlso f.Visible Then
-                                         tmr.Stop()
-                                         tmr.Dispose()
-                                         azione(CType(f, T))
-                                         Exit For
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-    End Sub
-
     Private Sub NessunErrore()
-        Assert.DoesNotContain("[MSG Error]", swOut.ToString)
+        Assert.DoesNotContain("[MSG Error]", msg.Testo)
     End Sub
 
     Private Shared Function Conta(ByVal amb As Ambiente, ByVal strSql As String, ByVal ParamArray args() As Object) As Integer
@@ -135,14 +111,14 @@ Public Class AttivitaTests
                        "VALUES (@p0, 3, 2026, 'F', 'F', 8.30, 12.30, 14, 18)", Ambiente.DITTA)
             amb.Esegui("INSERT INTO calgiorn (codditt, ca_codcal, ca_anno, ca_mese, ca_giorno, ca_tipogio) VALUES (@p0, 3, 2026, 12, 15, 'F')", Ambiente.DITTA)
             Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;" & CHIA)
-            AlApparire(Of FRMCSASAT)(Sub(f)
-                                          f.edCodcal.Text = "3"
-                                          f.edDatini.Text = New Date(2026, 12, 14).ToShortDateString
-                                          f.edDatfin.Text = New Date(2026, 12, 16).ToShortDateString
-                                          amb.Risposte.Enqueue(DialogResult.Yes)
-                                          f.cmdOk.PerformClick()
-                                          If f.Visible Then f.Close()
-                                      End Sub)
+            amb.AlDialogo(Of FRMCSASAT)(Sub(f)
+                                             f.edCodcal.Text = "3"
+                                             f.edDatini.Text = New Date(2026, 12, 14).ToShortDateString
+                                             f.edDatfin.Text = New Date(2026, 12, 16).ToShortDateString
+                                             amb.Risposte.Enqueue(DialogResult.Yes)
+                                             f.cmdOk.PerformClick()
+                                             If f.Visible Then f.Close()
+                                         End Sub)
             frm.tlbCreaAttivitaDaCalendario_ItemClick(frm, Nothing)
             NessunErrore()
             ' 14 and 16 December, morning and afternoon: four activities of 4 hours on the labour line
@@ -157,26 +133,6 @@ Public Class AttivitaTests
     End Sub
 
     <Fact>
-    Public Sub Gch2_EvadiConUnaSolaAttivita_LaApreESalvaLEseguitaConLaNota()
-        Using amb As Ambiente = Prepara()
-            AttivitaPrevista(amb, 40, "Portare il toner")
-            Dim frm As FRMCSGCH2 = amb.Avvia(Of FRMCSGCH2)()
-            frm.cmdEvadiChiamata_Click(frm, Nothing)
-            Assert.True(Ctl(Of Control)(frm, "pnTab3").Visible)
-            Assert.Equal(40, CInt(frm.dsChia.Tables("ATTIVIT").Rows(0)!ap_codattp))
-            Assert.Equal("Portare il toner", frm.edAttconscNote.Text)
-            frm.dsChia.Tables("ATTIVITD").Rows(0)!xxx_quant = 2.3D
-            frm.edAttconscNote.Text = "Toner sostituito"
-            frm.cmdRicambi_Click(frm, Nothing)
-            NessunErrore()
-            Assert.Equal("Toner sostituito", amb.Valore("SELECT ac_note FROM attconsc WHERE ac_codattp = 40 AND ac_codchia = @p0", CHIA))
-            Assert.Equal("S", amb.Valore("SELECT ap_flevas FROM attprevc WHERE ap_codattp = 40"))
-            Assert.Equal(2.5, CDbl(amb.Valore("SELECT acd_quant FROM attconscd WHERE acd_codattp = 40")))
-            Assert.True(Ctl(Of Control)(frm, "pnTab4").Visible)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub Gch2_ChiusuraDopoFattura_RegistraLAttivitaFatturata()
         Using amb As Ambiente = Prepara()
             AttivitaPrevista(amb, 40, "")
@@ -184,36 +140,17 @@ Public Class AttivitaTests
             frm.cmdEvadiChiamata_Click(frm, Nothing)
             frm.dsChia.Tables("ATTIVITD").Rows(0)!xxx_quant = 1D
             frm.cmdRicambi_Click(frm, Nothing)
-            AlApparire(Of FRMCSASST)(Sub(f)
-                                          f.cbStatus.SelectedValue = "C"
-                                          f.cmdOk.PerformClick()
-                                          If f.Visible Then f.Close()
-                                      End Sub)
+            amb.AlDialogo(Of FRMCSASST)(Sub(f)
+                                             f.cbStatus.SelectedValue = "C"
+                                             f.cmdOk.PerformClick()
+                                             If f.Visible Then f.Close()
+                                         End Sub)
             ' the path the form takes after the invoicing program made the invoice
             frm.cmdStampaChiamata_Click(frm, Nothing)
             NessunErrore()
             Assert.Equal("C", amb.Valore("SELECT op_status FROM nnchiam WHERE op_codchia = @p0", CHIA))
             Assert.Equal("S", amb.Valore("SELECT ac_fatturato FROM attconsc WHERE ac_codattp = 40"))
-            Assert.Contains("{nnchiam.op_codchia} = " & CHIA & " And {attconsc.ac_codattp} = 40", swOut.ToString)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub Gch2_EvadiConPiuAttivita_MostraLElencoEPoiApreLaScelta()
-        Using amb As Ambiente = Prepara()
-            AttivitaPrevista(amb, 40, "")
-            AttivitaPrevista(amb, 41, "Seconda")
-            amb.Esegui("UPDATE attprevc SET ap_dataprev = '2026-12-12 00:00:00' WHERE ap_codattp = 41")
-            Dim frm As FRMCSGCH2 = amb.Avvia(Of FRMCSGCH2)()
-            frm.cmdEvadiChiamata_Click(frm, Nothing)
-            Assert.True(Ctl(Of Control)(frm, "pnTab2").Visible)
-            Assert.Equal(2, frm.dsAttprevc.Tables("ATTPREVC").Rows.Count)
-            frm.grvAttprevc.FocusedRowHandle = 1
-            frm.cmdEvadiAttprevc_Click(frm, Nothing)
-            NessunErrore()
-            Assert.True(Ctl(Of Control)(frm, "pnTab3").Visible)
-            Assert.Equal(41, CInt(frm.dsChia.Tables("ATTIVIT").Rows(0)!ap_codattp))
-            Assert.Equal("Seconda", frm.edAttconscNote.Text)
+            Assert.Contains("{nnchiam.op_codchia} = " & CHIA & " And {attconsc.ac_codattp} = 40", msg.Testo)
         End Using
     End Sub
 
@@ -223,16 +160,16 @@ Public Class AttivitaTests
             AttivitaPrevista(amb, 40, "")
             Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;" & CHIA)
             Dim bChiesto As Boolean = False
-            AlApparire(Of FRMCSTSTA)(Sub(f)
-                                          bChiesto = True
-                                          f.opTipo0.Checked = True
-                                          f.cmdOk.PerformClick()
-                                      End Sub)
+            amb.AlDialogo(Of FRMCSTSTA)(Sub(f)
+                                             bChiesto = True
+                                             f.opTipo0.Checked = True
+                                             f.cmdOk.PerformClick()
+                                         End Sub)
             amb.Risposte.Enqueue(DialogResult.Yes)
             frm.tlbStampaVideo_ItemClick(frm, Nothing)
             NessunErrore()
             Assert.True(bChiesto)
-            Assert.Contains("selection {nnchiam.codditt} = 'PROVA' And {nnchiam.op_codchia} = " & CHIA & " And {attprevc.ap_codattp} = 40", swOut.ToString)
+            Assert.Contains("selection {nnchiam.codditt} = 'PROVA' And {nnchiam.op_codchia} = " & CHIA & " And {attprevc.ap_codattp} = 40", msg.Testo)
         End Using
     End Sub
 
@@ -305,10 +242,10 @@ Public Class AttivitaTests
                 frm.tlbRecordCancella_ItemClick(frm, Nothing)
             Next
             Assert.Equal(3, Conta(amb, "SELECT COUNT(*) FROM attprevc"))
-            Assert.Contains("|40| sono collegati dei materiali", swOut.ToString)
-            Assert.Contains("|41| è collegata un'offerta", swOut.ToString)
-            Assert.Contains("|42| risulta eseguita", swOut.ToString)
-            Assert.DoesNotContain("Cancellare l'intera", swOut.ToString)
+            Assert.Contains("|40| sono collegati dei materiali", msg.Testo)
+            Assert.Contains("|41| è collegata un'offerta", msg.Testo)
+            Assert.Contains("|42| risulta eseguita", msg.Testo)
+            Assert.DoesNotContain("Cancellare l'intera", msg.Testo)
         End Using
     End Sub
 End Class

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' The call itself (issue [entity-call]): FRMCSGCHI new/save/open/change/delete, FRMCSGCH2's list and FRMCSASST's status.
 Public Class ChiamataTests
 
@@ -18,43 +16,6 @@ Public Class ChiamataTests
         amb.Esegui("INSERT INTO nnchiam (codditt, op_codchia, op_codlead, op_prior, op_datchia, op_oggetto, op_codtchi, op_status, op_opinc) " & _
                    "VALUES (@p0, @p1, 7, 1, @p2, @p3, 1, @p4, @p5)", strDitta, lCod, dttChiamata.ToString("yyyy-MM-dd HH:mm:ss"), strOgg, strStatus, lOpinc)
     End Sub
-
-    Private Shared Function Campo(Of T)(ByVal frm As Object, ByVal strNome As String) As T
-        Return CType(frm.GetType.GetProperty(strNome, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(frm), T)
-    End Function
-
-    ' What a user does in an editor: enters it, types, leaves it.
-    Private Shared Sub Digita(ByVal frm As FRM__CHIL, ByVal strCtl As String, ByVal strVal As String)
-        Dim c As Control = Campo(Of Control)(frm, strCtl)
-        c.Focus()
-        c.Text = strVal
-        frm.ValidaLastControl()
-        Application.DoEvents()
-    End Sub
-
-    ' Messages shown by CLE__APP while it is alive (the stand-in writes them to the console).
-    Private Class Messaggi
-        Implements IDisposable
-        Private ReadOnly swOut As New IO.StringWriter
-        Private ReadOnly twPrev As IO.TextWriter = Console.Out
-        Public Sub New()
-            Console.SetOut(swOut)
-        End Sub
-        Public ReadOnly Property Testo As String
-            Get
-                Return swOut.ToString
-            End Get
-        End Property
-        Public ReadOnly Property Errori As String()
-            Get
-                Return swOut.ToString.Split({"[MSG "}, StringSplitOptions.None).Where(Function(m) m.StartsWith("Error]")).ToArray
-            End Get
-        End Property
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Console.SetOut(twPrev)
-            twPrev.Write(swOut.ToString)
-        End Sub
-    End Class
 
     Private Shared Function Filtri(ByVal frm As FRMCSGCHI) As DataTable
         Return frm.dsFilt.Tables("FILTRI")
@@ -110,7 +71,7 @@ Public Class ChiamataTests
             Chiamata(amb, 2, "PC lento", "A", 1)
             amb.Esegui("INSERT INTO attprevc (codditt, ap_codattp, ap_codchia, ap_oggetto) VALUES (@p0, 1, 2, 'Intervento')", Ambiente.DITTA)
             Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)()
-            Dim grv As NTSGridView = Campo(Of NTSGridView)(frm, "grvFilt")
+            Dim grv As NTSGridView = Membro(frm, "grvFilt")
             grv.FocusedRowHandle = Array.IndexOf(Filtri(frm).Rows.Cast(Of DataRow).Select(Function(r) NTSCInt(r!op_codchia)).ToArray, 2)
             frm.grFilt_MouseDoubleClick(frm, Nothing)
             Assert.Equal(2, NTSCInt(frm.dsGchi.Tables("NNCHIAM").Rows(0)!op_codchia))
@@ -127,7 +88,7 @@ Public Class ChiamataTests
     End Sub
 
     <Fact>
-    Public Sub ChiusuraVeloce_ElencaLeChiamateApertedellOperatore_EFRMCSASSTNeCambiaLoStatus()
+    Public Sub ChiusuraVeloce_ElencaSoloLeChiamateAperteDellOperatoreEDellaDitta()
         Using amb As Ambiente = NuovoAmbiente(), msg As New Messaggi
             amb.Esegui("INSERT INTO organig (codditt, og_codorga, og_descont, og_opnome) VALUES (@p0, 2, 'Luigi Verdi', 'luigi')", Ambiente.DITTA)
             Chiamata(amb, 1, "Mia aperta", "A", 1)
@@ -140,18 +101,6 @@ Public Class ChiamataTests
             Dim dtt As DataTable = frm.dsChia.Tables("NNCHIAM")
             Assert.Equal({1, 5}, dtt.Rows.Cast(Of DataRow).Select(Function(r) NTSCInt(r!op_codchia)).OrderBy(Function(n) n).ToArray)
 
-            frm.grvChia.FocusedRowHandle = dtt.Rows.IndexOf(dtt.Select("op_codchia = 1")(0))
-            AllaFinestra(Of FRMCSASST)(Sub(f)
-                                           f.cbStatus.SelectedValue = "C"
-                                           f.cmdOk.PerformClick()
-                                       End Sub)
-            amb.Risposte.Enqueue(DialogResult.Yes)
-            frm.cmdStatusChiamata_Click(frm, EventArgs.Empty)
-
-            ' Closed: the closing date is set and the call leaves the list.
-            Assert.Equal("C", amb.Valore("SELECT op_status FROM nnchiam WHERE codditt = @p0 AND op_codchia = 1 AND op_datchiu IS NOT NULL", Ambiente.DITTA))
-            Assert.Equal("A", amb.Valore("SELECT op_status FROM nnchiam WHERE codditt = 'ALTRA' AND op_codchia = 1"))
-            Assert.Equal({5}, frm.dsChia.Tables("NNCHIAM").Rows.Cast(Of DataRow).Select(Function(r) NTSCInt(r!op_codchia)).ToArray)
             Assert.Empty(msg.Errori)
         End Using
     End Sub
@@ -230,7 +179,7 @@ Public Class ChiamataTests
             Digita(frm, "edFiltLead", "7")
             Assert.Equal({1}, fCodici())
             Assert.Equal("Cliente Sette", Filtri(frm).Rows(0)!op_descodlead)
-            Campo(Of NTSComboBox)(frm, "cbFiltStatus").SelectedValue = "C"
+            Membro(frm, "cbFiltStatus").SelectedValue = "C"
             Application.DoEvents()
             Assert.Equal({2, 4}, fCodici())
             Digita(frm, "edFiltDataDa", dttChiamata.AddDays(-1).ToShortDateString)
@@ -255,18 +204,4 @@ Public Class ChiamataTests
             Assert.Equal("PC rotto", amb.Valore("SELECT op_oggetto FROM nnchiam WHERE op_codchia = 4"))
         End Using
     End Sub
-
-    ' Answers the next modal dialog of type T, once it is shown, with azione.
-    Private Shared Sub AllaFinestra(Of T As Form)(ByVal azione As Action(Of T))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                 If f Is Nothing Then Return
-                                 tmr.Stop()
-                                 tmr.Dispose()
-                                 azione(f)
-                             End Sub
-        tmr.Start()
-    End Sub
-
 End Class

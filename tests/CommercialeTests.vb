@@ -1,17 +1,12 @@
-Imports System.IO
-
 ' The commercial jobs of FRMCSGCHI (offers, open offers, contract, lead card, lead from a serial, invoicing),
 ' started through the program's start on call 1 of lead 7, with its planned activity 1.
 Public Class CommercialeTests
     Implements IDisposable
 
     Private ReadOnly amb As New Ambiente
-    Private ReadOnly swOut As New StringWriter
-    Private ReadOnly oOutPrec As TextWriter = Console.Out
-    Private ReadOnly lIdle As New List(Of EventHandler)
+    Private ReadOnly msg As New Messaggi
 
     Public Sub New()
-        Console.SetOut(swOut)
         amb.Esegui("INSERT INTO tabtchi (codditt, tb_codtchi, tb_destchi) VALUES (@p0, 1, 'Guasto')", Ambiente.DITTA)
         amb.Esegui("INSERT INTO tabtaco (codditt, tb_codtaco, tb_destaco) VALUES (@p0, 1, 'Intervento')", Ambiente.DITTA)
         amb.Esegui("INSERT INTO nnchiam (codditt, op_codchia, op_codlead, op_datchia, op_oggetto, op_codtchi, op_status, op_opinc) " &
@@ -21,38 +16,12 @@ Public Class CommercialeTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each h As EventHandler In lIdle
-            RemoveHandler Application.Idle, h
-        Next
-        Console.SetOut(oOutPrec)
+        msg.Dispose()
         amb.Dispose()
-    End Sub
-
-    ' Answers the next modal dialog of type T once it is shown (run by the dialog's own message loop).
-    Private Sub Rispondi(Of T As Form)(ByVal azione As Action(Of T))
-        Dim h As EventHandler = Nothing
-        h = Sub(s, e)
-                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                If f Is Nothing Then Return
-                RemoveHandler Application.Idle, h
-                azione(f)
-            End Sub
-        lIdle.Add(h)
-        AddHandler Application.Idle, h
     End Sub
 
     Private Function Apri() As FRMCSGCHI
         Return amb.Avvia(Of FRMCSGCHI)("/param:APRI;1")
-    End Function
-
-    Private ReadOnly Property Uscita As String
-        Get
-            Return swOut.ToString
-        End Get
-    End Property
-
-    Private Shared Function Ctl(Of T As Control)(ByVal frm As Form, ByVal strNome As String) As T
-        Return CType(frm.Controls.Find(strNome, True)(0), T)
     End Function
 
     Private Sub Offerta(ByVal nAnno As Integer, ByVal strSerie As String, ByVal lNumord As Integer, ByVal lLead As Integer, Optional ByVal strEvasa As String = "N")
@@ -63,10 +32,10 @@ Public Class CommercialeTests
     <Fact>
     Public Sub OffertaDaChiamata_ChiedeAnnoSerie_SalvaLOffertaELegaLAttivita()
         Dim frm As FRMCSGCHI = Apri()
-        Rispondi(Of FRMCSNUOF)(Sub(f)
-                                   f.edSerie.Text = "B"
-                                   f.cmdOk.PerformClick()
-                               End Sub)
+        amb.AlDialogo(Of FRMCSNUOF)(Sub(f)
+                                       f.edSerie.Text = "B"
+                                       f.cmdOk.PerformClick()
+                                   End Sub)
         frm.tlbOffertaDaChiamata_ItemClick(frm, Nothing)
         Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testoff WHERE codditt = @p0 AND td_anno = @p1 AND td_serie = 'B' AND td_numord = 1 AND td_codchia = 1 AND td_codlead = 7",
                                     Ambiente.DITTA, Date.Today.Year))
@@ -74,8 +43,8 @@ Public Class CommercialeTests
         Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM movoff WHERE mo_numord = 1 AND mo_serie = 'B' AND mo_codattp = 1"))
         Assert.Equal("S", amb.Valore("SELECT ap_conferm FROM attprevc WHERE ap_codattp = 1"))
         Assert.Equal("S", frm.dsGchi.Tables("ATTPREVC").Rows(0)("ap_conferm"))
-        Assert.Contains("[RUNCHILD] BSCRGSOF CLSCRGSOF", Uscita)
-        Assert.Contains("param='APRI;" & Date.Today.Year & ";B;000000001;000000001;'", Uscita)
+        Assert.Contains("[RUNCHILD] BSCRGSOF CLSCRGSOF", msg.Testo)
+        Assert.Contains("param='APRI;" & Date.Today.Year & ";B;000000001;000000001;'", msg.Testo)
     End Sub
 
     <Fact>
@@ -86,12 +55,12 @@ Public Class CommercialeTests
         amb.Scelte.Enqueue(0)
         amb.Risposte.Enqueue(DialogResult.Yes)
         frm.tlbRecordAggancia_ItemClick(frm, Nothing)
-        Assert.Contains("[ZOOM] ZOOMTESTOFF (1 rows) -> 0", Uscita)
+        Assert.Contains("[ZOOM] ZOOMTESTOFF (1 rows) -> 0", msg.Testo)
         Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testoff WHERE td_numord = 5 AND td_codattp = 1 AND td_codchia = 1"))
         Assert.Equal("S", amb.Valore("SELECT ap_conferm FROM attprevc WHERE ap_codattp = 1"))
         Assert.Equal("S", frm.dsGchi.Tables("ATTPREVC").Rows(0)("ap_conferm"))
         frm.tlbRecordApriOfferta_ItemClick(frm, Nothing)
-        Assert.Contains("[RUNCHILD] BSCRGSOF CLSCRGSOF '' ditta=PROVA dll=Gestione Offerte param='APRI;2026; ;000000005;000000001;'", Uscita)
+        Assert.Contains("[RUNCHILD] BSCRGSOF CLSCRGSOF '' ditta=PROVA dll=Gestione Offerte param='APRI;2026; ;000000005;000000001;'", msg.Testo)
     End Sub
 
     <Fact>
@@ -105,8 +74,8 @@ Public Class CommercialeTests
         Assert.Equal(8, CInt(frm.dsGchi.Tables("NNCHIAM").Rows(0)("op_codlead")))
         Assert.True(frm.cmdOfferteAperte.Enabled)
         frm.cmdOfferteAperte.PerformClick()
-        Assert.Contains("[RUNCHILD] BSCSGSER CLSCSGSER", Uscita)
-        Assert.Contains("param='OFFERTEAPERTE;8'", Uscita)
+        Assert.Contains("[RUNCHILD] BSCSGSER CLSCSGSER", msg.Testo)
+        Assert.Contains("param='OFFERTEAPERTE;8'", msg.Testo)
     End Sub
 
     <Fact>
@@ -119,11 +88,11 @@ Public Class CommercialeTests
         amb.Esegui("UPDATE nnchiam SET op_numcontr = 3")
         Dim frm As FRMCSGCHI = Apri()
         Dim aVisti() As String = Nothing
-        Rispondi(Of FRMCSDACO)(Sub(f)
-                                   aVisti = {f.lbDescr.Text, f.edCodnntc.Text, f.lbXx_codnntc.Text, f.edCodtsla.Text, f.lbXx_codtsla.Text,
-                                             f.edNntcnote.Text, f.edTipocon.Text, f.edStatus.Text, f.edNote.Text, f.edDtfcultf.Text}
-                                   f.cmdOk.PerformClick()
-                               End Sub)
+        amb.AlDialogo(Of FRMCSDACO)(Sub(f)
+                                       aVisti = {f.lbDescr.Text, f.edCodnntc.Text, f.lbXx_codnntc.Text, f.edCodtsla.Text, f.lbXx_codtsla.Text,
+                                                 f.edNntcnote.Text, f.edTipocon.Text, f.edStatus.Text, f.edNote.Text, f.edDtfcultf.Text}
+                                       f.cmdOk.PerformClick()
+                                   End Sub)
         frm.tlbDatiContratto_ItemClick(frm, Nothing)
         Assert.NotNull(aVisti)
         Assert.EndsWith("N° 3", aVisti(0))
@@ -137,10 +106,10 @@ Public Class CommercialeTests
         amb.Esegui("UPDATE leads SET le_indir = 'Via Roma 1', le_citta = 'Torino', le_telef = '011 123', le_email = 'info@sette.it', le_conto = 1001 WHERE le_codlead = 7")
         Dim frm As FRMCSGCHI = Apri()
         Dim aVisti() As String = Nothing
-        Rispondi(Of FRMCSVDLE)(Sub(f)
-                                   aVisti = {f.lbDescr.Text, f.edIndir.Text, f.edCitta.Text, f.edTelef.Text, f.edEmail.Text, f.edConto.Text, f.lbXxConto.Text}
-                                   f.cmdProcedi.PerformClick()
-                               End Sub)
+        amb.AlDialogo(Of FRMCSVDLE)(Sub(f)
+                                       aVisti = {f.lbDescr.Text, f.edIndir.Text, f.edCitta.Text, f.edTelef.Text, f.edEmail.Text, f.edConto.Text, f.lbXxConto.Text}
+                                       f.cmdProcedi.PerformClick()
+                                   End Sub)
         frm.cmdDatiLead_Click(frm, EventArgs.Empty)
         Assert.NotNull(aVisti)
         Assert.EndsWith("7' - Cliente Sette", aVisti(0))
@@ -170,19 +139,19 @@ Public Class CommercialeTests
         amb.Esegui("UPDATE nnchiam SET op_arrmat = 'S'")
         Dim frm As FRMCSGCHI = Apri()
         Dim aProposta() As Boolean = Nothing
-        Rispondi(Of FRMCSNUOS)(Sub(f)
-                                   f.edSerie.Text = "F"
-                                   f.cmdOk.PerformClick()
-                               End Sub)
-        Rispondi(Of FRMCSFATT)(Sub(f)
-                                   aProposta = {f.ckRestMateriale.Checked, f.ckFatturaAttconsc.Checked, f.ckFatturaNnricambi.Checked, f.ckFatturaNnricambi.Enabled}
-                                   f.ckRestMateriale.Checked = False
-                                   f.cmdOk.PerformClick()
-                               End Sub)
+        amb.AlDialogo(Of FRMCSNUOS)(Sub(f)
+                                       f.edSerie.Text = "F"
+                                       f.cmdOk.PerformClick()
+                                   End Sub)
+        amb.AlDialogo(Of FRMCSFATT)(Sub(f)
+                                       aProposta = {f.ckRestMateriale.Checked, f.ckFatturaAttconsc.Checked, f.ckFatturaNnricambi.Checked, f.ckFatturaNnricambi.Enabled}
+                                       f.ckRestMateriale.Checked = False
+                                       f.cmdOk.PerformClick()
+                                   End Sub)
         frm.tlbFatturaChiamata_ItemClick(frm, Nothing)
         Assert.Equal({True, True, False, False}, aProposta)
-        Assert.Contains("[RUNCHILD] BSCSFICH CLSCSFICH", Uscita)
-        Assert.Contains("cldp(nomprog=BNCSGCHI strParam='NUOV;A;" & Date.Today.Year & ";F;1;N;S;N'", Uscita)
+        Assert.Contains("[RUNCHILD] BSCSFICH CLSCSFICH", msg.Testo)
+        Assert.Contains("cldp(nomprog=BNCSGCHI strParam='NUOV;A;" & Date.Today.Year & ";F;1;N;S;N'", msg.Testo)
     End Sub
 
     ' Rules
@@ -193,10 +162,10 @@ Public Class CommercialeTests
         Offerta(Date.Today.Year, "C", 9, 8)
         Offerta(Date.Today.Year - 1, "B", 20, 8)
         Dim frm As FRMCSGCHI = Apri()
-        Rispondi(Of FRMCSNUOF)(Sub(f)
-                                   f.edSerie.Text = "B"
-                                   f.cmdOk.PerformClick()
-                               End Sub)
+        amb.AlDialogo(Of FRMCSNUOF)(Sub(f)
+                                       f.edSerie.Text = "B"
+                                       f.cmdOk.PerformClick()
+                                   End Sub)
         frm.tlbOffertaDaChiamata_ItemClick(frm, Nothing)
         Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testoff WHERE td_anno = @p0 AND td_serie = 'B' AND td_numord = 5 AND td_codchia = 1", Date.Today.Year))
         Assert.Equal(4L, amb.Valore("SELECT COUNT(*) FROM testoff"))
@@ -210,9 +179,9 @@ Public Class CommercialeTests
         Dim tAtt As DataTable = frm.dsGchi.Tables("ATTPREVC")
         frm.grvVisAttprevc.FocusedRowHandle = tAtt.Rows.IndexOf(tAtt.Select("ap_codattp = 2")(0))
         frm.tlbRecordOffertaDaChiamata_ItemClick(frm, Nothing)
-        Assert.Contains("risulta eseguita", Uscita)
+        Assert.Contains("risulta eseguita", msg.Testo)
         Assert.Equal(0L, amb.Valore("SELECT COUNT(*) FROM testoff"))
-        Rispondi(Of FRMCSNUOF)(Sub(f) f.cmdOk.PerformClick())
+        amb.AlDialogo(Of FRMCSNUOF)(Sub(f) f.cmdOk.PerformClick())
         frm.tlbOffertaDaChiamata_ItemClick(frm, Nothing)
         Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM movoff WHERE mo_codattp = 1"))
         Assert.Equal(0L, amb.Valore("SELECT COUNT(*) FROM movoff WHERE mo_codattp <> 1"))
@@ -227,13 +196,13 @@ Public Class CommercialeTests
         Dim frm As FRMCSGCHI = Apri()
         Assert.Equal(1, frm.dsGchi.Tables("RICAMBI").Rows.Count)
         Dim bChiesto As Boolean = False
-        Rispondi(Of FRMCSNUOS)(Sub(f)
-                                   bChiesto = True
-                                   f.cmdAnnulla.PerformClick()
-                               End Sub)
+        amb.AlDialogo(Of FRMCSNUOS)(Sub(f)
+                                       bChiesto = True
+                                       f.cmdAnnulla.PerformClick()
+                                   End Sub)
         frm.tlbFatturaChiamata_ItemClick(frm, Nothing)
-        Assert.Contains("Non c'è nulla da fatturare", Uscita)
+        Assert.Contains("Non c'è nulla da fatturare", msg.Testo)
         Assert.False(bChiesto)
-        Assert.DoesNotContain("BSCSFICH", Uscita)
+        Assert.DoesNotContain("BSCSFICH", msg.Testo)
     End Sub
 End Class

@@ -3,12 +3,8 @@ Public Class FRMCSGCH2Tests
     Implements IDisposable
 
     Private ReadOnly amb As New Ambiente
-    Private ReadOnly lTimer As New List(Of Timer)
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each tm As Timer In lTimer
-            tm.Dispose()
-        Next
         amb.Dispose()
     End Sub
 
@@ -31,31 +27,18 @@ Public Class FRMCSGCH2Tests
         Return amb.Avvia(Of FRMCSGCH2)()
     End Function
 
-    ' When a dialog of type T is open (ShowDialog), runs azione on it.
-    Private Sub Dialogo(Of T As Form)(ByVal azione As Action(Of T))
-        Dim tm As New Timer With {.Interval = 50}
-        lTimer.Add(tm)
-        AddHandler tm.Tick, Sub()
-                                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                If f Is Nothing Then Return
-                                tm.Stop()
-                                azione(f)
-                            End Sub
-        tm.Start()
-    End Sub
-
     Private Sub Status(ByVal strStatus As String)
-        Dialogo(Of FRMCSASST)(Sub(f)
-                                  f.cbStatus.SelectedValue = strStatus
-                                  f.cmdOk.PerformClick()
-                              End Sub)
+        amb.AlDialogo(Of FRMCSASST)(Sub(f)
+                                        f.cbStatus.SelectedValue = strStatus
+                                        f.cmdOk.PerformClick()
+                                    End Sub)
     End Sub
 
     Private Sub Nuos(ByVal strTipork As String)
-        Dialogo(Of FRMCSNUOS)(Sub(f)
-                                  f.cbTipork.SelectedValue = strTipork
-                                  f.cmdOk.PerformClick()
-                              End Sub)
+        amb.AlDialogo(Of FRMCSNUOS)(Sub(f)
+                                        f.cbTipork.SelectedValue = strTipork
+                                        f.cmdOk.PerformClick()
+                                    End Sub)
     End Sub
 
     Private Shared Sub Evadi(ByVal frm As FRMCSGCH2, ByVal lCodchia As Integer)
@@ -82,19 +65,6 @@ Public Class FRMCSGCH2Tests
 
     Private Function Chiamate(ByVal frm As FRMCSGCH2) As Integer()
         Return frm.dsChia.Tables("NNCHIAM").Rows.Cast(Of DataRow).Select(Function(r) CInt(r!op_codchia)).ToArray
-    End Function
-
-    ' What the stand-ins of the host write (programs run, reports) while azione runs.
-    Private Shared Function Uscita(ByVal azione As Action) As String
-        Dim sw As New IO.StringWriter
-        Dim oOut As IO.TextWriter = Console.Out
-        Console.SetOut(sw)
-        Try
-            azione()
-        Finally
-            Console.SetOut(oOut)
-        End Try
-        Return sw.ToString
     End Function
 
     Private Function Db(ByVal strSql As String, ByVal ParamArray args() As Object) As String
@@ -209,7 +179,7 @@ Public Class FRMCSGCH2Tests
         FinoAiRicambi(frm)
         amb.Risposte.Enqueue(DialogResult.Yes)
         Nuos("A")
-        Dialogo(Of FRMCSFATT)(Sub(f) f.cmdOk.PerformClick())
+        amb.AlDialogo(Of FRMCSFATT)(Sub(f) f.cmdOk.PerformClick())
         Dim strOut As String = Uscita(Sub() frm.cmdFatturaChiamata.PerformClick())
         Assert.Contains("BSCSFICH", strOut)
         Assert.Contains("strParam='NUOV;A;" & Date.Today.Year & "; ;1;N;S;N'", strOut)
@@ -345,7 +315,7 @@ Public Class FRMCSGCH2Tests
         FinoAiRicambi(frm)
         amb.Risposte.Enqueue(DialogResult.Yes)
         Nuos("A")
-        Dialogo(Of FRMCSFATT)(Sub(f) f.cmdAnnulla.PerformClick())
+        amb.AlDialogo(Of FRMCSFATT)(Sub(f) f.cmdAnnulla.PerformClick())
         Dim strOut As String = Uscita(Sub() frm.cmdFatturaChiamata.PerformClick())
         Assert.DoesNotContain("BSCSFICH", strOut)
         Assert.True(frm.pnTab4.Visible)
@@ -388,7 +358,7 @@ Public Class FRMCSGCH2Tests
         Dim frm As FRMCSGCH2 = Avvia()
         FinoAiRicambi(frm)
         amb.Risposte.Enqueue(DialogResult.Yes)
-        Dialogo(Of FRMCSASST)(Sub(f) f.cmdAnnulla.PerformClick())
+        amb.AlDialogo(Of FRMCSASST)(Sub(f) f.cmdAnnulla.PerformClick())
         frm.cmdStampaChiamata.PerformClick()
         Assert.True(frm.pnTab4.Visible)
         Assert.Equal("A", Db("SELECT op_status FROM nnchiam WHERE op_codchia = 1"))

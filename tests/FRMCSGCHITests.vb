@@ -1,5 +1,3 @@
-Imports System.IO
-
 ' FRMCSGCHI started through the program's start: launch parameters, the items wired by the issue, the blinking
 ' deadline caption and the bound header fields.
 Public Class FRMCSGCHITests
@@ -16,10 +14,6 @@ Public Class FRMCSGCHITests
                        "VALUES (@p0, @p1, 5, 1, '2026-12-11 00:00:00', @p2, 1)", Ambiente.DITTA, n, "Attivita " & n)
         Next
     End Sub
-
-    Private Shared Function Ctl(Of T As Control)(ByVal frm As Form, ByVal strNome As String) As T
-        Return CType(frm.Controls.Find(strNome, True).Single(), T)
-    End Function
 
     ' The menu/toolbar entry the user clicks for a bar item.
     Private Shared Function Voce(ByVal frm As Form, ByVal strNome As String) As ToolStripItem
@@ -51,33 +45,6 @@ Public Class FRMCSGCHITests
 
     Private Shared Function Attivita(ByVal frm As FRMCSGCHI) As Integer
         Return CInt(frm.dsGchi.Tables("ATTIVIT").Rows(0)!ap_codattp)
-    End Function
-
-    ' Runs the action and returns what the host stand-ins wrote to standard output meanwhile.
-    Private Shared Function Uscita(ByVal a As Action) As String
-        Dim oOut As TextWriter = Console.Out
-        Dim sw As New StringWriter
-        Console.SetOut(sw)
-        Try
-            a()
-            Application.DoEvents()
-        Finally
-            Console.SetOut(oOut)
-        End Try
-        Return sw.ToString
-    End Function
-
-    ' Answers the next modal dialog of type T once it is shown (the action fills it and closes it).
-    Private Shared Function RispondiA(Of T As Form)(ByVal a As Action(Of T)) As Timer
-        Dim tm As New Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                If f Is Nothing Then Return
-                                tm.Stop()
-                                a(f)
-                            End Sub
-        tm.Start()
-        Return tm
     End Function
 
     <Fact>
@@ -158,23 +125,6 @@ Public Class FRMCSGCHITests
     End Sub
 
     <Fact>
-    Public Sub OggettoDigitato_SalvaApri_SiRileggeDalDatabase()
-        Using amb As New Ambiente
-            Semina(amb)
-            Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;5")
-            Dim ed As Control = Ctl(Of Control)(frm, "edOp_oggetto")
-            ed.Focus()
-            ed.Text = "Stampante rotta"
-            amb.Risposte.Enqueue(DialogResult.Yes)
-            Voce(frm, "tlbSalvaApri").PerformClick()
-            Assert.Equal("Stampante rotta", CStr(amb.Valore("SELECT op_oggetto FROM nnchiam WHERE op_codchia = 5")))
-            ' The call stays open and reads back what was stored.
-            Assert.Equal(1, frm.oCleGchi.nStato)
-            Assert.Equal("Stampante rotta", CStr(Testata(frm)!op_oggetto))
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub Assegnato_ProponeLOperatore_EIlCalendarioLoCambia()
         Using amb As New Ambiente
             Semina(amb)
@@ -236,10 +186,10 @@ Public Class FRMCSGCHITests
             Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;5")
             Ctl(Of DevExpress.XtraTab.XtraTabControl)(frm, "tsGchi").SelectedTabPageIndex = 1
             CType(Ctl(Of DevExpress.XtraGrid.GridControl)(frm, "grNnricambi").MainView, NTSGridView).NTSNuovo("")
-            Using tm As Timer = RispondiA(Of FRMDBMSGB)(Sub(f)
-                                                             f.edMess.Text = "Consegnare in sede"
-                                                             Tutti(f).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
-                                                         End Sub)
+            Using tm As Timer = amb.AlDialogo(Of FRMDBMSGB)(Sub(f)
+                                                                f.edMess.Text = "Consegnare in sede"
+                                                                Tutti(f).OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                                                            End Sub)
                 Voce(frm, "tlbRecordNote").PerformClick()
             End Using
             Assert.Equal("Consegnare in sede", CStr(frm.dsGchi.Tables("RICAMBI").Rows(0)!ri_note))

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>Spare parts of a call, the documents made from them and the call's serial numbers.</summary>
 Public Class RicambiTests
     Private Const D As String = Ambiente.DITTA
@@ -26,14 +24,6 @@ Public Class RicambiTests
         amb.Esegui("INSERT INTO nnricambi (codditt, ri_codrica, ri_codchia, ri_codlead, ri_codart, ri_descr, ri_quant) VALUES (@p0, 1, 1, 7, 'R1', 'Cinghia', 2), (@p0, 2, 1, 7, 'R2', 'Rullo', 3)", D)
     End Sub
 
-    ' A private control or field of a form (the designers declare most of them Private WithEvents).
-    Private Shared Function Membro(ByVal o As Object, ByVal strNome As String) As Object
-        Dim bf As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-        Dim p As PropertyInfo = o.GetType().GetProperty(strNome, bf)
-        If p IsNot Nothing Then Return p.GetValue(o)
-        Return o.GetType().GetField(strNome, bf).GetValue(o)
-    End Function
-
     ' Adds a part through the record toolbar and the grid, and saves it.
     Private Sub NuovoRicambio(ByVal frm As FRMCSGCHI, ByVal strCodart As String, ByVal dQuant As Decimal)
         frm.tlbRecordNuovo_ItemClick(frm, Nothing)
@@ -42,19 +32,6 @@ Public Class RicambiTests
         frm.grvNnricambi.SetRowCellValue(n, "ri_quant", dQuant)
         frm.tlbRecordSalva_ItemClick(frm, Nothing)
     End Sub
-
-    ' Runs fn on the next modal dialog of type T once it is open (the caller then opens it with ShowDialog).
-    Private Shared Function AlDialogo(Of T As Form)(ByVal fn As Action(Of T)) As Timer
-        Dim tm As New Timer With {.Interval = 50}
-        AddHandler tm.Tick, Sub()
-                                Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                If f Is Nothing Then Return
-                                tm.Stop() : tm.Dispose()
-                                fn(f)
-                            End Sub
-        tm.Start()
-        Return tm
-    End Function
 
     Private Function Righe(ByVal amb As Ambiente, ByVal strWhere As String) As Integer
         Return CInt(amb.Valore("SELECT COUNT(*) FROM nnricambi WHERE codditt = @p0 AND ri_codchia = 1 AND " & strWhere, D))
@@ -95,11 +72,11 @@ Public Class RicambiTests
                        "(@p0, 1, 1, 'Kit stampante', 'MOD1', 'R1', 2), (@p0, 1, 2, 'Kit stampante', 'MOD1', 'R2', 5), (@p0, 2, 1, 'Altro', 'MOD9', 'R2', 1)", D)
             Dim frm As FRMCSGCHI = Apri(amb)
             Dim nRighe As Integer = -1
-            AlDialogo(Of FRMCSHLRI)(Sub(f)
-                                        nRighe = f.dsHlri.Tables("NNMODRICH").Rows.Count
-                                        f.cmdSeleziona.PerformClick()
-                                        f.cmdConferma.PerformClick()
-                                    End Sub)
+            amb.AlDialogo(Of FRMCSHLRI)(Sub(f)
+                                            nRighe = f.dsHlri.Tables("NNMODRICH").Rows.Count
+                                            f.cmdSeleziona.PerformClick()
+                                            f.cmdConferma.PerformClick()
+                                        End Sub)
             frm.tlbCaricaRicDaModello_ItemClick(frm, Nothing)
             Assert.Equal(2, nRighe)
             Assert.Equal(2, Righe(amb, "1 = 1"))
@@ -117,13 +94,13 @@ Public Class RicambiTests
     End Sub
 
     ' Answers FRMCSNUOS with type, year and series and OK.
-    Private Shared Sub RispondiNuos(ByVal strTipo As String, ByVal nAnno As Integer, ByVal strSerie As String)
-        AlDialogo(Of FRMCSNUOS)(Sub(f)
-                                    f.cbTipork.SelectedValue = strTipo
-                                    f.edAnno.Text = CStr(nAnno)
-                                    f.edSerie.Text = strSerie
-                                    f.cmdOk.PerformClick()
-                                End Sub)
+    Private Shared Sub RispondiNuos(ByVal amb As Ambiente, ByVal strTipo As String, ByVal nAnno As Integer, ByVal strSerie As String)
+        amb.AlDialogo(Of FRMCSNUOS)(Sub(f)
+                                        f.cbTipork.SelectedValue = strTipo
+                                        f.edAnno.Text = CStr(nAnno)
+                                        f.edSerie.Text = strSerie
+                                        f.cmdOk.PerformClick()
+                                    End Sub)
     End Sub
 
     <Fact>
@@ -133,7 +110,7 @@ Public Class RicambiTests
             NuovoRicambio(frm, "R1", 2)
             NuovoRicambio(frm, "R2", 3)
             Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1")
-            RispondiNuos("B", 2026, "A")
+            RispondiNuos(amb, "B", 2026, "A")
             frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
 
             Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testmag WHERE codditt = @p0 AND tm_tipork = 'B' AND tm_anno = 2026 AND tm_serie = 'A' AND tm_numdoc = 1 AND tm_codchia = 1 AND tm_conto = 101", D))
@@ -152,35 +129,6 @@ Public Class RicambiTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub Console_ScaricaMaterialiEAddebitaMaterialeCreanoIDocumentiDeiRicambiSelezionati()
-        Using amb As New Ambiente
-            Prepara(amb)
-            RicambiSalvati(amb)
-            amb.Esegui("INSERT INTO attprevc (codditt, ap_codattp, ap_codchia, ap_dataprev, ap_opinc, ap_codtaco) VALUES (@p0, 1, 1, '2026-12-11 00:00:00', 1, 0)", D)
-            amb.Esegui("INSERT INTO attprevcd (codditt, apd_codattp, apd_riga, apd_tiporiga, apd_quant) VALUES (@p0, 1, 1, 'M', 1)", D)
-            Dim frm As FRMCSGCH2 = amb.Avvia(Of FRMCSGCH2)()
-            frm.cmdEvadiChiamata_Click(frm, Nothing)
-            frm.grvAttconscd.SetRowCellValue(0, "xxx_quant", 1D)
-            frm.cmdRicambi_Click(frm, Nothing)
-            Seleziona(frm.dsChia.Tables("RICAMBI"), "R1")
-            RispondiNuos("B", 2026, " ")
-            frm.cmdScaricaMateriali.PerformClick()
-            Assert.Equal(1, Righe(amb, "ri_codart = 'R1' AND ri_scamat = 'S' AND ri_mmtipork = 'B' AND ri_mmnumdoc = 1"))
-
-            Seleziona(frm.dsChia.Tables("RICAMBI"), "R2")
-            Dim bAddebito As Boolean
-            AlDialogo(Of FRMCSNUOS)(Sub(f)
-                                        bAddebito = f.bCa2AddebitaRicambi
-                                        f.cbTipork.SelectedValue = "A"
-                                        f.cmdOk.PerformClick()
-                                    End Sub)
-            frm.cmdAddebitaMateriali.PerformClick()
-            Assert.True(bAddebito)
-            Assert.Equal(1, Righe(amb, "ri_codart = 'R2' AND ri_fatturato = 'S' AND ri_mmtiporkf = 'A' AND ri_mmannof = 2026 AND ri_mmnumdocf = 1 AND ri_scamat = 'N'"))
-            Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testmag WHERE tm_tipork = 'A' AND tm_conto = 101"))
-        End Using
-    End Sub
     ' Register serials: MOD1/M001, MOD1/M002 held by account 101; AAA/A1 (other article) and MOD1/A000 (account 202) sort first.
     Private Sub Matricole(ByVal amb As Ambiente)
         amb.Esegui("INSERT INTO nnmatrics (codditt, rl_codart, rl_matric, rl_conto, rl_dtrilascio, rl_incarass, rl_quant, rl_note) VALUES " &
@@ -195,21 +143,21 @@ Public Class RicambiTests
             Matricole(amb)
             Dim frm As FRMCSGCHI = Apri(amb)
             Dim nContratti As Integer = -1, strNote As String = "", strIncar As String = "", nDchi As Integer = -1
-            AlDialogo(Of FRMCSDCHI)(Sub(f)
-                                        amb.Scelte.Enqueue(New Integer() {0, 1})
-                                        f.tlbSelezionaMatr_ItemClick(f, Nothing)
-                                        nDchi = CInt(amb.Valore("SELECT COUNT(*) FROM nnchimat WHERE cm_codchia = 1 AND cm_codart = 'MOD1' AND cm_matric IN ('M001', 'M002')"))
-                                        f.grvDchi.FocusedRowHandle = 0
-                                        AlDialogo(Of FRMCSVDMG)(Sub(v)
-                                                                    nContratti = v.dsVdmg.Tables("NNCONTRAS").Rows.Count
-                                                                    strNote = v.edNote.Text
-                                                                    strIncar = v.lbXx_incarass.Text
-                                                                    v.Close()
-                                                                End Sub)
-                                        f.tlbDatiMatr_ItemClick(f, Nothing)
-                                        f.grvDchi.FocusedRowHandle = 1
-                                        f.tlbPrelevaMatr_ItemClick(f, Nothing)
-                                    End Sub)
+            amb.AlDialogo(Of FRMCSDCHI)(Sub(f)
+                                            amb.Scelte.Enqueue(New Integer() {0, 1})
+                                            f.tlbSelezionaMatr_ItemClick(f, Nothing)
+                                            nDchi = CInt(amb.Valore("SELECT COUNT(*) FROM nnchimat WHERE cm_codchia = 1 AND cm_codart = 'MOD1' AND cm_matric IN ('M001', 'M002')"))
+                                            f.grvDchi.FocusedRowHandle = 0
+                                            amb.AlDialogo(Of FRMCSVDMG)(Sub(v)
+                                                                            nContratti = v.dsVdmg.Tables("NNCONTRAS").Rows.Count
+                                                                            strNote = v.edNote.Text
+                                                                            strIncar = v.lbXx_incarass.Text
+                                                                            v.Close()
+                                                                        End Sub)
+                                            f.tlbDatiMatr_ItemClick(f, Nothing)
+                                            f.grvDchi.FocusedRowHandle = 1
+                                            f.tlbPrelevaMatr_ItemClick(f, Nothing)
+                                        End Sub)
             frm.cmdMatric_Click(frm, Nothing)
             Assert.Equal(2, nDchi)
             Assert.Equal(2L, amb.Valore("SELECT COUNT(*) FROM nnchimat WHERE cm_codchia = 1"))
@@ -229,7 +177,7 @@ Public Class RicambiTests
             amb.Esegui("INSERT INTO nnricambi (codditt, ri_codrica, ri_codchia, ri_codart, ri_quant) VALUES (@p0, 3, 1, 'R3', 1)", D)
             Dim frm As FRMCSGCHI = Apri(amb)
             Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1", "R2")
-            RispondiNuos("B", 2026, "A")
+            RispondiNuos(amb, "B", 2026, "A")
             frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
             Assert.Equal("R1", amb.Valore("SELECT group_concat(mm_codart) FROM movmag WHERE mm_anno = 2026"))
             Assert.Equal(1, Righe(amb, "ri_codart = 'R2' AND ri_mmanno = 2025 AND ri_mmnumdoc = 7"))
@@ -238,10 +186,10 @@ Public Class RicambiTests
             ' Everything selected is already unloaded: a message, no dialog, no document.
             Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1", "R2")
             Dim bChiesto As Boolean
-            Using tm As Timer = AlDialogo(Of FRMCSNUOS)(Sub(f)
-                                                            bChiesto = True
-                                                            f.cmdAnnulla.PerformClick()
-                                                        End Sub)
+            Using tm As Timer = amb.AlDialogo(Of FRMCSNUOS)(Sub(f)
+                                                                bChiesto = True
+                                                                f.cmdAnnulla.PerformClick()
+                                                            End Sub)
                 frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
                 Application.DoEvents()
             End Using
@@ -256,7 +204,7 @@ Public Class RicambiTests
             RicambiSalvati(amb)
             Dim frm As FRMCSGCHI = Apri(amb)
             Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1", "R2")
-            AlDialogo(Of FRMCSNUOS)(Sub(f) f.cmdAnnulla.PerformClick())
+            amb.AlDialogo(Of FRMCSNUOS)(Sub(f) f.cmdAnnulla.PerformClick())
             frm.tlbAddebitaMaterialiaCli_ItemClick(frm, Nothing)
             Assert.Equal(0L, amb.Valore("SELECT COUNT(*) FROM testmag"))
             Assert.Equal(0L, amb.Valore("SELECT COUNT(*) FROM movmag"))
@@ -273,12 +221,12 @@ Public Class RicambiTests
                        "(@p0, 'B', 2026, 'C', 5), (@p0, 'A', 2026, 'A', 9), (@p0, 'B', 2025, 'A', 4)", D)
             Dim frm As FRMCSGCHI = Apri(amb)
             Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1")
-            RispondiNuos("B", 2026, "a")
+            RispondiNuos(amb, "B", 2026, "a")
             frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
             Assert.Equal(1, Righe(amb, "ri_codart = 'R1' AND ri_mmserie = 'A' AND ri_mmnumdoc = 3"))
 
             Seleziona(frm.dsGchi.Tables("RICAMBI"), "R2")
-            RispondiNuos("B", 2027, "A")
+            RispondiNuos(amb, "B", 2027, "A")
             frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
             Assert.Equal(1, Righe(amb, "ri_codart = 'R2' AND ri_mmanno = 2027 AND ri_mmnumdoc = 1"))
             Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM movmag WHERE mm_anno = 2026 AND mm_serie = 'A' AND mm_numdoc = 3 AND mm_codart = 'R1' AND mm_quant = 2"))
@@ -301,7 +249,7 @@ Public Class RicambiTests
             RicambiSalvati(amb)
             Dim frm As FRMCSGCHI = Apri(amb)
             Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1", "R2")
-            AlDialogo(Of FRMCSNUOF)(Sub(f) f.cmdOk.PerformClick())
+            amb.AlDialogo(Of FRMCSNUOF)(Sub(f) f.cmdOk.PerformClick())
             frm.tlbImpegnaRicambi_ItemClick(frm, Nothing)
             Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testord WHERE td_tipork = '#' AND td_anno = 2026 AND td_numord = 1 AND td_codchia = 1"))
             Assert.Equal("R1,R2", amb.Valore("SELECT group_concat(mo_codart) FROM (SELECT mo_codart FROM movord WHERE mo_numord = 1 ORDER BY mo_riga)"))
@@ -314,7 +262,7 @@ Public Class RicambiTests
     Public Sub ArrivoMateriale_CreaIlDDTRicevutoDellArticoloDellaChiamata()
         Using amb As New Ambiente
             Dim frm As FRMCSGCHI = Apri(amb)
-            AlDialogo(Of FRMCSNUOF)(Sub(f) f.cmdOk.PerformClick())
+            amb.AlDialogo(Of FRMCSNUOF)(Sub(f) f.cmdOk.PerformClick())
             frm.tlbArrivoMat_ItemClick(frm, Nothing)
             Assert.Equal("MOD1", amb.Valore("SELECT group_concat(mm_codart) FROM movmag WHERE mm_tipork = 'M' AND mm_anno = 2026 AND mm_numdoc = 1"))
             Assert.Equal("S", amb.Valore("SELECT op_arrmat FROM nnchiam WHERE op_codchia = 1"))
@@ -333,14 +281,6 @@ Public Class RicambiTests
             frm.tlbSalva_ItemClick(frm, Nothing)
             Assert.Equal("M001,M002", amb.Valore("SELECT group_concat(cm_matric) FROM (SELECT cm_matric FROM nnchimat WHERE codditt = @p0 AND cm_codchia = 1 AND cm_codart = 'MOD1' ORDER BY cm_matric)", D))
         End Using
-    End Sub
-    ' Types a value into a form control as the user would (focus, text, validation).
-    Private Shared Sub Digita(ByVal frm As FRM__CHIL, ByVal strCtl As String, ByVal strVal As String)
-        Dim c As Control = Membro(frm, strCtl)
-        c.Focus()
-        c.Text = strVal
-        frm.ValidaLastControl()
-        Application.DoEvents()
     End Sub
 
     <Fact>

@@ -3,13 +3,10 @@
 Namespace DevExpress.Utils
     Public Enum DefaultBoolean
         [Default] = 0
-        [True] = 1
         [False] = 2
     End Enum
     Public Enum HorzAlignment
         [Default] = 0
-        Near = 1
-        Center = 2
         Far = 3
     End Enum
     Public Enum WordWrap
@@ -46,9 +43,6 @@ Namespace DevExpress.LookAndFeel
     Public Enum LookAndFeelStyle
         Flat = 0
         UltraFlat = 1
-        Style3D = 2
-        Office2003 = 3
-        Skin = 4
     End Enum
     Public Class UserLookAndFeel
         Public Property Style As LookAndFeelStyle

@@ -244,29 +244,22 @@ End Namespace
 Namespace DevExpress.XtraGrid.Views.Base
     Public Enum ShowFilterPanelMode
         [Default] = 0
-        ShowAlways = 1
         Never = 2
     End Enum
 
     Public Class CellValueChangedEventArgs
         Inherits EventArgs
-        Public ReadOnly Property RowHandle As Integer
         Public ReadOnly Property Column As GridColumn
-        Public ReadOnly Property Value As Object
-        Public Sub New(ByVal nRowHandle As Integer, ByVal oColumn As GridColumn, ByVal oValue As Object)
-            RowHandle = nRowHandle
+        Public Sub New(ByVal oColumn As GridColumn)
             Column = oColumn
-            Value = oValue
         End Sub
     End Class
     Public Delegate Sub CellValueChangedEventHandler(ByVal sender As Object, ByVal e As CellValueChangedEventArgs)
 
     Public Class FocusedColumnChangedEventArgs
         Inherits EventArgs
-        Public ReadOnly Property PrevFocusedColumn As GridColumn
         Public ReadOnly Property FocusedColumn As GridColumn
-        Public Sub New(ByVal oPrev As GridColumn, ByVal oFocused As GridColumn)
-            PrevFocusedColumn = oPrev
+        Public Sub New(ByVal oFocused As GridColumn)
             FocusedColumn = oFocused
         End Sub
     End Class
@@ -274,35 +267,17 @@ Namespace DevExpress.XtraGrid.Views.Base
 
     Public Class FocusedRowChangedEventArgs
         Inherits EventArgs
-        Public ReadOnly Property PrevFocusedRowHandle As Integer
-        Public ReadOnly Property FocusedRowHandle As Integer
-        Public Sub New(ByVal nPrev As Integer, ByVal nFocused As Integer)
-            PrevFocusedRowHandle = nPrev
-            FocusedRowHandle = nFocused
-        End Sub
     End Class
     Public Delegate Sub FocusedRowChangedEventHandler(ByVal sender As Object, ByVal e As FocusedRowChangedEventArgs)
 
     Public Class RowAllowEventArgs
         Inherits EventArgs
-        Public ReadOnly Property RowHandle As Integer
         Public Property Allow As Boolean = True
-        Public Sub New(ByVal nRowHandle As Integer)
-            RowHandle = nRowHandle
-        End Sub
     End Class
     Public Delegate Sub RowAllowEventHandler(ByVal sender As Object, ByVal e As RowAllowEventArgs)
 
     Public Class RowCellCustomDrawEventArgs
         Inherits EventArgs
-        Public ReadOnly Property RowHandle As Integer
-        Public ReadOnly Property Column As GridColumn
-        Public ReadOnly Property Appearance As DevExpress.Utils.AppearanceObject
-        Public Sub New(ByVal nRowHandle As Integer, ByVal oColumn As GridColumn, ByVal oAppearance As DevExpress.Utils.AppearanceObject)
-            RowHandle = nRowHandle
-            Column = oColumn
-            Appearance = oAppearance
-        End Sub
     End Class
     Public Delegate Sub RowCellCustomDrawEventHandler(ByVal sender As Object, ByVal e As RowCellCustomDrawEventArgs)
 
@@ -508,7 +483,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim c As GridColumn = ColumnAt(e.ColumnIndex)
             If m_bBuilding OrElse c Is Nothing OrElse e.RowIndex < 0 Then Exit Sub
             bDirty = True
-            OnCellValueChanged(New CellValueChangedEventArgs(e.RowIndex, c, GetRowCellValue(e.RowIndex, c)))
+            OnCellValueChanged(New CellValueChangedEventArgs(c))
         End Sub
 
         Private Sub Dgv_CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs)
@@ -570,7 +545,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             ' The row just left had edits: it is focused again while its before-update handlers run, and
             ' stays focused when they refuse it.
             If bDirty AndAlso Bs IsNot Nothing AndAlso m_nLastPos >= 0 AndAlso m_nLastPos < Bs.Count AndAlso Bs(m_nLastPos) Is m_oLastRow Then
-                Dim ea As New RowAllowEventArgs(m_nLastPos)
+                Dim ea As New RowAllowEventArgs
                 m_bSuspendFocus = True
                 Try
                     Bs.Position = m_nLastPos
@@ -584,19 +559,17 @@ Namespace DevExpress.XtraGrid.Views.Base
                 nPos = Bs.Position
                 oRow = If(nPos < 0, Nothing, Bs.Current)
             End If
-            Dim nPrev As Integer = m_nLastPos
             m_nLastPos = nPos
             m_oLastRow = oRow
             bDirty = False
-            OnFocusedRowChanged(New FocusedRowChangedEventArgs(nPrev, nPos))
+            OnFocusedRowChanged(New FocusedRowChangedEventArgs)
         End Sub
 
         Private Sub CheckFocusedColumn()
             Dim c As GridColumn = FocusedColumn
             If c Is m_oLastCol Then Exit Sub
-            Dim oPrev As GridColumn = m_oLastCol
             m_oLastCol = c
-            OnFocusedColumnChanged(New FocusedColumnChangedEventArgs(oPrev, c))
+            OnFocusedColumnChanged(New FocusedColumnChangedEventArgs(c))
         End Sub
 
         Friend Sub SuspendFocus(ByVal bSuspend As Boolean)
@@ -608,7 +581,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Friend Function PostRow() As Boolean
             If Not bDirty Then Return True
             CommitEditor()
-            Dim e As New RowAllowEventArgs(FocusedRowHandle)
+            Dim e As New RowAllowEventArgs
             OnBeforeRowUpdate(e)
             If e.Allow Then bDirty = False
             Return e.Allow
@@ -675,10 +648,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             Return If(v Is Nothing, Nothing, v.Row)
         End Function
 
-        Public Function GetFocusedDataRow() As DataRow
-            Return GetDataRow(FocusedRowHandle)
-        End Function
-
         Private Function FieldOf(ByVal strName As String) As String
             Dim c As GridColumn = Columns(strName)
             Return If(c Is Nothing, strName, c.FieldName)
@@ -705,7 +674,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             If Dgv IsNot Nothing AndAlso nRowHandle < Dgv.Rows.Count Then Dgv.InvalidateRow(nRowHandle)
             If nRowHandle = FocusedRowHandle Then bDirty = True
             Dim c As GridColumn = Columns(strName)
-            If c IsNot Nothing Then OnCellValueChanged(New CellValueChangedEventArgs(nRowHandle, c, oValue))
+            If c IsNot Nothing Then OnCellValueChanged(New CellValueChangedEventArgs(c))
         End Sub
 
         Public Sub SetFocusedRowCellValue(ByVal oColumn As GridColumn, ByVal oValue As Object)
@@ -719,11 +688,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
     Public Enum GroupFooterShowMode
         Hidden = 0
         VisibleIfExpanded = 1
-        VisibleAlways = 2
     End Enum
     Public Enum NewItemRowPosition
         None = 0
-        Top = 1
         Bottom = 2
     End Enum
 
@@ -778,7 +745,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Sub
 
         Friend Overrides Sub FormatCell(ByVal nRowHandle As Integer, ByVal c As GridColumn, ByVal oAppearance As DevExpress.Utils.AppearanceObject)
-            RaiseEvent CustomDrawCell(Me, New RowCellCustomDrawEventArgs(nRowHandle, c, oAppearance))
+            RaiseEvent CustomDrawCell(Me, New RowCellCustomDrawEventArgs)
         End Sub
     End Class
 End Namespace

@@ -190,7 +190,7 @@ Namespace SytaVan
 
         Public edMess As New TextBox With {.Multiline = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill, .Name = "edMess"}
         Public bOk As Boolean
-        Private ReadOnly pnBottoni As New Panel With {.Dock = DockStyle.Bottom, .Height = 36}
+        Private ReadOnly pnBottoni As New Panel With {.Dock = DockStyle.Bottom, .Height = 36, .Width = 480}
         Private WithEvents cmdOk As New Button With {.Text = "OK", .Width = 80}
         Private WithEvents cmdAnnulla As New Button With {.Text = "Annulla", .Width = 80}
 
