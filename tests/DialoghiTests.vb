@@ -1,20 +1,16 @@
-Imports System.IO
-
 ''' <summary>Dialogs whose own job no other test class covers: FRMCSSUPP (support operators/equipment of an activity).</summary>
 Public Class DialoghiTests
     Implements IDisposable
     Private Const CHIA As Integer = 5
-    Private ReadOnly swOut As New StringWriter
-    Private ReadOnly oOut As TextWriter = Console.Out
+    Private ReadOnly msg As New Messaggi
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        Console.SetOut(oOut)
+        msg.Dispose()
     End Sub
 
     ' Call 5 with planned activity 40 (support slot 1 = operator 2, slot 2 = nOpinc2); organigram: 2 operator, 3 equipment.
     Private Function Prepara(ByVal nOpinc2 As Integer) As Ambiente
         Dim amb As New Ambiente
-        Console.SetOut(swOut)
         amb.Esegui("INSERT INTO organig (codditt, og_codorga, og_descont, og_descont2) VALUES (@p0, 2, 'Luigi', 'Bianchi'), (@p0, 3, 'Muletto', 'M3')", Ambiente.DITTA)
         amb.Esegui("INSERT INTO tabtchi (codditt, tb_codtchi, tb_destchi) VALUES (@p0, 1, 'Guasto')", Ambiente.DITTA)
         amb.Esegui("INSERT INTO tabtaco (codditt, tb_codtaco, tb_destaco) VALUES (@p0, 1, 'Intervento')", Ambiente.DITTA)
@@ -33,28 +29,12 @@ Public Class DialoghiTests
         Return frm
     End Function
 
-    ' Runs azione on the FRMCSSUPP dialog as soon as it is shown (it runs its own modal loop).
-    Private Shared Sub AlApparire(ByVal azione As Action(Of FRMCSSUPP))
-        Dim tmr As New Timer With {.Interval = 50}
-        AddHandler tmr.Tick, Sub()
-                                 For Each f As Form In Application.OpenForms
-                                     If TypeOf f Is FRMCSSUPP AndAlso f.Visible Then
-                                         tmr.Stop()
-                                         tmr.Dispose()
-                                         azione(CType(f, FRMCSSUPP))
-                                         Exit For
-                                     End If
-                                 Next
-                             End Sub
-        tmr.Start()
-    End Sub
-
     <Fact>
     Public Sub Supporto_OperatoriVerificatiInOrganig_TornanoNellAttivitaEDopoIlSalvataggioNelDatabase()
         Using amb As Ambiente = Prepara(0)
             Dim frm As FRMCSGCHI = ApriAttivita(amb)
             Dim strLabel1 As String = Nothing, strLabel5 As String = Nothing
-            AlApparire(Sub(d)
+            amb.AlDialogo(Of FRMCSSUPP)(Sub(d)
                            strLabel1 = d.lbDesopinc1.Text
                            d.edOpinc5.Text = "3"
                            d.edOpinc5_Validated(d.edOpinc5, EventArgs.Empty)
@@ -70,7 +50,7 @@ Public Class DialoghiTests
             Assert.Equal(3, CInt(drAtt!ap_opinc5))
             amb.Risposte.Enqueue(DialogResult.Yes)
             frm.tlbSalva_ItemClick(frm, Nothing)
-            Assert.DoesNotContain("[MSG Error]", swOut.ToString)
+            Assert.DoesNotContain("[MSG Error]", msg.Testo)
             Assert.Equal(3L, CLng(amb.Valore("SELECT ap_opinc5 FROM attprevc WHERE ap_codattp = 40")))
             Assert.Equal(2L, CLng(amb.Valore("SELECT ap_opinc1 FROM attprevc WHERE ap_codattp = 40")))
         End Using
@@ -81,7 +61,7 @@ Public Class DialoghiTests
         Using amb As Ambiente = Prepara(99)
             Dim frm As FRMCSGCHI = ApriAttivita(amb)
             Dim strPreset As String = Nothing, strDigitato As String = Nothing
-            AlApparire(Sub(d)
+            amb.AlDialogo(Of FRMCSSUPP)(Sub(d)
                            strPreset = d.edOpinc2.Text
                            d.edOpinc7.Text = "55"
                            d.edOpinc7_Validated(d.edOpinc7, EventArgs.Empty)
@@ -93,8 +73,8 @@ Public Class DialoghiTests
             ' the preset code not in ORGANIG is cleared when the dialog opens, a typed one when it is validated
             Assert.Equal("0", strPreset)
             Assert.Equal("0", strDigitato)
-            Assert.Contains("Operatore in supporto 2 inesistente", swOut.ToString)
-            Assert.Contains("Operatore in supporto 7 inesistente", swOut.ToString)
+            Assert.Contains("Operatore in supporto 2 inesistente", msg.Testo)
+            Assert.Contains("Operatore in supporto 7 inesistente", msg.Testo)
             ' cancelled: the activity keeps what it had
             Dim drAtt As DataRow = frm.oCleGchi.dsShared.Tables("ATTIVIT").Rows(0)
             Assert.Equal(99, CInt(drAtt!ap_opinc2))
