@@ -58,9 +58,9 @@ Partial Public Class FRMCSGCHI
                             ' unit-price decimals. If those are 2, a value of 10 over a quantity
                             ' of 3 with ar_perqta 1 gives 3.33.
                             .Item("ri_prezzo") = ArrDbl(NTSCDec(.Item("ri_valore")) / NTSCDec(.Item("ri_quant")) * myPerqta, oMenu.TrovaNdecSuPrzUn(0))
-                            ' The value is recomputed from the rounded price at value decimals, so
-                            ' the example above stores 9.99 instead of 10.
-                            .Item("ri_valore") = ArrDbl(NTSCDec(.Item("ri_quant")) * NTSCDec(.Item("ri_prezzo")), oMenu.TrovaNdec(0))
+                            ' The value is recomputed from the rounded price (per ar_perqta units) at
+                            ' value decimals, so the example above stores 9.99 instead of 10.
+                            .Item("ri_valore") = ArrDbl(NTSCDec(.Item("ri_quant")) * NTSCDec(.Item("ri_prezzo")) / myPerqta, oMenu.TrovaNdec(0))
 
                         End If
 

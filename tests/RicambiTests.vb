@@ -234,6 +234,19 @@ Public Class RicambiTests
     End Sub
 
     <Fact>
+    Public Sub Valore_DigitatoSuUnArticoloConPrezzoPerPiuPezzi_DaPrezzoEValoreCoerenti()
+        Using amb As New Ambiente
+            Dim frm As FRMCSGCHI = Apri(amb)
+            amb.Esegui("UPDATE artico SET ar_perqta = 10 WHERE ar_codart = 'R1'")
+            NuovoRicambio(frm, "R1", 5)
+            frm.grvNnricambi.SetRowCellValue(frm.grvNnricambi.FocusedRowHandle, "ri_valore", 100D)
+            Dim dr As DataRow = frm.grvNnricambi.NTSGetCurrentDataRow()
+            Assert.Equal(200D, NTSCDec(dr!ri_prezzo))
+            Assert.Equal(100D, NTSCDec(dr!ri_valore))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Salvataggio_RicambioSenzaArticoloNonVieneSalvato()
         Using amb As New Ambiente
             Dim frm As FRMCSGCHI = Apri(amb)
