@@ -34,7 +34,7 @@ Namespace SytaVan
                     Dim dtT As DataTable = oMenu.Riempi(Nothing, "SELECT name FROM sqlite_master WHERE type = 'table' AND sql LIKE @p0", "%tb_descal%")
                     If dtT.Rows.Count > 0 Then strTab = CStr(dtT.Rows(0)(0))
                 Case Else
-                    Throw New NotImplementedException("Zoom " & strZoom & " is not available in this host.")
+                    Throw New ArgumentException("Zoom " & strZoom & " is not known to this host.")
             End Select
             If strSql = "" Then
                 Dim lCol As List(Of String) = oMenu.Colonne(strTab)
