@@ -443,7 +443,7 @@ Partial Public Class CLECSGCHI
             Return False
         End If
 
-        dAliq = NTSCDec(DbScalar(SQL_ATT_ALIQ, strDittaCorrente, NTSCInt(DbScalar("SELECT MAX(tb_codiva) FROM tabpecs WHERE codditt = @p0", strDittaCorrente))))
+        dAliq = NTSCDec(DbScalar(SQL_ATT_ALIQ, strDittaCorrente, If(dtrTabpecs Is Nothing, 0, NTSCInt(dtrTabpecs!tb_codiva))))
         Dim dRighe As Decimal = NTSCDec(DbScalar("SELECT SUM(acd_valorefa) FROM attconscd WHERE codditt = @p0 AND acd_codattc = @p1", strDittaCorrente, NTSCInt(drC(0)!ac_codattc)))
         dTotale += dRighe
         dIva += dRighe * dAliq / 100
@@ -672,15 +672,7 @@ Partial Public Class CLECSGCHI
         Dim aVal(aCol.Length - 1) As Object
         For i As Integer = 0 To aCol.Length - 1
             aPar(i) = "@p" & i
-            Dim o As Object = If(aCol(i) = "codditt", strDittaCorrente, dtr(aCol(i)))
-            If IsDBNull(o) Then
-                o = Nothing
-            ElseIf TypeOf o Is Date Then
-                o = CDate(o).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
-            ElseIf TypeOf o Is Decimal Then
-                o = CDbl(o)
-            End If
-            aVal(i) = o
+            aVal(i) = If(aCol(i) = "codditt", strDittaCorrente, dtr(aCol(i)))
         Next
         DbExec("INSERT OR REPLACE INTO " & strTab & " (" & String.Join(", ", aCol) & ") VALUES (" & String.Join(", ", aPar) & ")", aVal)
     End Sub

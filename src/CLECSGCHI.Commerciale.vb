@@ -42,10 +42,10 @@ Partial Public Class CLECSGCHI
         Return NTSCInt(ComVal(r(0), "op_codlead"))
     End Function
 
-    Private Function ComDataDb(ByVal strData As String) As String
+    Private Function ComDataDb(ByVal strData As String) As Date
         Dim d As Date = Date.Today
         If NTSCStr(strData).Trim <> "" Then d = NTSCDate(strData)
-        Return d.ToString("yyyy-MM-dd HH:mm:ss")
+        Return d
     End Function
 
 #Region "Offerte"
@@ -230,7 +230,7 @@ Partial Public Class CLECSGCHI
         If DbExec("UPDATE commess SET co_descr = @p0, co_codlead = @p1, co_conto = @p2 WHERE codditt = @p3 AND co_commeca = @p4",
                   strDescr, lLead, lConto, strDittaCorrente, lComm) = 0 Then
             DbExec("INSERT INTO commess (codditt, co_commeca, co_descr, co_codlead, co_conto, co_datini) VALUES (@p0, @p1, @p2, @p3, @p4, @p5)",
-                   strDittaCorrente, lComm, strDescr, lLead, lConto, Date.Today.ToString("yyyy-MM-dd HH:mm:ss"))
+                   strDittaCorrente, lComm, strDescr, lLead, lConto, Date.Today)
         End If
     End Sub
 #End Region

@@ -1,5 +1,5 @@
 ' Database access of the entity CLECSGCHI: the host's connection (oApp.Conn), values always passed
-' as parameters @p0, @p1 ... in the order given.
+' as parameters @p0, @p1 ... in the order given; dates are stored as 'yyyy-MM-dd HH:mm:ss' text, decimals as Double.
 Partial Public Class CLECSGCHI
     Public oApp As CLE__APP
     Private oTrans As IDbTransaction
@@ -11,7 +11,10 @@ Partial Public Class CLECSGCHI
         For i As Integer = 0 To args.Length - 1
             Dim p As IDbDataParameter = cmd.CreateParameter()
             p.ParameterName = "@p" & i
-            p.Value = If(args(i) Is Nothing, DBNull.Value, args(i))
+            Dim o As Object = If(args(i), DBNull.Value)
+            If TypeOf o Is Date Then o = CDate(o).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
+            If TypeOf o Is Decimal Then o = CDbl(o)
+            p.Value = o
             cmd.Parameters.Add(p)
         Next
         Return cmd

@@ -130,8 +130,6 @@ Partial Public Class CLECSGCHI
             If dc.DataType Is GetType(Integer) OrElse dc.DataType Is GetType(Decimal) Then Return 0
             Return Nothing
         End If
-        If TypeOf o Is DateTime Then Return CDate(o).ToString("yyyy-MM-dd HH:mm:ss")
-        If TypeOf o Is Decimal Then Return CDbl(o)
         Return o
     End Function
 
@@ -371,14 +369,14 @@ Partial Public Class CLECSGCHI
                                                strDittaCorrente, strTipork, nAnno, strSerie)) + 1
                       DbExec("INSERT INTO " & strT & " (codditt, " & t & "tipork, " & t & "anno, " & t & "serie, " & t & strNum & ", " & t & If(bOrdine, "datord", "datdoc") & ", " &
                              t & "conto, " & t & "coddest, " & t & "codlead, " & t & "codchia, " & t & "opnome) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10)",
-                             strDittaCorrente, strTipork, nAnno, strSerie, nNum, dttData.ToString("yyyy-MM-dd HH:mm:ss"), nConto, nDest, nLead, lCodchia, NTSCStr(oApp.User))
+                             strDittaCorrente, strTipork, nAnno, strSerie, nNum, dttData, nConto, nDest, nLead, lCodchia, NTSCStr(oApp.User))
                       For i As Integer = 0 To lstRighe.Count - 1
                           Dim r() As Object = lstRighe(i)
                           DbExec("INSERT INTO " & strM & " (codditt, " & m & "tipork, " & m & "anno, " & m & "serie, " & m & strNum & ", " & m & "riga, " & m & "codart, " & m & "descr, " &
                                  m & "unmis, " & m & "quant, " & m & "prezzo, " & m & "valore, " & m & "magaz, " & m & "matric, " & m & "codchia) " &
                                  "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13, @p14)",
                                  strDittaCorrente, strTipork, nAnno, strSerie, nNum, i + 1, NTSCStr(r(0)), NTSCStr(r(1)), NTSCStr(r(2)),
-                                 CDbl(NTSCDec(r(3))), CDbl(NTSCDec(r(4))), CDbl(NTSCDec(r(5))), NTSCInt(r(6)), NTSCStr(r(7)), lCodchia)
+                                 NTSCDec(r(3)), NTSCDec(r(4)), NTSCDec(r(5)), NTSCInt(r(6)), NTSCStr(r(7)), lCodchia)
                       Next
                   End Sub)
         Return nNum
@@ -439,12 +437,16 @@ Partial Public Class CLECSGCHI
         ThrowRemoteEvent("NUOVONUOS:", If(bAddebita, "*", ""))
         If NTSCStr(strNuosTipork).Trim = "" OrElse nNuosAnno = 0 Then Return False
         Dim strSer As String = If(NTSCStr(strNuosSerie) = "", " ", strNuosSerie)
-        Dim nNum As Integer = RicCreaDoc(False, strNuosTipork, nNuosAnno, strSer, Now, RicRighe(drs), If(bAddebita, 0, lContoScarico))
-        If bAddebita Then
-            RicambiCollega(drs, New String() {"ri_fatturato", "ri_mmtiporkf", "ri_mmannof", "ri_mmserief", "ri_mmnumdocf"}, New Object() {"S", strNuosTipork, nNuosAnno, strSer, nNum}, "ri_mmrigaf")
-        Else
-            RicambiCollega(drs, New String() {"ri_scamat", "ri_mmtipork", "ri_mmanno", "ri_mmserie", "ri_mmnumdoc"}, New Object() {"S", strNuosTipork, nNuosAnno, strSer, nNum}, "ri_mmriga")
-        End If
+        Dim nNum As Integer
+        ' The document and its link on the parts are written together, or not at all.
+        RicInTrans(Sub()
+                       nNum = RicCreaDoc(False, strNuosTipork, nNuosAnno, strSer, Now, RicRighe(drs), If(bAddebita, 0, lContoScarico))
+                       If bAddebita Then
+                           RicambiCollega(drs, New String() {"ri_fatturato", "ri_mmtiporkf", "ri_mmannof", "ri_mmserief", "ri_mmnumdocf"}, New Object() {"S", strNuosTipork, nNuosAnno, strSer, nNum}, "ri_mmrigaf")
+                       Else
+                           RicambiCollega(drs, New String() {"ri_scamat", "ri_mmtipork", "ri_mmanno", "ri_mmserie", "ri_mmnumdoc"}, New Object() {"S", strNuosTipork, nNuosAnno, strSer, nNum}, "ri_mmriga")
+                       End If
+                   End Sub)
         strTipork = strNuosTipork : nAnno = nNuosAnno : strSerie = strSer : nNumdoc = nNum
         Return True
     End Function
@@ -471,8 +473,11 @@ Partial Public Class CLECSGCHI
         If drs Is Nothing Then Return False
         If Not RicChiediNuof(2) Then Return False
         Dim strSer As String = If(NTSCStr(strNuofSerie) = "", " ", strNuofSerie)
-        Dim nNum As Integer = RicCreaDoc(True, "#", nNuofAnno, strSer, RicDataNuof(), RicRighe(drs))
-        RicambiCollega(drs, New String() {"ri_genimp", "ri_motipork", "ri_moanno", "ri_moserie", "ri_monumord"}, New Object() {"S", "#", nNuofAnno, strSer, nNum}, "ri_moriga")
+        Dim nNum As Integer
+        RicInTrans(Sub()
+                       nNum = RicCreaDoc(True, "#", nNuofAnno, strSer, RicDataNuof(), RicRighe(drs))
+                       RicambiCollega(drs, New String() {"ri_genimp", "ri_motipork", "ri_moanno", "ri_moserie", "ri_monumord"}, New Object() {"S", "#", nNuofAnno, strSer, nNum}, "ri_moriga")
+                   End Sub)
         nAnno = nNuofAnno : strSerie = strSer : nNumord = nNum
         Return True
     End Function

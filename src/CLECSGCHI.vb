@@ -245,7 +245,7 @@ Partial Public Class CLECSGCHI
             If s <> "codditt" And Not s.StartsWith("op_") Then Continue For
             If Not bInsert And (s = "codditt" Or s = "op_codchia") Then Continue For
             lstCol.Add(s)
-            lstVal.Add(ChiaValoreDb(dtr(col)))
+            lstVal.Add(dtr(col))
         Next
         If bInsert Then
             Dim aPar(lstCol.Count - 1) As String
@@ -402,8 +402,8 @@ Partial Public Class CLECSGCHI
         Dim oCache As New Dictionary(Of String, String)
         Dim dtt As DataTable
 
-        If NTSCStr(strDataDa).Trim <> "" Then ChiaFiltro(strWhere, lstArg, "n.op_datchia >= @p", ChiaValoreDb(NTSCDate(strDataDa).Date))
-        If NTSCStr(strDataA).Trim <> "" Then ChiaFiltro(strWhere, lstArg, "n.op_datchia < @p", ChiaValoreDb(NTSCDate(strDataA).Date.AddDays(1)))
+        If NTSCStr(strDataDa).Trim <> "" Then ChiaFiltro(strWhere, lstArg, "n.op_datchia >= @p", NTSCDate(strDataDa).Date)
+        If NTSCStr(strDataA).Trim <> "" Then ChiaFiltro(strWhere, lstArg, "n.op_datchia < @p", NTSCDate(strDataA).Date.AddDays(1))
         If nTipoatt <> 0 Then ChiaFiltro(strWhere, lstArg, "v.ap_codtaco = @p", nTipoatt)
         If nTipochia <> 0 Then ChiaFiltro(strWhere, lstArg, "n.op_codtchi = @p", nTipochia)
         If lLead <> 0 Then ChiaFiltro(strWhere, lstArg, "n.op_codlead = @p", lLead)
@@ -457,7 +457,7 @@ Partial Public Class CLECSGCHI
         Dim n As Integer
         If strStatus = "C" Or strStatus = "Z" Then
             n = DbExec("UPDATE nnchiam SET op_status = @p0, op_datchiu = @p1 WHERE codditt = @p2 AND op_codchia = @p3", _
-                       strStatus, ChiaValoreDb(ChiaAdesso()), strDittaCorrente, lCodice)
+                       strStatus, ChiaAdesso(), strDittaCorrente, lCodice)
         Else
             n = DbExec("UPDATE nnchiam SET op_status = @p0 WHERE codditt = @p1 AND op_codchia = @p2", strStatus, strDittaCorrente, lCodice)
         End If
@@ -501,14 +501,6 @@ Partial Public Class CLECSGCHI
         Dim s As String = NTSCStr(DbScalar(strSql, strDittaCorrente, oCodice)).Trim
         If oCache IsNot Nothing Then oCache(strKey) = s
         Return s
-    End Function
-
-    ' Value as written to the database: dates as 'yyyy-MM-dd HH:mm:ss' text, decimals as Double, DBNull as Nothing.
-    Private Shared Function ChiaValoreDb(ByVal o As Object) As Object
-        If o Is Nothing OrElse IsDBNull(o) Then Return Nothing
-        If TypeOf o Is Date Then Return CDate(o).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
-        If TypeOf o Is Decimal Then Return CDbl(o)
-        Return o
     End Function
 
     Private Shared Function ChiaAdesso() As Date
