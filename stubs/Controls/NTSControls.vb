@@ -17,7 +17,6 @@ Namespace SytaVan
         Inherits TextBox
 
         Public Event ValidatedAndChanged As EventHandler
-        Public Event EditValueChanged As EventHandler
         Private strAccepted As String = ""
         Private strOldEdit As String = ""
         Private bSilent As Boolean
@@ -105,11 +104,6 @@ Namespace SytaVan
             strOldEdit = strAccepted
             strAccepted = MyBase.Text
             RaiseEvent ValidatedAndChanged(Me, EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub OnTextChanged(ByVal e As EventArgs)
-            MyBase.OnTextChanged(e)
-            RaiseEvent EditValueChanged(Me, EventArgs.Empty)
         End Sub
 
         Protected Overrides Sub OnEnter(ByVal e As EventArgs)

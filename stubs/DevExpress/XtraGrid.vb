@@ -46,7 +46,6 @@ Namespace DevExpress.XtraGrid
             Controls.Add(Dgv)
             AddHandler Dgv.DoubleClick, Sub(s, e) OnDoubleClick(e)
             AddHandler Dgv.MouseDoubleClick, Sub(s, e) OnMouseDoubleClick(e)
-            AddHandler Dgv.KeyDown, Sub(s, e) OnKeyDown(e)
         End Sub
 
         Public Property DataSource As Object

@@ -58,25 +58,27 @@ Namespace SytaVan
         End Sub
 
 #Region "Database"
+        ' A command on the program's database with @p0.. parameters.
+        Private Function Comando(ByVal strSql As String, ByVal args() As Object) As IDbCommand
+            Dim cmd As IDbCommand = App.Conn.CreateCommand()
+            cmd.CommandText = strSql
+            For i As Integer = 0 To args.Length - 1
+                Dim p As IDbDataParameter = cmd.CreateParameter()
+                p.ParameterName = "@p" & i
+                p.Value = If(args(i), DBNull.Value)
+                cmd.Parameters.Add(p)
+            Next
+            Return cmd
+        End Function
+
         ' Runs a query with @p0.. parameters and fills dtt in place (columns and rows replaced).
         Friend Function Riempi(ByVal dtt As DataTable, ByVal strSql As String, ByVal ParamArray args() As Object) As DataTable
             If dtt Is Nothing Then dtt = New DataTable
             dtt.Reset()
-            Using cmd As IDbCommand = App.Conn.CreateCommand()
-                cmd.CommandText = strSql
-                For i As Integer = 0 To args.Length - 1
-                    Dim p As IDbDataParameter = cmd.CreateParameter()
-                    p.ParameterName = "@p" & i
-                    p.Value = If(args(i), DBNull.Value)
-                    cmd.Parameters.Add(p)
-                Next
+            Using cmd As IDbCommand = Comando(strSql, args)
                 Using rd As IDataReader = cmd.ExecuteReader()
                     For i As Integer = 0 To rd.FieldCount - 1
-                        Dim t As Type = GetType(Object)
-                        Try
-                            t = rd.GetFieldType(i)
-                        Catch
-                        End Try
+                        Dim t As Type = rd.GetFieldType(i)
                         If t Is Nothing OrElse t Is GetType(Byte()) Then t = GetType(Object)
                         If t Is GetType(Long) Then t = GetType(Integer)
                         If t Is GetType(Double) Then t = GetType(Decimal)
@@ -85,13 +87,8 @@ Namespace SytaVan
                     While rd.Read()
                         Dim r As DataRow = dtt.NewRow()
                         For i As Integer = 0 To rd.FieldCount - 1
-                            Dim v As Object = DBNull.Value
-                            Try
-                                v = rd.GetValue(i)
-                                If v IsNot DBNull.Value Then v = Convert.ChangeType(v, dtt.Columns(i).DataType)
-                            Catch
-                                v = DBNull.Value
-                            End Try
+                            Dim v As Object = rd.GetValue(i)
+                            If v IsNot DBNull.Value Then v = Convert.ChangeType(v, dtt.Columns(i).DataType)
                             r(i) = v
                         Next
                         dtt.Rows.Add(r)
@@ -179,17 +176,10 @@ Namespace SytaVan
         Public Sub SaveSettingBus(ByVal strProg As String, ByVal strSez As String, ByVal strSottosez As String, ByVal strChiave As String,
                                   ByVal strValore As String, ByVal strTipo As String, ByVal s7 As String, ByVal s8 As String, ByVal s9 As String)
             CreaTabSettings()
-            Using cmd As IDbCommand = App.Conn.CreateCommand()
-                cmd.CommandText = "INSERT OR REPLACE INTO hostsettings (hs_prog, hs_sezione, hs_sottosez, hs_chiave, hs_tipo, hs_valore) " &
-                    "VALUES (@p0, @p1, @p2, @p3, @p4, @p5)"
-                Dim args As New List(Of Object)(ChiaveSetting(strProg, strSez, strSottosez, strChiave, strTipo))
-                args.Add(CLN__STD.NTSCStr(strValore))
-                For i As Integer = 0 To args.Count - 1
-                    Dim p As IDbDataParameter = cmd.CreateParameter()
-                    p.ParameterName = "@p" & i
-                    p.Value = args(i)
-                    cmd.Parameters.Add(p)
-                Next
+            Dim args As New List(Of Object)(ChiaveSetting(strProg, strSez, strSottosez, strChiave, strTipo))
+            args.Add(CLN__STD.NTSCStr(strValore))
+            Using cmd As IDbCommand = Comando("INSERT OR REPLACE INTO hostsettings (hs_prog, hs_sezione, hs_sottosez, hs_chiave, hs_tipo, hs_valore) " &
+                                              "VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", args.ToArray())
                 cmd.ExecuteNonQuery()
             End Using
         End Sub
@@ -208,12 +198,16 @@ Namespace SytaVan
             Return ModuliSupTest
         End Function
 
-        ''' <summary>Decimals of amounts (2) and of unit prices (3, as FormatPrzUn).</summary>
+        ' Decimals of amounts and of unit prices, as the host's formats (FormatImporti, FormatPrzUn) show them.
         Public Function TrovaNdec(ByVal nValuta As Integer) As Integer
-            Return 2
+            Return Decimali(App.FormatImporti)
         End Function
         Public Function TrovaNdecSuPrzUn(ByVal nValuta As Integer) As Integer
-            Return 3
+            Return Decimali(App.FormatPrzUn)
+        End Function
+        Private Shared Function Decimali(ByVal strFormat As String) As Integer
+            Dim i As Integer = strFormat.IndexOf("."c)
+            Return If(i < 0, 0, strFormat.Length - i - 1)
         End Function
 
 #Region "Child programs and report engine of the host: not rebuilt, requests are logged"

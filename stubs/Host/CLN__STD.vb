@@ -22,11 +22,7 @@ Namespace SytaVan
                 Return 0
             End If
             If TypeOf o Is Boolean Then Return If(CBool(o), -1, 0)
-            Try
-                Return Convert.ToDecimal(o)
-            Catch ex As InvalidCastException
-                Return 0 ' not a number (e.g. a list item while a combo is being filled)
-            End Try
+            Return Convert.ToDecimal(o)
         End Function
 
         Public Function NTSCInt(ByVal o As Object) As Integer

@@ -41,7 +41,6 @@ Namespace SytaVan
         Public NTSLastControlFocussed As Control
         Public NTSActiveFirstOccured As Boolean
         ''' <summary>Set by NTSKeyDownEnterNotEmulateTabNow: the current Enter must not move to the next control.</summary>
-        Public bNTSNotEmulateTab As Boolean
 
         Public Event ActivatedFirst As EventHandler
 
@@ -175,8 +174,8 @@ Namespace SytaVan
             NTSZOOM.strIn = strText
         End Sub
 
+        ' This host does not turn Enter into Tab, so there is nothing to suspend.
         Public Sub NTSKeyDownEnterNotEmulateTabNow()
-            bNTSNotEmulateTab = True
         End Sub
 
         Public Sub NTSScriptExec(ByVal strEvento As String, ByVal oForm As Object, Optional ByVal oParam As Object = Nothing)
