@@ -111,8 +111,8 @@ Public Class FRMCSDCHI
             ' Load needs at least one NNCHIAM row. Without one, Rows(0) throws and the error is
             ' logged. The call's article code is kept for the warranty and movement lookups.
             strCodartTmp = NTSCStr(oCleGchi.dsShared.Tables("NNCHIAM").Rows(0)("op_codart"))
-            ' Cleared so that closing without a pick hands back an empty serial. Only
-            ' tlbPrelevaMatr sets it.
+            ' Cleared so that closing without a pick hands back an empty article and serial.
+            ' Only tlbPrelevaMatr sets them.
             oCleGchi.strDchiMatricOut = ""
             oCleGchi.strDchiCodartOut = ""
 

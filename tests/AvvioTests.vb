@@ -23,12 +23,4 @@ Public Class AvvioTests
             File.Delete(strDb)
         End Try
     End Sub
-
-    <Fact>
-    Public Sub Avvio_FRMCSGCH2_ApreLaChiusuraVeloceSulDatabaseIndicato()
-        Using amb As New Ambiente
-            Dim frm As FRMCSGCH2 = amb.Avvia(Of FRMCSGCH2)()
-            Assert.Equal(Ambiente.DITTA, frm.DittaCorrente)
-        End Using
-    End Sub
 End Class

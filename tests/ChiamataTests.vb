@@ -1,4 +1,4 @@
-' The call itself (issue [entity-call]): FRMCSGCHI new/save/open/change/delete, FRMCSGCH2's list and FRMCSASST's status.
+' The call itself (issue [entity-call]): FRMCSGCHI new/save/open/change/delete, filter list, and which calls FRMCSGCH2 lists.
 Public Class ChiamataTests
 
     ' Call type 1 proposes activity type 1 with its subject, so saving a new call needs no dialog.
