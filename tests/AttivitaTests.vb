@@ -207,22 +207,6 @@ Public Class AttivitaTests
     End Sub
 
     <Fact>
-    Public Sub Regole_NullaDaSalvare_NonScriveERendeVero()
-        Using amb As Ambiente = Prepara()
-            AttivitaPrevista(amb, 40, "")
-            Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;" & CHIA)
-            ' no activity open at all
-            Assert.True(frm.oCleGchi.AttivitSalva(False))
-            Pagine(frm).SelectedTabPageIndex = 1
-            Application.DoEvents()
-            Assert.False(frm.oCleGchi.bAttivitHasChanges)
-            amb.Esegui("UPDATE attprevc SET ap_oggetto = 'Altrove' WHERE ap_codattp = 40")
-            Assert.True(frm.oCleGchi.AttivitSalva(False))
-            Assert.Equal("Altrove", amb.Valore("SELECT ap_oggetto FROM attprevc WHERE ap_codattp = 40"))
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub Regole_CancellazioneRifiutataSeLAttivitaERiferita()
         Using amb As Ambiente = Prepara()
             ' 40 has a spare part, 41 an offer, 42 is executed

@@ -7,9 +7,9 @@ Public Class AvvioTests
         Dim strDb As String = Path.Combine(Path.GetTempPath(), "sytavan-avvio-" & Guid.NewGuid().ToString("N") & ".db")
         CLE__APP.RisposteTest = New Queue(Of Object)
         Try
-            Dim frm As Form = Program.Avvia({"/db:" & strDb, "/ditta:PROVA"})
+            Dim frm As Form = Program.Avvia({"/db:" & strDb, "/ditta:ALTRA"})
             Assert.IsType(Of FRMCSGCHI)(frm)
-            Assert.Equal("PROVA", CType(frm, FRMCSGCHI).DittaCorrente)
+            Assert.Equal("ALTRA", CType(frm, FRMCSGCHI).DittaCorrente)
             frm.Dispose()
             CLE__APP.Corrente.Conn.Close()
             Using oConn As New SqliteConnection("Data Source=" & strDb)

@@ -1,4 +1,4 @@
-' The call itself (issue [entity-call]): FRMCSGCHI new/save/open/change/delete, filter list, and which calls FRMCSGCH2 lists.
+' The call itself (issue [entity-call]): FRMCSGCHI new/save/open/change/delete, and the filter list.
 Public Class ChiamataTests
 
     ' Call type 1 proposes activity type 1 with its subject, so saving a new call needs no dialog.
@@ -83,24 +83,6 @@ Public Class ChiamataTests
             Assert.Equal(0L, amb.Valore("SELECT COUNT(*) FROM attprevc"))
             Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM nnchiam WHERE op_codchia = 1"))
             Assert.Empty(Filtri(frm).Select("op_codchia = 2"))
-            Assert.Empty(msg.Errori)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub ChiusuraVeloce_ElencaSoloLeChiamateAperteDellOperatoreEDellaDitta()
-        Using amb As Ambiente = NuovoAmbiente(), msg As New Messaggi
-            amb.Esegui("INSERT INTO organig (codditt, og_codorga, og_descont, og_opnome) VALUES (@p0, 2, 'Luigi Verdi', 'luigi')", Ambiente.DITTA)
-            Chiamata(amb, 1, "Mia aperta", "A", 1)
-            Chiamata(amb, 2, "Mia chiusa", "C", 1)
-            Chiamata(amb, 3, "Di Luigi", "A", 2)
-            Chiamata(amb, 1, "Altra ditta", "A", 1, "ALTRA")
-            Chiamata(amb, 5, "Attività mia", "E", 2)
-            amb.Esegui("INSERT INTO attprevc (codditt, ap_codattp, ap_codchia, ap_opinc, ap_flevas) VALUES (@p0, 1, 5, 1, 'N')", Ambiente.DITTA)
-            Dim frm As FRMCSGCH2 = amb.Avvia(Of FRMCSGCH2)()
-            Dim dtt As DataTable = frm.dsChia.Tables("NNCHIAM")
-            Assert.Equal({1, 5}, dtt.Rows.Cast(Of DataRow).Select(Function(r) NTSCInt(r!op_codchia)).OrderBy(Function(n) n).ToArray)
-
             Assert.Empty(msg.Errori)
         End Using
     End Sub
@@ -202,6 +184,31 @@ Public Class ChiamataTests
             amb.Risposte.Enqueue(DialogResult.Yes)
             frm.tlbSalva_ItemClick(frm, Nothing)
             Assert.Equal("PC rotto", amb.Valore("SELECT op_oggetto FROM nnchiam WHERE op_codchia = 4"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NuovaChiamata_TipoSenzaAttivitaAutomatica_FRMCSDAAPProponeLAttivitaSceltaESalvata()
+        Using amb As Ambiente = NuovoAmbiente(), msg As New Messaggi
+            amb.Esegui("INSERT INTO tabtchi (codditt, tb_codtchi, tb_destchi) VALUES (@p0, 2, 'Consulenza')", Ambiente.DITTA)
+            amb.Esegui("INSERT INTO tabtaco (codditt, tb_codtaco, tb_destaco, tb_prevcons) VALUES (@p0, 2, 'Telefonata', 'P')", Ambiente.DITTA)
+            Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)()
+            frm.tlbNuovo_ItemClick(frm, Nothing)
+            Digita(frm, "edOp_codlead", "7")
+            Digita(frm, "edOp_oggetto", "Domanda")
+            Digita(frm, "edOp_codtchi", "2")
+            Dim strProposto As String = Nothing
+            amb.AlDialogo(Of FRMCSDAAP)(Sub(f)
+                                           strProposto = f.edOggetto.Text
+                                           Digita(f, "edCodtaco", "2")
+                                           f.cmdOk.PerformClick()
+                                       End Sub)
+            amb.Risposte.Enqueue(DialogResult.Yes)
+            frm.tlbSalva_ItemClick(frm, Nothing)
+            Assert.Equal("Domanda", strProposto)
+            Assert.Equal(2L, amb.Valore("SELECT ap_codtaco FROM attprevc WHERE codditt = @p0 AND ap_codchia = 1", Ambiente.DITTA))
+            Assert.Equal("Domanda", amb.Valore("SELECT ap_oggetto FROM attprevc WHERE ap_codchia = 1"))
+            Assert.Empty(msg.Errori)
         End Using
     End Sub
 End Class

@@ -31,20 +31,25 @@ Public Class CommercialeTests
 
     <Fact>
     Public Sub OffertaDaChiamata_ChiedeAnnoSerie_SalvaLOffertaELegaLAttivita()
+        ' The number is the next one of the year and series.
+        Offerta(Date.Today.Year, "B", 4, 8)
+        Offerta(Date.Today.Year, "C", 9, 8)
+        Offerta(Date.Today.Year - 1, "B", 20, 8)
         Dim frm As FRMCSGCHI = Apri()
         amb.AlDialogo(Of FRMCSNUOF)(Sub(f)
                                        f.edSerie.Text = "B"
                                        f.cmdOk.PerformClick()
                                    End Sub)
         frm.tlbOffertaDaChiamata_ItemClick(frm, Nothing)
-        Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testoff WHERE codditt = @p0 AND td_anno = @p1 AND td_serie = 'B' AND td_numord = 1 AND td_codchia = 1 AND td_codlead = 7",
+        Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testoff WHERE codditt = @p0 AND td_anno = @p1 AND td_serie = 'B' AND td_numord = 5 AND td_codchia = 1 AND td_codlead = 7",
                                     Ambiente.DITTA, Date.Today.Year))
-        Assert.Equal(Date.Today, CDate(amb.Valore("SELECT td_datord FROM testoff")))
-        Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM movoff WHERE mo_numord = 1 AND mo_serie = 'B' AND mo_codattp = 1"))
+        Assert.Equal(4L, amb.Valore("SELECT COUNT(*) FROM testoff"))
+        Assert.Equal(Date.Today, CDate(amb.Valore("SELECT td_datord FROM testoff WHERE td_numord = 5")))
+        Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM movoff WHERE mo_numord = 5 AND mo_serie = 'B' AND mo_codattp = 1"))
         Assert.Equal("S", amb.Valore("SELECT ap_conferm FROM attprevc WHERE ap_codattp = 1"))
         Assert.Equal("S", frm.dsGchi.Tables("ATTPREVC").Rows(0)("ap_conferm"))
         Assert.Contains("[RUNCHILD] BSCRGSOF CLSCRGSOF", msg.Testo)
-        Assert.Contains("param='APRI;" & Date.Today.Year & ";B;000000001;000000001;'", msg.Testo)
+        Assert.Contains("param='APRI;" & Date.Today.Year & ";B;000000005;000000001;'", msg.Testo)
     End Sub
 
     <Fact>
@@ -155,21 +160,6 @@ Public Class CommercialeTests
     End Sub
 
     ' Rules
-
-    <Fact>
-    Public Sub Offerta_NumeroSuccessivoPerAnnoESerie()
-        Offerta(Date.Today.Year, "B", 4, 8)
-        Offerta(Date.Today.Year, "C", 9, 8)
-        Offerta(Date.Today.Year - 1, "B", 20, 8)
-        Dim frm As FRMCSGCHI = Apri()
-        amb.AlDialogo(Of FRMCSNUOF)(Sub(f)
-                                       f.edSerie.Text = "B"
-                                       f.cmdOk.PerformClick()
-                                   End Sub)
-        frm.tlbOffertaDaChiamata_ItemClick(frm, Nothing)
-        Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testoff WHERE td_anno = @p0 AND td_serie = 'B' AND td_numord = 5 AND td_codchia = 1", Date.Today.Year))
-        Assert.Equal(4L, amb.Valore("SELECT COUNT(*) FROM testoff"))
-    End Sub
 
     <Fact>
     Public Sub Offerta_AttivitaEseguitaEsclusaERifiutata()

@@ -75,9 +75,21 @@ Public Class FRMCSGCH2Tests
 
     <Fact>
     Public Sub Avvio_ElencaLeChiamateDellOperatoreColorateSecondoPriorita()
-        Dim frm As FRMCSGCH2 = Avvia()
+        ' Not listed: a closed call (3), another operator's (4), another company's; listed: another operator's call
+        ' with an activity of this one still to do (5).
+        amb.Esegui("INSERT INTO organig (codditt, og_codorga, og_descont, og_opnome) VALUES (@p0, 2, 'Luigi Verdi', 'luigi')", Ambiente.DITTA)
+        For Each a As Object() In {New Object() {Ambiente.DITTA, 3, "C", 1}, New Object() {Ambiente.DITTA, 4, "A", 2}, New Object() {"ALTRA", 1, "A", 1}, New Object() {Ambiente.DITTA, 5, "E", 2}}
+            amb.Esegui("INSERT INTO nnchiam (codditt, op_codchia, op_codlead, op_prior, op_datchia, op_oggetto, op_codtchi, op_status, op_opinc) " &
+                       "VALUES (@p0, @p1, 7, 0, '2026-12-10 09:00:00', 'Altra', 1, @p2, @p3)", a)
+        Next
+        amb.Esegui("INSERT INTO attprevc (codditt, ap_codattp, ap_codchia, ap_opinc, ap_flevas) VALUES (@p0, 50, 5, 1, 'N')", Ambiente.DITTA)
+        Dim frm As FRMCSGCH2
+        Using msg As New Messaggi
+            frm = Avvia()
+            Assert.Empty(msg.Errori)
+        End Using
         Assert.True(frm.pnTab1.Visible)
-        Assert.Equal({1, 2}, Chiamate(frm))
+        Assert.Equal({1, 2, 5}, Chiamate(frm))
         Assert.Equal(CStr(Color.Red.ToArgb), CStr(frm.dsChia.Tables("NNCHIAM").Rows(0)!backcolor_op_prior))
         Assert.Equal(CStr(Color.LimeGreen.ToArgb), CStr(frm.dsChia.Tables("NNCHIAM").Rows(1)!backcolor_op_prior))
     End Sub
