@@ -174,18 +174,19 @@ Public Class FRMCSGCH2Tests
     End Sub
 
     <Fact>
-    Public Sub SalvaFatturaStampa_PassaLeScelteAllaFatturazione()
+    Public Sub SalvaFatturaStampa_FatturaChiudeLaChiamataEStampa()
         Dim frm As FRMCSGCH2 = Avvia()
         FinoAiRicambi(frm)
         amb.Risposte.Enqueue(DialogResult.Yes)
         Nuos("A")
         amb.AlDialogo(Of FRMCSFATT)(Sub(f) f.cmdOk.PerformClick())
+        Status("C")
         Dim strOut As String = Uscita(Sub() frm.cmdFatturaChiamata.PerformClick())
-        Assert.Contains("BSCSFICH", strOut)
         Assert.Contains("strParam='NUOV;A;" & Date.Today.Year & "; ;1;N;S;N'", strOut)
-        ' The invoicing stand-in makes nothing: the call stays open, nothing is printed.
-        Assert.Equal("A", Db("SELECT op_status FROM nnchiam WHERE op_codchia = 1"))
-        Assert.True(frm.pnTab4.Visible)
+        Assert.Equal("1", Db("SELECT tm_numdoc FROM testmag WHERE tm_tipork = 'A' AND tm_anno = @p0 AND tm_serie = ' ' AND tm_codchia = 1 AND tm_codlead = 7", Date.Today.Year))
+        Assert.Equal("C", Db("SELECT op_status FROM nnchiam WHERE op_codchia = 1"))
+        Assert.Equal("S", Db("SELECT ac_fatturato FROM attconsc WHERE ac_codattp = 10"))
+        Assert.Contains("selection {nnchiam.codditt} = 'PROVA' And {nnchiam.op_codchia} = 1 And {attconsc.ac_codattp} = 10", strOut)
     End Sub
 
     <Fact>

@@ -1,5 +1,6 @@
 ' Stand-in for the host program's menu object CLE__MENU (code look-ups, settings, licences, child
 ' programs and the report engine) and for its parameter holders CLE__CLDP, CLE__PATB, CLE__DCST, CLE__EVNT.
+' Of the child programs only the call invoicing (BSCSFICH) does work: it makes the header of the document asked for.
 Namespace SytaVan
     Public Class CLE__CLDP
         Public strNomProg As String = ""
@@ -217,9 +218,40 @@ Namespace SytaVan
             Dim s As String = "[RUNCHILD] " & strProg & " " & strClasse & " '" & strTitolo & "' ditta=" & strDitta & " dll=" & strDll & " param='" & strParam & "'"
             If oParam IsNot Nothing Then
                 s &= " cldp(nomprog=" & oParam.strNomProg & " strParam='" & oParam.strParam & "' strPar1..5=" & String.Join("|", {oParam.strPar1, oParam.strPar2, oParam.strPar3, oParam.strPar4, oParam.strPar5}) &
-                     " dPar1=" & oParam.dPar1 & " dPar2=" & oParam.dPar2 & ")"
+                     " dPar1=" & oParam.dPar1 & " dPar2=" & oParam.dPar2 & " ctlPar1=" & Righe(oParam.ctlPar1) & ")"
             End If
-            CLN__STD.Registra(s & " (not run by this host)")
+            If strProg = "BSCSFICH" AndAlso oParam IsNot Nothing AndAlso oParam.strParam.StartsWith("NUOV;") Then
+                FatturaChiamata(strDitta, oParam)
+                CLN__STD.Registra(s & " -> document " & oParam.strPar1 & "/" & oParam.dPar2 & "/" & oParam.strPar2 & "/" & oParam.dPar1)
+            Else
+                CLN__STD.Registra(s & " (not run by this host)")
+            End If
+        End Sub
+
+        ' A DataTable's rows as [col=value,...], any other value as its text.
+        Private Shared Function Righe(ByVal o As Object) As String
+            Dim dt As DataTable = TryCast(o, DataTable)
+            If dt Is Nothing Then Return CLN__STD.NTSCStr(o)
+            Return String.Join("", dt.Rows.Cast(Of DataRow).Select(Function(r) "[" & String.Join(",", dt.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName & "=" & CLN__STD.NTSCStr(r(c)))) & "]"))
+        End Function
+
+        ' BSCSFICH for "NUOV;type;year;series;call;...": a document header of the next number of type/year/series for
+        ' the call's lead and customer (the call's invoice account, else the lead's); its key is answered in
+        ' strPar1 (type), dPar2 (year), strPar2 (series), dPar1 (number). Nothing is made when the call is not found.
+        Private Sub FatturaChiamata(ByVal strDitta As String, ByVal oParam As CLE__CLDP)
+            Dim a() As String = oParam.strParam.Split(";"c)
+            Dim args() As Object = {strDitta, a(1), CInt(a(2)), a(3), CInt(a(4)), Date.Today.ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture), App.User}
+            Using cmd As IDbCommand = Comando("INSERT INTO testmag (codditt, tm_tipork, tm_anno, tm_serie, tm_numdoc, tm_datdoc, tm_conto, tm_coddest, tm_codlead, tm_codchia, tm_opnome) " &
+                    "SELECT @p0, @p1, @p2, @p3, (SELECT COALESCE(MAX(tm_numdoc), 0) + 1 FROM testmag WHERE codditt = @p0 AND tm_tipork = @p1 AND tm_anno = @p2 AND tm_serie = @p3), @p5, " &
+                    "CASE WHEN op_contofat <> 0 THEN op_contofat ELSE COALESCE(le_conto, 0) END, CASE WHEN op_contofat <> 0 THEN 0 ELSE COALESCE(le_coddest, 0) END, op_codlead, op_codchia, @p6 " &
+                    "FROM nnchiam LEFT JOIN leads ON leads.codditt = nnchiam.codditt AND le_codlead = op_codlead WHERE nnchiam.codditt = @p0 AND op_codchia = @p4", args)
+                If cmd.ExecuteNonQuery() = 0 Then Return
+            End Using
+            Dim dt As DataTable = Riempi(Nothing, "SELECT tm_tipork, tm_anno, tm_serie, tm_numdoc FROM testmag WHERE rowid = last_insert_rowid()")
+            oParam.strPar1 = CStr(dt.Rows(0)("tm_tipork"))
+            oParam.dPar2 = CDec(dt.Rows(0)("tm_anno"))
+            oParam.strPar2 = CStr(dt.Rows(0)("tm_serie"))
+            oParam.dPar1 = CDec(dt.Rows(0)("tm_numdoc"))
         End Sub
 
         ''' <summary>Returns one print job as callers read it: (0, 1) job handle, (1, 1) report file, (2, 1) its own selection formula.</summary>
