@@ -228,10 +228,12 @@ Namespace SytaVan
             End If
         End Sub
 
-        ' A DataTable's rows as [col=value,...], any other value as its text.
+        ' A DataTable's rows as [col=value,...], the account data's account, year and date, any other value as its text.
         Private Shared Function Righe(ByVal o As Object) As String
+            Dim d As CLE__DCST = TryCast(o, CLE__DCST)
+            If d IsNot Nothing Then Return "conto=" & d.lConto & ",esercizio=" & d.nEscomp & ",data=" & d.strData
             Dim dt As DataTable = TryCast(o, DataTable)
-            If dt Is Nothing Then Return CLN__STD.NTSCStr(o)
+            If dt Is Nothing Then Return Convert.ToString(o)
             Return String.Join("", dt.Rows.Cast(Of DataRow).Select(Function(r) "[" & String.Join(",", dt.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName & "=" & CLN__STD.NTSCStr(r(c)))) & "]"))
         End Function
 
