@@ -113,6 +113,23 @@ Partial Public Class CLECSGCHI
                 e.Row("ri_desint") = NTSCStr(dtt.Rows(0)("ar_desint"))
                 e.Row("ri_unmis") = NTSCStr(dtt.Rows(0)("ar_unmis"))
             End If
+        ElseIf Array.IndexOf(New String() {"ri_quant", "ri_prezzo", "ri_quantfa", "ri_prezzofa", "ri_scontfa1", "ri_scontfa2", "ri_scontfa3", "ri_scontfa4", "ri_scontfa5", "ri_scontfa6"}, e.Column.ColumnName) >= 0 Then
+            ' Value = quantity x price per ar_perqta units (the invoiced one less its six discounts), as the forms rebuild it.
+            Dim dPerqta As Decimal = NTSCDec(DbScalar("SELECT ar_perqta FROM artico WHERE codditt = @p0 AND ar_codart = @p1", strDittaCorrente, NTSCStr(e.Row("ri_codart"))))
+            If dPerqta = 0 Then Return
+            Dim bFa As Boolean = e.Column.ColumnName.Contains("fa")
+            Dim dVal As Decimal = NTSCDec(e.Row(If(bFa, "ri_quantfa", "ri_quant"))) * NTSCDec(e.Row(If(bFa, "ri_prezzofa", "ri_prezzo"))) / dPerqta
+            If bFa Then
+                For i As Integer = 1 To 6
+                    dVal = dVal / 100 * (100 - NTSCDec(e.Row("ri_scontfa" & i)))
+                Next
+            End If
+            bRicNoTrack = True
+            Try
+                e.Row(If(bFa, "ri_valorefa", "ri_valore")) = ArrDbl(dVal, New CLE__MENU(oApp).TrovaNdec(0))
+            Finally
+                bRicNoTrack = False
+            End Try
         End If
     End Sub
 
@@ -440,7 +457,7 @@ Partial Public Class CLECSGCHI
         Dim nNum As Integer
         ' The document and its link on the parts are written together, or not at all.
         RicInTrans(Sub()
-                       nNum = RicCreaDoc(False, strNuosTipork, nNuosAnno, strSer, Now, RicRighe(drs), If(bAddebita, 0, lContoScarico))
+                       nNum = RicCreaDoc(False, strNuosTipork, nNuosAnno, strSer, Today, RicRighe(drs), If(bAddebita, 0, lContoScarico))
                        If bAddebita Then
                            RicambiCollega(drs, New String() {"ri_fatturato", "ri_mmtiporkf", "ri_mmannof", "ri_mmserief", "ri_mmnumdocf"}, New Object() {"S", strNuosTipork, nNuosAnno, strSer, nNum}, "ri_mmrigaf")
                        Else
@@ -460,12 +477,8 @@ Partial Public Class CLECSGCHI
     End Function
 
     Private Function RicDataNuof() As DateTime
-        Dim dtt As DateTime = Now
-        Try
-            If NTSCStr(strNuofData).Trim <> "" Then dtt = NTSCDate(strNuofData)
-        Catch
-        End Try
-        Return If(dtt.Year < 1900, Now, dtt)
+        Dim dtt As DateTime = NTSCDate(strNuofData)
+        Return If(dtt.Year < 1900, Today, dtt)
     End Function
 
     Public Overridable Function ImpegnaRicambi(ByRef nAnno As Integer, ByRef strSerie As String, ByRef nNumord As Integer) As Boolean

@@ -25,11 +25,12 @@ Public Class RicambiTests
     End Sub
 
     ' Adds a part through the record toolbar and the grid, and saves it.
-    Private Sub NuovoRicambio(ByVal frm As FRMCSGCHI, ByVal strCodart As String, ByVal dQuant As Decimal)
+    Private Sub NuovoRicambio(ByVal frm As FRMCSGCHI, ByVal strCodart As String, ByVal dQuant As Decimal, Optional ByVal dPrezzo As Decimal = 0)
         frm.tlbRecordNuovo_ItemClick(frm, Nothing)
         Dim n As Integer = frm.grvNnricambi.FocusedRowHandle
         frm.grvNnricambi.SetRowCellValue(n, "ri_codart", strCodart)
         frm.grvNnricambi.SetRowCellValue(n, "ri_quant", dQuant)
+        frm.grvNnricambi.SetRowCellValue(n, "ri_prezzo", dPrezzo)
         frm.tlbRecordSalva_ItemClick(frm, Nothing)
     End Sub
 
@@ -107,14 +108,21 @@ Public Class RicambiTests
     Public Sub Scarico_CreaIlDocumentoDeiRicambiSelezionatiCollegaLeRigheENeImpedisceLaCancellazione()
         Using amb As New Ambiente
             Dim frm As FRMCSGCHI = Apri(amb)
-            NuovoRicambio(frm, "R1", 2)
+            NuovoRicambio(frm, "R1", 2, 6)
+            Assert.Equal(12D, CDec(amb.Valore("SELECT ri_valore FROM nnricambi WHERE ri_codart = 'R1'")))
+            For Each c As Object() In {New Object() {"ri_quantfa", 3D}, New Object() {"ri_prezzofa", 20D}, New Object() {"ri_scontfa1", 10D}}
+                frm.grvNnricambi.SetRowCellValue(frm.grvNnricambi.FocusedRowHandle, CStr(c(0)), c(1))
+            Next
+            frm.tlbRecordSalva_ItemClick(frm, Nothing)
+            Assert.Equal(54D, CDec(amb.Valore("SELECT ri_valorefa FROM nnricambi WHERE ri_codart = 'R1'")))
             NuovoRicambio(frm, "R2", 3)
             Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1")
             RispondiNuos(amb, "B", 2026, "A")
             frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
 
             Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testmag WHERE codditt = @p0 AND tm_tipork = 'B' AND tm_anno = 2026 AND tm_serie = 'A' AND tm_numdoc = 1 AND tm_codchia = 1 AND tm_conto = 101", D))
-            Assert.Equal("R1", amb.Valore("SELECT group_concat(mm_codart) FROM movmag WHERE mm_tipork = 'B' AND mm_numdoc = 1"))
+            Assert.Equal("00:00:00", amb.Valore("SELECT time(tm_datdoc) FROM testmag"))
+            Assert.Equal("R1:12", amb.Valore("SELECT group_concat(mm_codart || ':' || mm_valore) FROM movmag WHERE mm_tipork = 'B' AND mm_numdoc = 1"))
             Assert.Equal(1, Righe(amb, "ri_codart = 'R1' AND ri_scamat = 'S' AND ri_mmtipork = 'B' AND ri_mmanno = 2026 AND ri_mmserie = 'A' AND ri_mmnumdoc = 1 AND ri_mmriga = 1"))
             Assert.Equal(1, Righe(amb, "ri_codart = 'R2' AND ri_scamat = 'N' AND ri_mmanno = 0"))
             Dim drR1 As DataRow = frm.dsGchi.Tables("RICAMBI").Select("ri_codart = 'R1'")(0)
