@@ -179,15 +179,11 @@ Partial Public Class CLECSGCHI
         ComSetConferm(lCodattp, "S", Nothing)
     End Sub
 
-    ''' <summary>dtt = the lead's open offers (td_flevas = 'N'); False on error.</summary>
+    ''' <summary>dtt = the lead's open offers (td_flevas = 'N').</summary>
     Public Overridable Function CheckOfferteAperte(ByVal lCodlead As Integer, ByRef dtt As DataTable) As Boolean
-        Try
-            dtt = DbTable("TESTOFF", ComSqlOff & "WHERE codditt = @p0 AND td_codlead = @p1 AND td_flevas = 'N' ORDER BY td_anno DESC, td_numord DESC",
-                          strDittaCorrente, lCodlead)
-            Return True
-        Catch
-            Return False
-        End Try
+        dtt = DbTable("TESTOFF", ComSqlOff & "WHERE codditt = @p0 AND td_codlead = @p1 AND td_flevas = 'N' ORDER BY td_anno DESC, td_numord DESC",
+                      strDittaCorrente, lCodlead)
+        Return True
     End Function
 
     ''' <summary>After an offer was deleted: clears the offer link of the activity (0 = every linked activity of the call)

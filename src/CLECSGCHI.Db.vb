@@ -26,11 +26,7 @@ Partial Public Class CLECSGCHI
         Using cmd As IDbCommand = DbCommand(strSql, args)
             Using rd As IDataReader = cmd.ExecuteReader()
                 For i As Integer = 0 To rd.FieldCount - 1
-                    Dim t As Type = GetType(Object)
-                    Try
-                        t = rd.GetFieldType(i)
-                    Catch
-                    End Try
+                    Dim t As Type = rd.GetFieldType(i)
                     If t Is Nothing OrElse t Is GetType(Byte()) Then t = GetType(Object)
                     If t Is GetType(Long) Then t = GetType(Integer)
                     If t Is GetType(Double) Then t = GetType(Decimal)
@@ -39,12 +35,7 @@ Partial Public Class CLECSGCHI
                 While rd.Read()
                     Dim r As DataRow = dtt.NewRow()
                     For i As Integer = 0 To rd.FieldCount - 1
-                        Dim v As Object = Nothing
-                        Try
-                            v = rd.GetValue(i)
-                        Catch
-                            v = DBNull.Value
-                        End Try
+                        Dim v As Object = rd.GetValue(i)
                         If v Is Nothing OrElse v Is DBNull.Value Then
                             r(i) = DBNull.Value
                         Else

@@ -86,7 +86,6 @@ Public Class FRMCSNUOS
 
     Public Overridable Sub InitEntity(ByRef cleGchi As CLECSGCHI)
         oCleGchi = cleGchi
-        AddHandler oCleGchi.RemoteEvent, AddressOf GestisciEventiEntity
     End Sub
 
     Public Overridable Sub FRMCSNUOS_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -100,7 +99,7 @@ Public Class FRMCSNUOS
             If bCa2AddebitaRicambi Then Text = oApp.Tr(Me, 0, "Nuovo documento di addebito materiali")
             cbTipork.SelectedValue = If(strTiporkDef <> "", strTiporkDef, "B")
             edAnno.Text = NTSCStr(If(nAnnoDef <> 0, nAnnoDef, Now.Year))
-            edSerie.Text = If(strSerieDef <> "", strSerieDef, " ")
+            edSerie.Text = strSerieDef
         Catch ex As Exception
             GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
         End Try
@@ -115,7 +114,7 @@ Public Class FRMCSNUOS
             End If
             oCleGchi.strNuosTipork = NTSCStr(cbTipork.SelectedValue)
             oCleGchi.nNuosAnno = NTSCInt(edAnno.Text)
-            oCleGchi.strNuosSerie = UCase(If(edSerie.Text = "", " ", edSerie.Text))
+            oCleGchi.strNuosSerie = If(edSerie.Text.Trim = "", " ", edSerie.Text.Trim)
             Close()
         Catch ex As Exception
             GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)

@@ -229,7 +229,7 @@ Public Class RicambiTests
                        "(@p0, 'B', 2026, 'C', 5), (@p0, 'A', 2026, 'A', 9), (@p0, 'B', 2025, 'A', 4)", D)
             Dim frm As FRMCSGCHI = Apri(amb)
             Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1")
-            RispondiNuos(amb, "B", 2026, "a")
+            RispondiNuos(amb, "B", 2026, " A")
             frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
             Assert.Equal(1, Righe(amb, "ri_codart = 'R1' AND ri_mmserie = 'A' AND ri_mmnumdoc = 3"))
 
