@@ -94,7 +94,7 @@ Public Class FRMCSNUOS
             ' Values preset by the entity are the proposal; the entity's fields stay empty until OK.
             strTiporkDef = NTSCStr(oCleGchi.strNuosTipork).Trim
             nAnnoDef = oCleGchi.nNuosAnno
-            strSerieDef = NTSCStr(oCleGchi.strNuosSerie)
+            strSerieDef = NTSCStr(oCleGchi.strNuosSerie).Trim
             oCleGchi.strNuosTipork = "" : oCleGchi.nNuosAnno = 0 : oCleGchi.strNuosSerie = ""
             If bCa2AddebitaRicambi Then Text = oApp.Tr(Me, 0, "Nuovo documento di addebito materiali")
             cbTipork.SelectedValue = If(strTiporkDef <> "", strTiporkDef, "B")
