@@ -110,9 +110,10 @@ Public Class RicambiTests
             Dim frm As FRMCSGCHI = Apri(amb)
             NuovoRicambio(frm, "R1", 2, 6)
             Assert.Equal(12D, CDec(amb.Valore("SELECT ri_valore FROM nnricambi WHERE ri_codart = 'R1'")))
-            For Each c As Object() In {New Object() {"ri_quantfa", 3D}, New Object() {"ri_prezzofa", 20D}, New Object() {"ri_scontfa1", 10D}}
-                frm.grvNnricambi.SetRowCellValue(frm.grvNnricambi.FocusedRowHandle, CStr(c(0)), c(1))
-            Next
+            Dim n As Integer = frm.grvNnricambi.FocusedRowHandle
+            frm.grvNnricambi.SetRowCellValue(n, "ri_quantfa", 3D)
+            frm.grvNnricambi.SetRowCellValue(n, "ri_prezzofa", 20D)
+            frm.grvNnricambi.SetRowCellValue(n, "ri_scontfa1", 10D)
             frm.tlbRecordSalva_ItemClick(frm, Nothing)
             Assert.Equal(54D, CDec(amb.Valore("SELECT ri_valorefa FROM nnricambi WHERE ri_codart = 'R1'")))
             NuovoRicambio(frm, "R2", 3)
