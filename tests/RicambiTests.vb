@@ -107,6 +107,9 @@ Public Class RicambiTests
     <Fact>
     Public Sub Scarico_CreaIlDocumentoDeiRicambiSelezionatiCollegaLeRigheENeImpedisceLaCancellazione()
         Using amb As New Ambiente
+            ' The new document follows the last one of the same type, year and series.
+            amb.Esegui("INSERT INTO testmag (codditt, tm_tipork, tm_anno, tm_serie, tm_numdoc) VALUES (@p0, 'B', 2026, 'A', 1), (@p0, 'B', 2026, 'A', 2), " &
+                       "(@p0, 'B', 2026, 'C', 5), (@p0, 'A', 2026, 'A', 9), (@p0, 'B', 2025, 'A', 4)", D)
             Dim frm As FRMCSGCHI = Apri(amb)
             NuovoRicambio(frm, "R1", 2, 6)
             Assert.Equal(12D, CDec(amb.Valore("SELECT ri_valore FROM nnricambi WHERE ri_codart = 'R1'")))
@@ -118,16 +121,16 @@ Public Class RicambiTests
             Assert.Equal(54D, CDec(amb.Valore("SELECT ri_valorefa FROM nnricambi WHERE ri_codart = 'R1'")))
             NuovoRicambio(frm, "R2", 3)
             Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1")
-            RispondiNuos(amb, "B", 2026, "A")
+            RispondiNuos(amb, "B", 2026, " A")
             frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
 
-            Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testmag WHERE codditt = @p0 AND tm_tipork = 'B' AND tm_anno = 2026 AND tm_serie = 'A' AND tm_numdoc = 1 AND tm_codchia = 1 AND tm_conto = 101", D))
-            Assert.Equal("00:00:00", amb.Valore("SELECT time(tm_datdoc) FROM testmag"))
-            Assert.Equal("R1:12", amb.Valore("SELECT group_concat(mm_codart || ':' || mm_valore) FROM movmag WHERE mm_tipork = 'B' AND mm_numdoc = 1"))
-            Assert.Equal(1, Righe(amb, "ri_codart = 'R1' AND ri_scamat = 'S' AND ri_mmtipork = 'B' AND ri_mmanno = 2026 AND ri_mmserie = 'A' AND ri_mmnumdoc = 1 AND ri_mmriga = 1"))
+            Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testmag WHERE codditt = @p0 AND tm_tipork = 'B' AND tm_anno = 2026 AND tm_serie = 'A' AND tm_numdoc = 3 AND tm_codchia = 1 AND tm_conto = 101", D))
+            Assert.Equal("00:00:00", amb.Valore("SELECT time(tm_datdoc) FROM testmag WHERE tm_numdoc = 3"))
+            Assert.Equal("R1:12:2", amb.Valore("SELECT group_concat(mm_codart || ':' || mm_valore || ':' || mm_quant) FROM movmag WHERE mm_tipork = 'B' AND mm_anno = 2026 AND mm_serie = 'A' AND mm_numdoc = 3"))
+            Assert.Equal(1, Righe(amb, "ri_codart = 'R1' AND ri_scamat = 'S' AND ri_mmtipork = 'B' AND ri_mmanno = 2026 AND ri_mmserie = 'A' AND ri_mmnumdoc = 3 AND ri_mmriga = 1"))
             Assert.Equal(1, Righe(amb, "ri_codart = 'R2' AND ri_scamat = 'N' AND ri_mmanno = 0"))
             Dim drR1 As DataRow = frm.dsGchi.Tables("RICAMBI").Select("ri_codart = 'R1'")(0)
-            Assert.Equal(1, CInt(drR1("ri_mmnumdoc")))
+            Assert.Equal(3, CInt(drR1("ri_mmnumdoc")))
 
             frm.grvNnricambi.FocusedRowHandle = frm.dsGchi.Tables("RICAMBI").Rows.IndexOf(drR1)
             frm.grNnricambi.Focus()
@@ -135,6 +138,12 @@ Public Class RicambiTests
             frm.tlbRecordCancella_ItemClick(frm, Nothing)
             Assert.Equal(2, Righe(amb, "1 = 1"))
             Assert.Equal(2, frm.dsGchi.Tables("RICAMBI").Select("", "", DataViewRowState.CurrentRows).Length)
+
+            ' A year with no document yet starts from 1.
+            Seleziona(frm.dsGchi.Tables("RICAMBI"), "R2")
+            RispondiNuos(amb, "B", 2027, "A")
+            frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
+            Assert.Equal(1, Righe(amb, "ri_codart = 'R2' AND ri_mmanno = 2027 AND ri_mmnumdoc = 1"))
         End Using
     End Sub
 
@@ -207,38 +216,35 @@ Public Class RicambiTests
         End Using
     End Sub
 
+    ' The toolbar and menu entries a control shows, with those of their sub-menus.
+    Private Shared Function Voci(ByVal c As Control) As IEnumerable(Of ToolStripItem)
+        Return If(TypeOf c Is ToolStrip, Voci(DirectCast(c, ToolStrip).Items), c.Controls.Cast(Of Control).SelectMany(Function(x) Voci(x)))
+    End Function
+    Private Shared Function Voci(ByVal items As ToolStripItemCollection) As IEnumerable(Of ToolStripItem)
+        Return items.Cast(Of ToolStripItem).SelectMany(Function(v) {v}.Concat(If(TypeOf v Is ToolStripDropDownItem, Voci(DirectCast(v, ToolStripDropDownItem).DropDownItems), {})))
+    End Function
+
     <Fact>
     Public Sub Addebito_AnnullatoInFRMCSNUOSNonCreaDocumentiNeCollegaRighe()
         Using amb As New Ambiente
             RicambiSalvati(amb)
-            Dim frm As FRMCSGCHI = Apri(amb)
+            ' The item is shown only with the optional module (bit 128).
+            CLE__MENU.ModuliTest = 128
+            Dim frm As FRMCSGCHI
+            Try
+                frm = Apri(amb)
+            Finally
+                CLE__MENU.ModuliTest = 0
+            End Try
+            Dim t As ToolStripItem = Voci(frm).First(Function(v) v.Name = "tlbAddebitaMaterialiaCli")
+            Assert.True(t.Available)
             Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1", "R2")
             amb.AlDialogo(Of FRMCSNUOS)(Sub(f) f.cmdAnnulla.PerformClick())
-            frm.tlbAddebitaMaterialiaCli_ItemClick(frm, Nothing)
+            t.PerformClick()
             Assert.Equal(0L, amb.Valore("SELECT COUNT(*) FROM testmag"))
             Assert.Equal(0L, amb.Valore("SELECT COUNT(*) FROM movmag"))
             Assert.Equal(2, Righe(amb, "ri_fatturato = 'N' AND ri_mmannof = 0"))
             Assert.Equal("", frm.oCleGchi.strNuosTipork)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub Numerazione_IlNuovoDocumentoSegueLUltimoDelloStessoTipoAnnoESerie()
-        Using amb As New Ambiente
-            RicambiSalvati(amb)
-            amb.Esegui("INSERT INTO testmag (codditt, tm_tipork, tm_anno, tm_serie, tm_numdoc) VALUES (@p0, 'B', 2026, 'A', 1), (@p0, 'B', 2026, 'A', 2), " &
-                       "(@p0, 'B', 2026, 'C', 5), (@p0, 'A', 2026, 'A', 9), (@p0, 'B', 2025, 'A', 4)", D)
-            Dim frm As FRMCSGCHI = Apri(amb)
-            Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1")
-            RispondiNuos(amb, "B", 2026, " A")
-            frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
-            Assert.Equal(1, Righe(amb, "ri_codart = 'R1' AND ri_mmserie = 'A' AND ri_mmnumdoc = 3"))
-
-            Seleziona(frm.dsGchi.Tables("RICAMBI"), "R2")
-            RispondiNuos(amb, "B", 2027, "A")
-            frm.tlbScaricaRicambi_ItemClick(frm, Nothing)
-            Assert.Equal(1, Righe(amb, "ri_codart = 'R2' AND ri_mmanno = 2027 AND ri_mmnumdoc = 1"))
-            Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM movmag WHERE mm_anno = 2026 AND mm_serie = 'A' AND mm_numdoc = 3 AND mm_codart = 'R1' AND mm_quant = 2"))
         End Using
     End Sub
 
