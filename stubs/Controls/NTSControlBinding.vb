@@ -1,5 +1,7 @@
 ' Stand-in for the host framework's form data binding (behind CLN__STD.NTSFormAddDataBinding /
 ' NTSFormClearDataBinding): binds the NTS controls whose NTSDbField is "table.column" to a BindingSource.
+' A control shows its column again whenever the column changes in the current row; editors write back
+' themselves when they are validated or set by code (NTSTextEditBase), check boxes and combos when they change.
 Namespace SytaVan
     Public NotInheritable Class NTSControlBinding
         Private Sub New()
@@ -18,9 +20,9 @@ Namespace SytaVan
                        (dt Is Nothing OrElse dt.Columns.Contains(strCol)) Then
                         If dt IsNot Nothing Then strCol = dt.Columns(strCol).ColumnName
                         RemoveBinding(c)
-                        Dim bMode As DataSourceUpdateMode = If(TypeOf c Is NTSLabel, DataSourceUpdateMode.Never,
-                            If(TypeOf c Is NTSTextEditBase, DataSourceUpdateMode.OnValidation, DataSourceUpdateMode.OnPropertyChanged))
-                        Dim b As New Binding(strProp, bs, strCol, True, bMode)
+                        Dim bMode As DataSourceUpdateMode = If(TypeOf c Is NTSLabel OrElse TypeOf c Is NTSTextEditBase,
+                            DataSourceUpdateMode.Never, DataSourceUpdateMode.OnPropertyChanged)
+                        Dim b As New NTSBinding(strProp, bs, strCol, bMode, dt)
                         AddHandler b.Parse, AddressOf Binding_Parse
                         c.DataBindings.Add(b)
                     End If
@@ -41,7 +43,10 @@ Namespace SytaVan
             Dim strProp As String = Nothing
             FieldOf(c, strProp)
             For i As Integer = c.DataBindings.Count - 1 To 0 Step -1
-                If c.DataBindings(i).PropertyName = strProp Then c.DataBindings.RemoveAt(i)
+                If c.DataBindings(i).PropertyName = strProp Then
+                    If TypeOf c.DataBindings(i) Is NTSBinding Then DirectCast(c.DataBindings(i), NTSBinding).Stacca()
+                    c.DataBindings.RemoveAt(i)
+                End If
             Next
         End Sub
 
@@ -93,5 +98,29 @@ Namespace SytaVan
                 e.Value = Convert.ChangeType(v, t, Globalization.CultureInfo.CurrentCulture)
             End If
         End Sub
+
+        ' A binding that reads its column again when the column changes in the row its BindingSource is on.
+        Private NotInheritable Class NTSBinding
+            Inherits Binding
+            Private ReadOnly dtTabella As DataTable
+
+            Public Sub New(ByVal strProp As String, ByVal bs As BindingSource, ByVal strCol As String, ByVal bMode As DataSourceUpdateMode, ByVal dt As DataTable)
+                MyBase.New(strProp, bs, strCol, True, bMode)
+                dtTabella = dt
+                If dt IsNot Nothing Then AddHandler dt.ColumnChanged, AddressOf Tabella_ColumnChanged
+            End Sub
+
+            Public Sub Stacca()
+                If dtTabella IsNot Nothing Then RemoveHandler dtTabella.ColumnChanged, AddressOf Tabella_ColumnChanged
+            End Sub
+
+            Private Sub Tabella_ColumnChanged(ByVal sender As Object, ByVal e As DataColumnChangeEventArgs)
+                If Not String.Equals(e.Column.ColumnName, BindingMemberInfo.BindingField, StringComparison.OrdinalIgnoreCase) Then Return
+                Dim drv As DataRowView = TryCast(If(BindingManagerBase Is Nothing OrElse BindingManagerBase.Count = 0, Nothing, BindingManagerBase.Current), DataRowView)
+                If drv Is Nothing OrElse drv.Row IsNot e.Row Then Return
+                If TypeOf Control Is NTSTextEditBase AndAlso DirectCast(Control, NTSTextEditBase).bScrive Then Return
+                ReadValue()
+            End Sub
+        End Class
     End Class
 End Namespace

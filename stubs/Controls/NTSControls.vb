@@ -10,9 +10,9 @@ Imports DevExpress.XtraEditors.Repository
 Namespace SytaVan
 
 #Region "Editors"
-    ' Common text editor: EditValue is what the binding reads and writes; ValidatedAndChanged fires once the
-    ' value differs from the last accepted one, when the user leaves the control or when code sets it while
-    ' the control has no focus (after the form exists).
+    ' Common text editor: EditValue is what the binding reads and writes; a changed value is written to the bound
+    ' row and ValidatedAndChanged fires, when the user leaves the control or when code sets it while the control
+    ' has no focus (after the form exists).
     Public Class NTSTextEditBase
         Inherits TextBox
 
@@ -20,6 +20,8 @@ Namespace SytaVan
         Private strAccepted As String = ""
         Private strOldEdit As String = ""
         Private bSilent As Boolean
+        ' True while the control writes its value to the bound row (what the row shows back is not a new value).
+        Friend bScrive As Boolean
 
         Public Property NTSDbField As String = ""
         Public Property NTSOldValue As String = ""
@@ -45,7 +47,7 @@ Namespace SytaVan
                 If f Is Nothing OrElse Not f.IsHandleCreated Then
                     strAccepted = MyBase.Text
                 ElseIf Not Focused Then
-                    CheckChanged()
+                    Conferma()
                 End If
             End Set
         End Property
@@ -63,7 +65,7 @@ Namespace SytaVan
                 Finally
                     bSilent = False
                 End Try
-                strAccepted = MyBase.Text
+                If Not bScrive Then strAccepted = MyBase.Text
             End Set
         End Property
 
@@ -73,17 +75,13 @@ Namespace SytaVan
                 Return Text
             End Get
             Set(ByVal value As String)
-                Dim strPrev As String = strAccepted
                 bSilent = True
                 Try
                     Text = value
-                    For Each b As Binding In DataBindings
-                        If b.PropertyName = "EditValue" Then b.WriteValue()
-                    Next
                 Finally
                     bSilent = False
                 End Try
-                strAccepted = strPrev
+                ScriviRiga()
                 If Not Focused Then CheckChanged()
             End Set
         End Property
@@ -99,6 +97,33 @@ Namespace SytaVan
             Return Text
         End Function
 
+        ' Whether the text is a value the control takes (checked when the user leaves it).
+        Protected Overridable Function ValoreValido() As Boolean
+            Return True
+        End Function
+
+        ' Writes the value to the bound row and shows what the row then holds.
+        Private Sub ScriviRiga()
+            bScrive = True
+            Try
+                For Each b As Binding In DataBindings
+                    If b.PropertyName = "EditValue" Then
+                        b.WriteValue()
+                        b.ReadValue()
+                    End If
+                Next
+            Finally
+                bScrive = False
+            End Try
+        End Sub
+
+        ' A value that differs from the last accepted one goes to the bound row and is reported.
+        Private Sub Conferma()
+            If MyBase.Text = strAccepted Then Return
+            ScriviRiga()
+            CheckChanged()
+        End Sub
+
         Protected Sub CheckChanged()
             If MyBase.Text = strAccepted Then Return
             strOldEdit = strAccepted
@@ -111,6 +136,20 @@ Namespace SytaVan
             MyBase.OnEnter(e)
         End Sub
 
+        ' A value the control does not take is refused: the last accepted value comes back.
+        Protected Overrides Sub OnValidating(ByVal e As CancelEventArgs)
+            If Not ValoreValido() Then
+                e.Cancel = True
+                bSilent = True
+                Try
+                    Text = strAccepted
+                Finally
+                    bSilent = False
+                End Try
+            End If
+            MyBase.OnValidating(e)
+        End Sub
+
         Protected Overrides Sub OnValidated(ByVal e As EventArgs)
             bSilent = True
             Try
@@ -119,7 +158,7 @@ Namespace SytaVan
                 bSilent = False
             End Try
             MyBase.OnValidated(e)
-            CheckChanged()
+            Conferma()
         End Sub
 
         Public Sub NTSSetParamZoom(ByVal strZoom As String)
@@ -159,14 +198,14 @@ Namespace SytaVan
         End Sub
     End Class
 
-    ' Numeric editor: the text always shows the number in NTSFormat (blank or unreadable text is 0).
+    ' Numeric editor: the text always shows the number in NTSFormat (blank or unreadable text is 0); a value
+    ' outside the range given by NTSSetParam is refused as the grid's numeric columns refuse it.
     Public Class NTSTextBoxNum
         Inherits NTSTextEditBase
         Private strFormat As String = "0"
+        Private ReadOnly oColonna As New NTSGridColumn
         Public ReadOnly Property Properties As New RepositoryItemButtonEdit
         Public Property NTSDigits As Integer
-        Public Property NTSMinValue As Decimal
-        Public Property NTSMaxValue As Decimal
         Public Property NTSTabe As Integer
 
         Public Sub New()
@@ -204,10 +243,13 @@ Namespace SytaVan
         Public Sub NTSSetParam(ByVal oMenu As CLE__MENU, ByVal strCaption As String, ByVal strFormat As String, Optional ByVal nDigits As Integer = 0, Optional ByVal dMin As Decimal = 0, Optional ByVal dMax As Decimal = 0)
             NTSCaption = strCaption
             NTSDigits = nDigits
-            NTSMinValue = dMin
-            NTSMaxValue = dMax
+            oColonna.NTSSetParamNUM(oMenu, strCaption, strFormat, nDigits, dMin, dMax)
             NTSFormat = strFormat
         End Sub
+
+        Protected Overrides Function ValoreValido() As Boolean
+            Return oColonna.ValidateInput(GetValue())
+        End Function
 
         ' Code of a table (nTabe names the table the zoom looks the code up in).
         Public Sub NTSSetParamTabe(ByVal oMenu As CLE__MENU, ByVal strCaption As String, ByVal nTabe As Integer)

@@ -32,9 +32,10 @@ Namespace SytaVan
             Corrente = Me
         End Sub
 
-        ''' <summary>Translation: this host has one language, the text is returned as written.</summary>
+        ''' <summary>Translation: this host has one language, the text is returned as written without the |...| markers
+        ''' around the values put into it.</summary>
         Public Function Tr(ByVal oForm As Object, ByVal lId As Long, ByVal strText As String) As String
-            Return strText
+            Return strText?.Replace("|", "")
         End Function
 
         ' Shows a message box, or in a test takes the preset answer (and writes the message to stdout).
