@@ -184,6 +184,12 @@ Public Class RicambiTests
             Assert.Equal("Mario Rossi", strIncar)
             Assert.Equal("M002", frm.edOp_matric1.Text)
             Assert.Equal(2, frm.dsGchi.Tables("NNCHIMAT").Rows.Count)
+
+            ' Opened again and closed without a pick: the serial typed meanwhile stays.
+            Digita(frm, "edOp_matric1", "M001")
+            amb.AlDialogo(Of FRMCSDCHI)(Sub(f) f.Close())
+            frm.cmdMatric_Click(frm, Nothing)
+            Assert.Equal("M001", frm.edOp_matric1.Text)
         End Using
     End Sub
 
