@@ -40,12 +40,22 @@ Namespace SytaVan
         Public frmAuto As New DevExpress.XtraEditors.XtraForm
         Public NTSLastControlFocussed As Control
         Public NTSActiveFirstOccured As Boolean
-        ''' <summary>Set by NTSKeyDownEnterNotEmulateTabNow: the current Enter must not move to the next control.</summary>
 
         Public Event ActivatedFirst As EventHandler
 
         ' The module's forms in the order they were last shown/activated (the last one is on top).
         Private Shared ReadOnly lForms As New List(Of FRM__CHIL)
+
+        ' The framework's forms see their keys first: the forms' own F5 handlers, and F5 where none handles it opens
+        ' the standard zoom of the focused field.
+        Public Sub New()
+            KeyPreview = True
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            If e.KeyData = Keys.F5 AndAlso Not e.Handled Then NTSCallStandardZoom()
+        End Sub
 
         Protected Overrides Sub OnShown(ByVal e As EventArgs)
             InCima()
@@ -164,9 +174,34 @@ Namespace SytaVan
             Return If(c, NTSLastControlFocussed)
         End Function
 
+        ' The zoom of the table holding a field's code, by the field's bound column (the calendar code by its editor,
+        ' an activity type by its table number 268).
+        Private Shared ReadOnly dicZoomStd As New Dictionary(Of String, String) From {
+            {"op_codlead", "ZOOMLEADS"}, {"op_codart", "ZOOMARTICO"}, {"op_matric1", "ZOOMSCHEDEARTMATR"}, {"op_codtchi", "ZOOMTABTCHI"},
+            {"op_codprob", "ZOOMTABPROB"}, {"op_codperv", "ZOOMTABPERV"}, {"op_codmsos", "ZOOMTABMSOS"}, {"op_commeca", "ZOOMCOMMESS"},
+            {"op_contofat", "ZOOMANAGRA"}, {"op_codcena", "ZOOMTABCENA"}, {"op_codcfam", "ZOOMTABCFAM"}, {"edCodcal", "ZOOMCALOP"}, {"268", "ZOOMTABTACO"}}
+
+        ''' <summary>The look-up list of the table holding the focused field's code; the code chosen is written into the
+        ''' field and validated, which fills its description. A serial is listed for the article of the field's row.</summary>
         Public Sub NTSCallStandardZoom()
             Dim c As Control = NTSFindControlForZoom()
-            CLN__STD.Registra("[ZOOM] " & Name & ": no standard zoom for '" & If(c Is Nothing, "", c.Name) & "' in this host")
+            Dim ed As NTSTextEditBase = TryCast(c, NTSTextEditBase)
+            Dim strZoom As String = Nothing
+            If ed IsNot Nothing Then dicZoomStd.TryGetValue(If(TypeOf ed Is NTSTextBoxNum AndAlso CType(ed, NTSTextBoxNum).NTSTabe <> 0,
+                CStr(CType(ed, NTSTextBoxNum).NTSTabe), If(ed.NTSDbField.Contains("."), ed.NTSDbField.Split("."c)(1), ed.Name)), strZoom)
+            If strZoom Is Nothing Then
+                CLN__STD.Registra("[ZOOM] " & Name & ": no standard zoom for '" & If(c Is Nothing, "", c.Name) & "' in this host")
+                Return
+            End If
+            Dim oPar As New CLE__PATB
+            If strZoom = "ZOOMSCHEDEARTMATR" Then oPar.strTipo = "BNVEBOLL;" & CLN__STD.NTSCStr(CType(ed.DataBindings(0).BindingManagerBase.Current, DataRowView)("op_codart"))
+            NTSZOOM.strIn = ed.Text
+            NTSZOOM.ZoomStrIn(strZoom, DittaCorrente, oPar)
+            Dim strCod As String = oPar.strOut.Split(";"c)(0)
+            If strCod <> "" AndAlso strCod <> ed.Text Then
+                ed.Text = strCod
+                ValidaLastControl()
+            End If
         End Sub
 
         ''' <summary>The typed text is where the zoom starts from.</summary>

@@ -19,6 +19,7 @@ Namespace SytaVan
             Select Case strZoom
                 Case "ZOOMORGANIG", "ZOOMCALENDARIO" : strTab = "organig"
                 Case "ZOOMCHIAMATE" : strTab = "nnchiam"
+                Case "ZOOMLEADS", "ZOOMARTICO", "ZOOMANAGRA", "ZOOMCOMMESS", "ZOOMTABTCHI", "ZOOMTABPROB", "ZOOMTABPERV", "ZOOMTABMSOS", "ZOOMTABCENA", "ZOOMTABCFAM", "ZOOMTABTACO" : strTab = strZoom.Substring(4).ToLower
                 Case "ZOOMTESTATECONTRATTI" : strTab = "nncontras" : strFiltro = oPatb.strAlfpar
                 Case "ZOOMTESTATEPREPAGATI" : strTab = "nnprepag" : strFiltro = oPatb.strAlfpar
                 Case "ZOOMTESTMAG" : strTab = "testmag" : strFiltro = oPatb.strDescr
@@ -26,13 +27,12 @@ Namespace SytaVan
                 Case "ZOOMTESTOFF" : strSql = oPatb.strDescr
                 Case "ZOOMMATRICOLE" : strSql = oPatb.strCodPdc : args.Add(oPatb.lContoCF) : args.Add(CLN__STD.NTSCStr(oPatb.strCodart))
                 Case "ZOOMSCHEDEARTMATR"
-                    strTab = "nnmatrics"
                     Dim s() As String = oPatb.strTipo.Split(";"c)
+                    strTab = If(s(0) = "BNMGSCHE", "movmag", "nnmatrics")
                     If s(0) = "BNVEBOLL" AndAlso s.Length > 1 AndAlso s(1).Trim <> "" Then strFiltro = "rl_codart = @p1" : args.Add(s(1).Trim)
-                Case "ZOOMCALOP"
-                    ' the calendar header table (the one with the calendar description tb_descal)
-                    Dim dtT As DataTable = oMenu.Riempi(Nothing, "SELECT name FROM sqlite_master WHERE type = 'table' AND sql LIKE @p0", "%tb_descal%")
-                    If dtT.Rows.Count > 0 Then strTab = CStr(dtT.Rows(0)(0))
+                    ' the stock history: the movements of the request's article (fields 7-8) and serial (fields 11-12) ranges
+                    If s(0) = "BNMGSCHE" Then strFiltro = "mm_codart BETWEEN @p1 AND @p2 AND mm_matric BETWEEN @p3 AND @p4" : args.AddRange({s(7), s(8), s(11), s(12)})
+                Case "ZOOMCALOP" : strTab = "tabcale"
                 Case Else
                     Throw New ArgumentException("Zoom " & strZoom & " is not known to this host.")
             End Select
@@ -83,7 +83,7 @@ Namespace SytaVan
                     oPatb.oParam = ds
                 Case "ZOOMSCHEDEARTMATR"
                     oPatb.strOut = ""
-                    If lScelte Is Nothing Then Return
+                    If lScelte Is Nothing OrElse strTab = "movmag" Then Return
                     Dim r As DataRow = dt.Rows(lScelte(0))
                     oPatb.strOut = CLN__STD.NTSCStr(r("rl_matric")) & ";" & CLN__STD.NTSCStr(r("rl_codart")) & ";"
                 Case Else
@@ -137,8 +137,10 @@ Namespace SytaVan
                 gr.EndEdit()
                 Dim l As New List(Of Integer)
                 If bMulti Then
+                    ' the row ticked last is still in edit; a tick is stored as the column's "S" or, on Mono, as the Boolean shown
                     For i As Integer = 0 To dt.Rows.Count - 1
-                        If CLN__STD.NTSCStr(dt.Rows(i)("xx_seleziona")) = "S" Then l.Add(i)
+                        dt.Rows(i).EndEdit()
+                        If {"S", Boolean.TrueString}.Contains(CLN__STD.NTSCStr(dt.Rows(i)("xx_seleziona"))) Then l.Add(i)
                     Next
                 ElseIf gr.CurrentRow IsNot Nothing Then
                     l.Add(dt.Rows.IndexOf(CType(gr.CurrentRow.DataBoundItem, DataRowView).Row))
