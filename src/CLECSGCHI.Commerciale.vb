@@ -158,9 +158,9 @@ Partial Public Class CLECSGCHI
                                 "ORDER BY td_anno DESC, td_numord DESC", strDittaCorrente, ComLeadChiamata()))
     End Sub
 
-    ''' <summary>Query of the ZOOMTESTOFF zoom (@p0 = the company, bound by the zoom): the lead's offers not linked to any call/activity.</summary>
+    ''' <summary>Query of the ZOOMTESTOFF zoom (@p0 = the company, @p1 = the lead in lContoCF, bound by the zoom): the lead's offers not linked to any call/activity.</summary>
     Public Overridable Function GetQueryOfferteDaAgganciare(ByVal lCodlead As Integer) As String
-        Return ComSqlOff & "WHERE codditt = @p0 AND td_codlead = " & lCodlead.ToString &
+        Return ComSqlOff & "WHERE codditt = @p0 AND td_codlead = @p1" &
                " AND td_codattp = 0 AND td_codchia = 0 ORDER BY td_anno DESC, td_numord DESC"
     End Function
 

@@ -517,11 +517,12 @@ Partial Public Class CLECSGCHI
 #End Region
 
 #Region "Serial numbers"
-    ' Query of the ZOOMMATRICOLE zoom; it binds @p0 company, @p1 account (lContoCF), @p2 article (strCodart).
+    ' Query of the ZOOMMATRICOLE zoom; it binds @p0 company, @p1 account (lContoCF), @p2 article (strCodart),
+    ' @p3 destination (lCoddest, 0 = any).
     Private Function RicCondMatr(ByVal nDest As Integer) As String
         Return "SELECT rl_codart, rl_matric, rl_matrprod, COALESCE(ar_descr, '') AS ar_descr, rl_conto, rl_coddest, rl_dtrilascio FROM nnmatrics " &
             "LEFT JOIN artico ON artico.codditt = nnmatrics.codditt AND ar_codart = rl_codart " &
-            "WHERE nnmatrics.codditt = @p0 AND rl_conto = @p1" & If(nDest <> 0, " AND rl_coddest = " & nDest, "") &
+            "WHERE nnmatrics.codditt = @p0 AND rl_conto = @p1 AND (@p3 = 0 OR rl_coddest = @p3)" &
             " AND (TRIM(@p2) = '' OR rl_codart = @p2) ORDER BY rl_codart, rl_matric"
     End Function
 

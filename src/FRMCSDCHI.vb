@@ -256,6 +256,7 @@ Public Class FRMCSDCHI
 
             oParam.strCodart = strCodartTmp
             oParam.lContoCF = lConto
+            oParam.lCoddest = lCoddest
             oParam.strCodPdc = oCleGchi.GetQueryMatricoleFromContoCoddestcodart(lConto, lCoddest, strCodartTmp)
 
             NTSZOOM.ZoomStrIn("ZOOMMATRICOLE", "", oParam)

@@ -77,6 +77,7 @@ Partial Public Class FRMCSGCHI
 
       ' The quote list is limited by the lead code in edOp_codlead.
       oParAll.strDescr = oCleGchi.GetQueryOfferteDaAgganciare(CLN__STD.NTSCInt(edOp_codlead.Text))
+      oParAll.lContoCF = CLN__STD.NTSCInt(edOp_codlead.Text)
       oParAll.bFlag1 = True
 
       'Apre la libreria passandogli la query da usare

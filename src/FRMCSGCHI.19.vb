@@ -298,6 +298,7 @@ Partial Public Class FRMCSGCHI
             ' --- Preparo la Condizione di filtro specifica
             bp.strCodart = edOp_codart.Text
             bp.lContoCF = nConto
+            bp.lCoddest = nDest
             bp.strCodPdc = oCleGchi.GetQuerySelezMatricole(nConto, nDest, edOp_codart.Text)
             NTSZOOM.ZoomStrIn("ZOOMMATRICOLE", "", bp)
             oDsMatr = CType(bp.oParam, DataSet)

@@ -28,6 +28,7 @@ Namespace SytaVan
         Public strCodPdc As String = ""
         Public strOut As String = ""
         Public lContoCF As Integer
+        Public lCoddest As Integer
         Public nTipologia As Integer
         Public bFlag1 As Boolean
         Public oParam As Object

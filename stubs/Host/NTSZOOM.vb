@@ -24,8 +24,8 @@ Namespace SytaVan
                 Case "ZOOMTESTATEPREPAGATI" : strTab = "nnprepag" : strFiltro = oPatb.strAlfpar
                 Case "ZOOMTESTMAG" : strTab = "testmag" : strFiltro = oPatb.strDescr
                 Case "ZOOMTESTORD" : strTab = "testord" : strFiltro = oPatb.strDescr
-                Case "ZOOMTESTOFF" : strSql = oPatb.strDescr
-                Case "ZOOMMATRICOLE" : strSql = oPatb.strCodPdc : args.Add(oPatb.lContoCF) : args.Add(CLN__STD.NTSCStr(oPatb.strCodart))
+                Case "ZOOMTESTOFF" : strSql = oPatb.strDescr : args.Add(oPatb.lContoCF)
+                Case "ZOOMMATRICOLE" : strSql = oPatb.strCodPdc : args.Add(oPatb.lContoCF) : args.Add(CLN__STD.NTSCStr(oPatb.strCodart)) : args.Add(oPatb.lCoddest)
                 Case "ZOOMSCHEDEARTMATR"
                     Dim s() As String = oPatb.strTipo.Split(";"c)
                     strTab = If(s(0) = "BNMGSCHE", "movmag", "nnmatrics")
