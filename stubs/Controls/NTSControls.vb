@@ -26,8 +26,6 @@ Namespace SytaVan
         Public Property NTSDbField As String = ""
         Public Property NTSOldValue As String = ""
         Public Property NTSForzaVisZoom As Boolean
-        Public Property NTSCaption As String = ""
-        Public Property NTSZoomName As String = ""
 
         ' Value before the last change that raised ValidatedAndChanged (used to revert).
         Public ReadOnly Property OldEditValue As Object
@@ -161,19 +159,16 @@ Namespace SytaVan
             Conferma()
         End Sub
 
+        ' The zoom a field opens on F5: in this host always the standard zoom of its table (FRM__CHIL.NTSCallStandardZoom).
         Public Sub NTSSetParamZoom(ByVal strZoom As String)
-            NTSZoomName = If(strZoom, "")
         End Sub
     End Class
 
     Public Class NTSTextBoxStr
         Inherits NTSTextEditBase
         Public ReadOnly Property Properties As New RepositoryItemButtonEdit
-        Public Property NTSAllowEmpty As Boolean = True
 
         Public Sub NTSSetParam(ByVal oMenu As CLE__MENU, ByVal strCaption As String, Optional ByVal nMaxLen As Integer = 0, Optional ByVal bAllowEmpty As Boolean = True)
-            NTSCaption = strCaption
-            NTSAllowEmpty = bAllowEmpty
             Properties.MaxLength = nMaxLen
             If nMaxLen > 0 Then MaxLength = nMaxLen
         End Sub
@@ -182,7 +177,6 @@ Namespace SytaVan
     Public Class NTSMemoBox
         Inherits NTSTextEditBase
         Public ReadOnly Property Properties As New RepositoryItemMemoEdit
-        Public Property NTSAllowEmpty As Boolean = True
 
         Public Sub New()
             Multiline = True
@@ -191,8 +185,6 @@ Namespace SytaVan
         End Sub
 
         Public Sub NTSSetParam(ByVal oMenu As CLE__MENU, ByVal strCaption As String, ByVal nMaxLen As Integer, Optional ByVal bAllowEmpty As Boolean = True)
-            NTSCaption = strCaption
-            NTSAllowEmpty = bAllowEmpty
             Properties.MaxLength = nMaxLen
             If nMaxLen > 0 Then MaxLength = nMaxLen
         End Sub
@@ -205,7 +197,6 @@ Namespace SytaVan
         Private strFormat As String = "0"
         Private ReadOnly oColonna As New NTSGridColumn
         Public ReadOnly Property Properties As New RepositoryItemButtonEdit
-        Public Property NTSDigits As Integer
         Public Property NTSTabe As Integer
 
         Public Sub New()
@@ -241,8 +232,6 @@ Namespace SytaVan
         End Property
 
         Public Sub NTSSetParam(ByVal oMenu As CLE__MENU, ByVal strCaption As String, ByVal strFormat As String, Optional ByVal nDigits As Integer = 0, Optional ByVal dMin As Decimal = 0, Optional ByVal dMax As Decimal = 0)
-            NTSCaption = strCaption
-            NTSDigits = nDigits
             oColonna.NTSSetParamNUM(oMenu, strCaption, strFormat, nDigits, dMin, dMax)
             NTSFormat = strFormat
         End Sub
@@ -253,7 +242,6 @@ Namespace SytaVan
 
         ' Code of a table (nTabe names the table the zoom looks the code up in).
         Public Sub NTSSetParamTabe(ByVal oMenu As CLE__MENU, ByVal strCaption As String, ByVal nTabe As Integer)
-            NTSCaption = strCaption
             NTSTabe = nTabe
             NTSFormat = "0"
         End Sub
@@ -281,7 +269,6 @@ Namespace SytaVan
     Public Class NTSTextBoxData
         Inherits NTSTextEditBase
         Public ReadOnly Property Properties As New RepositoryItemButtonEdit
-        Public Property NTSAllowEmpty As Boolean = True
 
         Public ReadOnly Property TextData As Date
             Get
@@ -292,8 +279,6 @@ Namespace SytaVan
         End Property
 
         Public Sub NTSSetParam(ByVal oMenu As CLE__MENU, ByVal strCaption As String, ByVal bAllowEmpty As Boolean)
-            NTSCaption = strCaption
-            NTSAllowEmpty = bAllowEmpty
         End Sub
 
         Protected Overrides Function ValueToText(ByVal oValue As Object) As String
@@ -321,7 +306,6 @@ Namespace SytaVan
         Public ReadOnly Property NTSText As New NTSCheckBoxNTSText
         Public Property NTSCheckValue As String = "S"
         Public Property NTSUnCheckValue As String = "N"
-        Public Property NTSCaption As String = ""
 
         <Bindable(True)>
         Public Property EditValue As Object
@@ -338,7 +322,6 @@ Namespace SytaVan
         End Property
 
         Public Sub NTSSetParam(ByVal oMenu As CLE__MENU, ByVal strCaption As String, ByVal strCheckValue As String, ByVal strUnCheckValue As String)
-            NTSCaption = strCaption
             NTSCheckValue = strCheckValue
             NTSUnCheckValue = strUnCheckValue
         End Sub
@@ -359,7 +342,6 @@ Namespace SytaVan
         Inherits RadioButton
         Public ReadOnly Property Properties As New RepositoryItemCheckEdit
         Public Property NTSCheckValue As String = ""
-        Public Property NTSCaption As String = ""
 
         Public Property EditValue As Object
             Get
@@ -375,7 +357,6 @@ Namespace SytaVan
         End Property
 
         Public Sub NTSSetParam(ByVal oMenu As CLE__MENU, ByVal strCaption As String, ByVal strCheckValue As String)
-            NTSCaption = strCaption
             NTSCheckValue = strCheckValue
         End Sub
 
@@ -390,14 +371,12 @@ Namespace SytaVan
         Inherits ComboBox
         Public ReadOnly Property Properties As New RepositoryItemComboBox
         Public Property NTSDbField As String = ""
-        Public Property NTSCaption As String = ""
 
         Public Sub New()
             DropDownStyle = ComboBoxStyle.DropDownList
         End Sub
 
         Public Sub NTSSetParam(ByVal strCaption As String)
-            NTSCaption = strCaption
         End Sub
 
         ' While a code list is being bound (DataSource set before ValueMember) the value is a whole row, not a code: not raised.
