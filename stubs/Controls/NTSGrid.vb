@@ -13,7 +13,6 @@ Namespace SytaVan
         Inherits DevExpress.XtraGrid.Views.Grid.GridView
 
         Private m_oMenu As CLE__MENU
-        Private m_strCaption As String = ""
         Private m_strBackColorCol As String = ""
 
         Public Event NTSBeforeRowUpdate As RowAllowEventHandler
@@ -36,7 +35,6 @@ Namespace SytaVan
 
         Public Sub NTSSetParam(ByVal oMenu As CLE__MENU, ByVal strCaption As String)
             m_oMenu = oMenu
-            m_strCaption = strCaption
         End Sub
 
         ' The row's back colour is the ARGB value held in this column of the bound data.

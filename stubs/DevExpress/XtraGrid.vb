@@ -336,10 +336,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public ReadOnly Property OptionsFilter As New ColumnViewOptionsFilter
         Public ReadOnly Property Columns As GridColumnCollection
 
-        Public Event FocusedRowChanged As FocusedRowChangedEventHandler
-        Public Event FocusedColumnChanged As FocusedColumnChangedEventHandler
-        Public Event CellValueChanged As CellValueChangedEventHandler
-
         Public Sub New()
             Columns = New GridColumnCollection(Me)
         End Sub
@@ -452,7 +448,6 @@ Namespace DevExpress.XtraGrid.Views.Base
                 AddHandler .EditingControlShowing, AddressOf Dgv_EditingControlShowing
                 AddHandler .CellFormatting, AddressOf Dgv_CellFormatting
                 AddHandler .CellPainting, AddressOf Dgv_CellPainting
-                AddHandler .DataError, AddressOf Dgv_DataError
             End With
         End Sub
 
@@ -525,11 +520,6 @@ Namespace DevExpress.XtraGrid.Views.Base
             If c IsNot Nothing AndAlso e.RowIndex >= 0 Then c.PaintCell(e, GetRowCellValue(e.RowIndex, c.FieldName))
         End Sub
 
-        Private Sub Dgv_DataError(ByVal sender As Object, ByVal e As DataGridViewDataErrorEventArgs)
-            ' Values the cell cannot show or parse (e.g. a code missing from a combo list) are left as they are.
-            e.ThrowException = False
-        End Sub
-
         Private Sub Bs_CurrentChanged(ByVal sender As Object, ByVal e As EventArgs)
             CheckFocusedRow(False)
         End Sub
@@ -594,13 +584,10 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Sub
 
         Protected Overridable Sub OnFocusedRowChanged(ByVal e As FocusedRowChangedEventArgs)
-            RaiseEvent FocusedRowChanged(Me, e)
         End Sub
         Protected Overridable Sub OnFocusedColumnChanged(ByVal e As FocusedColumnChangedEventArgs)
-            RaiseEvent FocusedColumnChanged(Me, e)
         End Sub
         Protected Overridable Sub OnCellValueChanged(ByVal e As CellValueChangedEventArgs)
-            RaiseEvent CellValueChanged(Me, e)
         End Sub
         Protected Overridable Sub OnBeforeRowUpdate(ByVal e As RowAllowEventArgs)
         End Sub
