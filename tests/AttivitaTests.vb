@@ -125,6 +125,8 @@ Public Class AttivitaTests
             Assert.Equal(4, Conta(amb, "SELECT COUNT(*) FROM attprevc WHERE ap_codchia = @p0", CHIA))
             Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevc WHERE ap_codchia = @p0 AND date(ap_dataprev) = '2026-12-16'", CHIA))
             Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevc WHERE ap_codchia = @p0 AND ap_oraprev = 14", CHIA))
+            ' 8.30 is half past eight: 8.5 hours
+            Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevc WHERE ap_codchia = @p0 AND ap_oraprev = 8.5", CHIA))
             amb.Risposte.Enqueue(DialogResult.Yes)
             frm.tlbSalva_ItemClick(frm, Nothing)
             Assert.Equal(4, Conta(amb, "SELECT COUNT(*) FROM attprevcd d JOIN attprevc p ON p.ap_codattp = d.apd_codattp WHERE p.ap_codchia = @p0 AND d.apd_tiporiga = 'O' AND d.apd_quant = 4 AND d.apd_valore = 80", CHIA))
