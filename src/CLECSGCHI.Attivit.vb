@@ -133,6 +133,8 @@ Partial Public Class CLECSGCHI
         lNew += 1
         If ds.Tables.Contains("NNCHIAM") AndAlso ds.Tables("NNCHIAM").Rows.Count > 0 Then drC = ds.Tables("NNCHIAM").Rows(0)
 
+        bAttivitHasChanges = False
+        lAttdCodattp = 0
         bAttInterno = True
         Try
             dtt.Clear()
@@ -164,7 +166,6 @@ Partial Public Class CLECSGCHI
             bAttInterno = bOld
         End Try
         bAttNuova = True
-        bAttivitHasChanges = False
         lAttdCodattp = lNew
         Return True
     End Function
@@ -176,6 +177,11 @@ Partial Public Class CLECSGCHI
         Dim dttC As DataTable = DbTable("ATTCONSC", "SELECT * FROM attconsc WHERE codditt = @p0 AND ac_codattp = @p1", strDittaCorrente, lCodattp)
         Dim dtt As DataTable = ds.Tables("ATTIVIT")
         Dim bOld As Boolean = bAttInterno
+        ' Reset before ATTIVITD is emptied: the form's check box on ap_flevas flips during the reload and saves pending changes,
+        ' which would write this activity with no lines.
+        bAttNuova = (dttP.Rows.Count = 0)
+        bAttivitHasChanges = False
+        lAttdCodattp = 0
         bAttInterno = True
         Try
             dtt.Clear()
@@ -189,9 +195,6 @@ Partial Public Class CLECSGCHI
         Finally
             bAttInterno = bOld
         End Try
-        bAttNuova = (dttP.Rows.Count = 0)
-        bAttivitHasChanges = False
-        lAttdCodattp = 0
         Return True
     End Function
 

@@ -175,6 +175,34 @@ Public Class AttivitaTests
         End Using
     End Sub
 
+    ' An executed activity of call 5 with its executed labour line, invoiced (S) or not.
+    Private Shared Sub AttivitaEseguita(ByVal amb As Ambiente, ByVal lCodattp As Integer, ByVal lCodattc As Integer, ByVal dValorefa As Decimal, ByVal strFatturato As String)
+        AttivitaPrevista(amb, lCodattp, "")
+        amb.Esegui("UPDATE attprevc SET ap_flevas = 'S' WHERE ap_codattp = @p0", lCodattp)
+        amb.Esegui("INSERT INTO attconsc (codditt, ac_codattc, ac_codattp, ac_codchia, ac_dataesec, ac_opinc, ac_fatturato) " & _
+                   "VALUES (@p0, @p1, @p2, @p3, '2026-12-11 00:00:00', 1, @p4)", Ambiente.DITTA, lCodattc, lCodattp, CHIA, strFatturato)
+        amb.Esegui("INSERT INTO attconscd (codditt, acd_codattc, acd_codattp, acd_riga, acd_rigap, acd_tiporiga, acd_quant, acd_valorefa) " & _
+                   "VALUES (@p0, @p1, @p2, 1, 1, 'O', 2, @p3)", Ambiente.DITTA, lCodattc, lCodattp, dValorefa)
+    End Sub
+
+    <Fact>
+    Public Sub Gchi_EseguitaFatturata_RipristinoDopoLaSpuntaTolta_NonPerdeLeRighe()
+        Using amb As Ambiente = Prepara()
+            AttivitaEseguita(amb, 40, 1, 100D, "S")
+            Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;" & CHIA)
+            Pagine(frm).SelectedTabPageIndex = 1
+            Application.DoEvents()
+            frm.ckAp_flevas.Checked = False
+            Application.DoEvents()
+            Assert.Contains("risulta fatturata", msg.Testo)
+            amb.Risposte.Enqueue(DialogResult.Yes)
+            frm.tlbRecordRipristina_ItemClick(frm, Nothing)
+            Assert.True(frm.ckAp_flevas.Checked)
+            Assert.Equal(1, Conta(amb, "SELECT COUNT(*) FROM attprevcd WHERE apd_codattp = 40"))
+            Assert.Equal(1, Conta(amb, "SELECT COUNT(*) FROM attconscd WHERE acd_codattc = 1"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Regole_OreEValoriDelDettaglio()
         Using amb As Ambiente = Prepara()
