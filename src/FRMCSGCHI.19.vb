@@ -173,7 +173,7 @@ Partial Public Class FRMCSGCHI
                                     " And {attconsc.ac_codattc} = " & NTSCStr(rowsAttconsc(0)("ac_codattc"))
 
                     ' --- Calcolo il totale dell'attivita e lo iva 
-                    If Not oCleGchi.CalcolaTotaleConsAtt(dTotale, dImposta, dTotaleImposta) Then Exit Sub
+                    If Not oCleGchi.CalcolaTotaleConsAtt(dTotale, dImposta, dTotaleImposta, NTSCInt(grvVisAttprevc.NTSGetCurrentDataRow("ap_codattp"))) Then Exit Sub
 
             End Select
 

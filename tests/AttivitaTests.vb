@@ -204,6 +204,30 @@ Public Class AttivitaTests
     End Sub
 
     <Fact>
+    Public Sub Gchi_StampaConsuntivo_TotaliDellAttivitaSelezionataNellElenco()
+        Using amb As Ambiente = Prepara()
+            amb.Esegui("UPDATE tabpecs SET tb_codiva = 22")
+            amb.Esegui("INSERT INTO tabciva (codditt, tb_codciva, tb_aliq) VALUES (@p0, 22, 22)", Ambiente.DITTA)
+            AttivitaEseguita(amb, 40, 1, 50D, "N")
+            AttivitaEseguita(amb, 41, 2, 100D, "N")
+            Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;" & CHIA)
+            ' 41 is the activity last opened on tab 2, 40 the one focused in the list
+            frm.grvVisAttprevc.FocusedRowHandle = 1
+            Pagine(frm).SelectedTabPageIndex = 1
+            Application.DoEvents()
+            Pagine(frm).SelectedTabPageIndex = 0
+            frm.grvVisAttprevc.FocusedRowHandle = 0
+            amb.Risposte.Enqueue(DialogResult.Yes)
+            frm.tlbStampaConVideo_ItemClick(frm, Nothing)
+            NessunErrore()
+            Assert.Contains("{attconsc.ac_codattc} = 1", msg.Testo)
+            Assert.Contains("XX_TOTALE = 50.00", msg.Testo)
+            Assert.Contains("XX_IVA = 11.00", msg.Testo)
+            Assert.Contains("XX_TOTIVA = 61.00", msg.Testo)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Regole_OreEValoriDelDettaglio()
         Using amb As Ambiente = Prepara()
             AttivitaPrevista(amb, 40, "")
