@@ -214,7 +214,6 @@ Partial Public Class CLECSGCHI
         Dim bOld As Boolean = bAttInterno
 
         If IsDBNull(dtr!ap_dataprev) Then oApp.MsgBoxErr("Indicare la data prevista dell'attività.") : Return False
-        If Not AttdControlla(lstD) Then Return False
         dttC = DbTable("ATTCONSC", "SELECT * FROM attconsc WHERE codditt = @p0 AND ac_codattp = @p1", strDittaCorrente, lCodattp)
         If Not bEvasa AndAlso dttC.Rows.Count > 0 AndAlso NTSCStr(dttC.Rows(0)!ac_fatturato) = "S" Then
             oApp.MsgBoxErr("L'attività eseguita risulta fatturata: non è possibile annullarne l'esecuzione.")
@@ -403,10 +402,9 @@ Partial Public Class CLECSGCHI
         Return True
     End Function
 
-    ''' <summary>Checks the ATTIVITD lines and writes them with their activity when it is already stored (a new one waits for AttivitSalva).</summary>
+    ''' <summary>Writes the ATTIVITD lines with their activity when it is already stored (a new one waits for AttivitSalva).</summary>
     Public Overridable Function AttivitdSalva(ByVal bFlag As Boolean) As Boolean
         If dsShared Is Nothing OrElse Not dsShared.Tables.Contains("ATTIVIT") OrElse dsShared.Tables("ATTIVIT").Rows.Count = 0 Then Return True
-        If Not AttdControlla(AttdRighe(NTSCInt(dsShared.Tables("ATTIVIT").Rows(0)!ap_codattp))) Then Return False
         If bAttNuova OrElse Not bAttivitHasChanges Then Return True
         Return AttivitSalva(bFlag)
     End Function
@@ -823,17 +821,6 @@ Partial Public Class CLECSGCHI
             If dtr.RowState <> DataRowState.Deleted AndAlso dtr.RowState <> DataRowState.Detached Then lst.Add(dtr)
         Next
         Return lst
-    End Function
-
-    Private Function AttdControlla(ByVal lstD As List(Of DataRow)) As Boolean
-        If lstD Is Nothing Then Return True
-        For Each dtr As DataRow In lstD
-            If NTSCStr(dtr!apd_tiporiga).Trim = "" Then
-                oApp.MsgBoxErr("Indicare il tipo riga del dettaglio attività.")
-                Return False
-            End If
-        Next
-        Return True
     End Function
 #End Region
 

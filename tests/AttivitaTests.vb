@@ -203,6 +203,41 @@ Public Class AttivitaTests
         End Using
     End Sub
 
+    ' Sends a key to the activity's detail grid as if typed there.
+    Private Shared Sub Tasto(ByVal dgv As DataGridView, ByVal k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New KeyEventArgs(k)})
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub Gchi_RigaNuovaDelDettaglio_SiSalvaConNumeroEValore_VuotaNo()
+        Using amb As Ambiente = Prepara()
+            AttivitaPrevista(amb, 40, "")
+            Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;" & CHIA)
+            Pagine(frm).SelectedTabPageIndex = 1
+            Application.DoEvents()
+            Dim dgv As DataGridView = CType(Membro(frm, "grAttivitd"), Control).Controls.OfType(Of DataGridView)().First
+            Dim dttD As DataTable = frm.oCleGchi.dsShared.Tables("ATTIVITD")
+            dgv.Focus()
+            ' Down from the last line opens the new-item row; left as it came, it goes again
+            Tasto(dgv, Keys.Down)
+            Assert.Equal(2, dttD.Rows.Count)
+            Tasto(dgv, Keys.Up)
+            Assert.Equal(1, dttD.Rows.Count)
+            Tasto(dgv, Keys.Down)
+            For Each a As String() In {New String() {"xx_quant", "3"}, New String() {"apd_prezzo", "12.5"}}
+                dgv.CurrentCell = dgv(dgv.Columns(a(0)).Index, 1)
+                dgv.BeginEdit(True)
+                dgv.EditingControl.Text = a(1)
+                dgv.EndEdit()
+            Next
+            Tasto(dgv, Keys.Up)
+            NessunErrore()
+            Assert.Equal(37.5, CDbl(amb.Valore("SELECT apd_valore FROM attprevcd WHERE apd_codattp = 40 AND apd_riga = 2")))
+            Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevcd WHERE apd_codattp = 40"))
+        End Using
+    End Sub
+
     <Fact>
     Public Sub Gchi_StampaConsuntivo_TotaliDellAttivitaSelezionataNellElenco()
         Using amb As Ambiente = Prepara()

@@ -49,25 +49,16 @@ Namespace SytaVan
 
         ' Adds a row to the bound data and focuses it (strColumn: column to focus, "" = first one).
         Public Sub NTSNuovo(ByVal strColumn As String)
-            If Bs Is Nothing OrElse Not NTSAllowInsert OrElse Not Enabled OrElse Not PostRow() Then Exit Sub
-            Dim dv As DataView = TryCast(Bs.List, DataView)
-            If dv Is Nothing Then Exit Sub
-            Dim dr As DataRow = dv.Table.NewRow()
-            SuspendFocus(True)
-            Try
-                dv.Table.Rows.Add(dr)
-                For i As Integer = 0 To Bs.Count - 1
-                    If DirectCast(Bs(i), DataRowView).Row Is dr Then Bs.Position = i
-                Next
-            Finally
-                SuspendFocus(False)
-            End Try
-            bDirty = True
+            If Not NTSAllowInsert OrElse Not Enabled Then Exit Sub
             Dim c As GridColumn = If(strColumn = "", Nothing, Columns(strColumn))
             If c Is Nothing Then c = Columns.Where(Function(x) x.Visible AndAlso x.AllowEditColumn()).OrderBy(Function(x) If(x.VisibleIndex < 0, Integer.MaxValue, x.VisibleIndex)).FirstOrDefault()
-            If c IsNot Nothing Then FocusedColumn = c
-            If GridControl IsNot Nothing Then GridControl.Dgv.Focus()
+            If AggiungiRiga(c) IsNot Nothing Then bDirty = True
         End Sub
+
+        ' The new-item row is offered only where rows may be added.
+        Friend Overrides Function AllowNewItemRow() As Boolean
+            Return MyBase.AllowNewItemRow() AndAlso NTSAllowInsert AndAlso Enabled
+        End Function
 
         Private Function Conferma(ByVal bAsk As Boolean, ByVal strMsg As String) As Boolean
             If Not bAsk OrElse m_oMenu Is Nothing Then Return True

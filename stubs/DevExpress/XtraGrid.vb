@@ -1,6 +1,7 @@
 ' Stand-in for the DevExpress grid (XtraGrid: GridControl, GridView, GridColumn) used by the forms.
 ' The GridControl hosts a DataGridView built from the main view's visible columns and bound through a
-' BindingSource, so the BindingSource position is the focused row. Style-only options are just stored.
+' BindingSource, so the BindingSource position is the focused row; the views' new-item row is drawn and made by the
+' view itself (ColumnView.AllowNewItemRow). Style-only options are just stored.
 Imports System.ComponentModel
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.Base
@@ -35,6 +36,7 @@ Namespace DevExpress.XtraGrid
             With Dgv
                 .Dock = DockStyle.Fill
                 .AutoGenerateColumns = False
+                ' Mono's own new row, bound, adds and commits rows of its own accord: the view offers the new-item row.
                 .AllowUserToAddRows = False
                 .AllowUserToDeleteRows = False
                 .AllowUserToOrderColumns = False
@@ -78,7 +80,7 @@ Namespace DevExpress.XtraGrid
         Protected Overrides Sub OnValidating(ByVal e As CancelEventArgs)
             MyBase.OnValidating(e)
             Dim v As ColumnView = TryCast(m_oMainView, ColumnView)
-            If v IsNot Nothing Then v.CommitEditor()
+            If v IsNot Nothing Then v.CommitEditor() : v.TogliRigaNuova(Nothing)
         End Sub
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
@@ -331,6 +333,7 @@ Namespace DevExpress.XtraGrid.Views.Base
         Friend bDirty As Boolean
         Private m_bBuilding As Boolean, m_bSuspendFocus As Boolean
         Private m_nLastPos As Integer = -1, m_oLastRow As Object, m_oLastCol As GridColumn, m_oFocCol As GridColumn
+        Private m_drNuova As DataRow, m_aNuova As Object()
 
         Public Property ActiveFilterEnabled As Boolean = True
         Public ReadOnly Property OptionsFilter As New ColumnViewOptionsFilter
@@ -349,6 +352,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 #Region "Binding and layout"
         Friend Sub Bind()
             If bInit OrElse GridControl Is Nothing Then Exit Sub
+            TogliRigaNuova(Nothing)
             If Bs IsNot Nothing Then RemoveHandler Bs.CurrentChanged, AddressOf Bs_CurrentChanged
             Dgv.DataSource = Nothing
             Dim oSource As Object = GridControl.DataSource
@@ -448,6 +452,9 @@ Namespace DevExpress.XtraGrid.Views.Base
                 AddHandler .EditingControlShowing, AddressOf Dgv_EditingControlShowing
                 AddHandler .CellFormatting, AddressOf Dgv_CellFormatting
                 AddHandler .CellPainting, AddressOf Dgv_CellPainting
+                AddHandler .Paint, AddressOf Dgv_Paint
+                AddHandler .MouseDown, AddressOf Dgv_MouseDown
+                AddHandler .KeyDown, AddressOf Dgv_KeyDown
             End With
         End Sub
 
@@ -531,6 +538,7 @@ Namespace DevExpress.XtraGrid.Views.Base
             Dim nPos As Integer = If(Bs Is Nothing, -1, Bs.Position)
             Dim oRow As Object = If(nPos < 0, Nothing, Bs.Current)
             If Not bForce AndAlso nPos = m_nLastPos AndAlso oRow Is m_oLastRow Then Exit Sub
+            If TogliRigaNuova(oRow) Then CheckFocusedRow(bForce) : Exit Sub
             ' The row just left had edits: it is focused again while its before-update handlers run, and
             ' stays focused when they refuse it.
             If bDirty AndAlso Bs IsNot Nothing AndAlso m_nLastPos >= 0 AndAlso m_nLastPos < Bs.Count AndAlso Bs(m_nLastPos) Is m_oLastRow Then
@@ -596,6 +604,86 @@ Namespace DevExpress.XtraGrid.Views.Base
         Friend Overridable Function AllowEditRow(ByVal dr As DataRow) As Boolean
             Return True
         End Function
+#End Region
+
+#Region "New rows"
+        ' Adds a row to the bound table (its TableNewRow handlers and column defaults fill it) and focuses it, on column c
+        ' when given; Nothing when the row being left is refused.
+        Friend Function AggiungiRiga(ByVal c As GridColumn) As DataRow
+            Dim dv As DataView = If(Bs Is Nothing, Nothing, TryCast(Bs.List, DataView))
+            If dv Is Nothing OrElse Not PostRow() Then Return Nothing
+            Dim dr As DataRow = dv.Table.NewRow()
+            SuspendFocus(True)
+            Try
+                dv.Table.Rows.Add(dr)
+                For i As Integer = 0 To Bs.Count - 1
+                    If DirectCast(Bs(i), DataRowView).Row Is dr Then Bs.Position = i
+                Next
+            Finally
+                SuspendFocus(False)
+            End Try
+            If c IsNot Nothing Then FocusedColumn = c
+            GridControl.Dgv.Focus()
+            Return dr
+        End Function
+
+        ' The new-item row (GridView.OptionsView.NewItemRowPosition): drawn blank below the last row; a click on it, or Down
+        ' on the last row, adds a row. That row goes again when the focus leaves it, or the grid, with the values it was made with.
+        Friend Overridable Function AllowNewItemRow() As Boolean
+            Return False
+        End Function
+
+        Private Sub RigaNuova(ByVal c As GridColumn)
+            If Not AllowNewItemRow() OrElse (m_drNuova IsNot Nothing AndAlso GetDataRow(FocusedRowHandle) Is m_drNuova) Then Exit Sub
+            Dim dr As DataRow = AggiungiRiga(c)
+            If dr Is Nothing Then Exit Sub
+            m_drNuova = dr
+            m_aNuova = dr.ItemArray
+        End Sub
+
+        ' True when the new-item row was left unchanged and is removed (oFocus: the row focused now, Nothing = none of the grid's).
+        Friend Function TogliRigaNuova(ByVal oFocus As Object) As Boolean
+            Dim dr As DataRow = m_drNuova
+            If dr Is Nothing OrElse (TypeOf oFocus Is DataRowView AndAlso DirectCast(oFocus, DataRowView).Row Is dr) Then Return False
+            m_drNuova = Nothing
+            If dr.RowState <> DataRowState.Added OrElse Not dr.ItemArray.SequenceEqual(m_aNuova) Then Return False
+            If Dgv.IsCurrentCellInEditMode Then Dgv.CancelEdit()
+            bDirty = False
+            dr.Table.Rows.Remove(dr)
+            Return True
+        End Function
+
+        Private Function RigaNuovaRect() As Rectangle
+            If Bs Is Nothing OrElse Not AllowNewItemRow() Then Return Rectangle.Empty
+            Dim nTop As Integer = If(Dgv.ColumnHeadersVisible, Dgv.ColumnHeadersHeight, 0)
+            If Dgv.Rows.Count > 0 Then nTop = Dgv.GetRowDisplayRectangle(Dgv.Rows.Count - 1, False).Bottom
+            If nTop <= 0 Then Return Rectangle.Empty
+            Return New Rectangle(0, nTop, Dgv.ClientSize.Width, Dgv.RowTemplate.Height)
+        End Function
+
+        Private Sub Dgv_Paint(ByVal sender As Object, ByVal e As PaintEventArgs)
+            Dim rc As Rectangle = RigaNuovaRect()
+            If rc.IsEmpty Then Exit Sub
+            For Each dc As DataGridViewColumn In Dgv.Columns
+                Dim rcC As Rectangle = Dgv.GetColumnDisplayRectangle(dc.Index, False)
+                If rcC.IsEmpty Then Continue For
+                e.Graphics.FillRectangle(SystemBrushes.Window, rcC.Left, rc.Top, rcC.Width - 1, rc.Height - 1)
+                e.Graphics.DrawRectangle(SystemPens.ControlDark, rcC.Left - 1, rc.Top - 1, rcC.Width, rc.Height)
+            Next
+            If Dgv.RowHeadersVisible Then TextRenderer.DrawText(e.Graphics, "*", Dgv.Font, New Rectangle(0, rc.Top, Dgv.RowHeadersWidth, rc.Height), SystemColors.ControlText)
+        End Sub
+
+        Private Sub Dgv_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+            If Not RigaNuovaRect().Contains(e.Location) Then Exit Sub
+            Dim dc As DataGridViewColumn = Dgv.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(x) Dgv.GetColumnDisplayRectangle(x.Index, False).Contains(e.X, Dgv.ColumnHeadersHeight))
+            RigaNuova(If(dc Is Nothing, Nothing, TryCast(dc.Tag, GridColumn)))
+        End Sub
+
+        Private Sub Dgv_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+            If e.KeyCode <> Keys.Down OrElse e.Modifiers <> Keys.None OrElse Bs Is Nothing OrElse Bs.Position <> Bs.Count - 1 OrElse Not AllowNewItemRow() Then Exit Sub
+            RigaNuova(FocusedColumn)
+            e.Handled = True
+        End Sub
 #End Region
 
 #Region "Rows and cells"
@@ -725,6 +813,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 If GridControl IsNot Nothing Then GridControl.Dgv.HorizontalScrollingOffset = value
             End Set
         End Property
+
+        Friend Overrides Function AllowNewItemRow() As Boolean
+            Return OptionsView.NewItemRowPosition <> NewItemRowPosition.None
+        End Function
 
         ' Groups are shown flat (see GridColumn.Group): every row is always visible.
         Public Sub ExpandAllGroups()
