@@ -133,6 +133,8 @@ Partial Public Class CLECSGCHI
         lNew += 1
         If ds.Tables.Contains("NNCHIAM") AndAlso ds.Tables("NNCHIAM").Rows.Count > 0 Then drC = ds.Tables("NNCHIAM").Rows(0)
 
+        bAttivitHasChanges = False
+        lAttdCodattp = 0
         bAttInterno = True
         Try
             dtt.Clear()
@@ -164,7 +166,6 @@ Partial Public Class CLECSGCHI
             bAttInterno = bOld
         End Try
         bAttNuova = True
-        bAttivitHasChanges = False
         lAttdCodattp = lNew
         Return True
     End Function
@@ -176,6 +177,11 @@ Partial Public Class CLECSGCHI
         Dim dttC As DataTable = DbTable("ATTCONSC", "SELECT * FROM attconsc WHERE codditt = @p0 AND ac_codattp = @p1", strDittaCorrente, lCodattp)
         Dim dtt As DataTable = ds.Tables("ATTIVIT")
         Dim bOld As Boolean = bAttInterno
+        ' Reset before ATTIVITD is emptied: the form's check box on ap_flevas flips during the reload and saves pending changes,
+        ' which would write this activity with no lines.
+        bAttNuova = (dttP.Rows.Count = 0)
+        bAttivitHasChanges = False
+        lAttdCodattp = 0
         bAttInterno = True
         Try
             dtt.Clear()
@@ -189,9 +195,6 @@ Partial Public Class CLECSGCHI
         Finally
             bAttInterno = bOld
         End Try
-        bAttNuova = (dttP.Rows.Count = 0)
-        bAttivitHasChanges = False
-        lAttdCodattp = 0
         Return True
     End Function
 
@@ -211,7 +214,6 @@ Partial Public Class CLECSGCHI
         Dim bOld As Boolean = bAttInterno
 
         If IsDBNull(dtr!ap_dataprev) Then oApp.MsgBoxErr("Indicare la data prevista dell'attività.") : Return False
-        If Not AttdControlla(lstD) Then Return False
         dttC = DbTable("ATTCONSC", "SELECT * FROM attconsc WHERE codditt = @p0 AND ac_codattp = @p1", strDittaCorrente, lCodattp)
         If Not bEvasa AndAlso dttC.Rows.Count > 0 AndAlso NTSCStr(dttC.Rows(0)!ac_fatturato) = "S" Then
             oApp.MsgBoxErr("L'attività eseguita risulta fatturata: non è possibile annullarne l'esecuzione.")
@@ -400,10 +402,9 @@ Partial Public Class CLECSGCHI
         Return True
     End Function
 
-    ''' <summary>Checks the ATTIVITD lines and writes them with their activity when it is already stored (a new one waits for AttivitSalva).</summary>
+    ''' <summary>Writes the ATTIVITD lines with their activity when it is already stored (a new one waits for AttivitSalva).</summary>
     Public Overridable Function AttivitdSalva(ByVal bFlag As Boolean) As Boolean
         If dsShared Is Nothing OrElse Not dsShared.Tables.Contains("ATTIVIT") OrElse dsShared.Tables("ATTIVIT").Rows.Count = 0 Then Return True
-        If Not AttdControlla(AttdRighe(NTSCInt(dsShared.Tables("ATTIVIT").Rows(0)!ap_codattp))) Then Return False
         If bAttNuova OrElse Not bAttivitHasChanges Then Return True
         Return AttivitSalva(bFlag)
     End Function
@@ -429,14 +430,13 @@ Partial Public Class CLECSGCHI
         End Try
     End Sub
 
-    ''' <summary>Totals of the current executed activity (ATTIVIT): billed value of its lines and of its spare parts, VAT (TABCIVA rate of
-    ''' TABPECS.tb_codiva for the lines, of ri_codiva for the parts) and total with VAT. False (after a message) when it is not executed.</summary>
-    Public Overridable Function CalcolaTotaleConsAtt(ByRef dTotale As Decimal, ByRef dImposta As Decimal, ByRef dTotaleImposta As Decimal) As Boolean
-        Dim lCodattp As Integer = 0
+    ''' <summary>Totals of the executed activity lCodattp (0 = the current one, ATTIVIT): billed value of its lines and of its spare parts, VAT
+    ''' (TABCIVA rate of TABPECS.tb_codiva for the lines, of ri_codiva for the parts) and total with VAT. False (after a message) when it is not executed.</summary>
+    Public Overridable Function CalcolaTotaleConsAtt(ByRef dTotale As Decimal, ByRef dImposta As Decimal, ByRef dTotaleImposta As Decimal, Optional ByVal lCodattp As Integer = 0) As Boolean
         Dim dIva As Decimal = 0
         Dim dAliq As Decimal
         dTotale = 0 : dImposta = 0 : dTotaleImposta = 0
-        If dsShared.Tables("ATTIVIT").Rows.Count > 0 Then lCodattp = NTSCInt(dsShared.Tables("ATTIVIT").Rows(0)!ap_codattp)
+        If lCodattp = 0 AndAlso dsShared.Tables("ATTIVIT").Rows.Count > 0 Then lCodattp = NTSCInt(dsShared.Tables("ATTIVIT").Rows(0)!ap_codattp)
         Dim drC() As DataRow = dsShared.Tables("ATTCONSC").Select("ac_codattp = " & lCodattp)
         If drC.Length = 0 Then
             oApp.MsgBoxErr("Non esiste un'attività eseguita di cui calcolare il totale.")
@@ -821,17 +821,6 @@ Partial Public Class CLECSGCHI
             If dtr.RowState <> DataRowState.Deleted AndAlso dtr.RowState <> DataRowState.Detached Then lst.Add(dtr)
         Next
         Return lst
-    End Function
-
-    Private Function AttdControlla(ByVal lstD As List(Of DataRow)) As Boolean
-        If lstD Is Nothing Then Return True
-        For Each dtr As DataRow In lstD
-            If NTSCStr(dtr!apd_tiporiga).Trim = "" Then
-                oApp.MsgBoxErr("Indicare il tipo riga del dettaglio attività.")
-                Return False
-            End If
-        Next
-        Return True
     End Function
 #End Region
 

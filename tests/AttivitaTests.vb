@@ -125,6 +125,8 @@ Public Class AttivitaTests
             Assert.Equal(4, Conta(amb, "SELECT COUNT(*) FROM attprevc WHERE ap_codchia = @p0", CHIA))
             Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevc WHERE ap_codchia = @p0 AND date(ap_dataprev) = '2026-12-16'", CHIA))
             Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevc WHERE ap_codchia = @p0 AND ap_oraprev = 14", CHIA))
+            ' 8.30 is half past eight: 8.5 hours
+            Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevc WHERE ap_codchia = @p0 AND ap_oraprev = 8.5", CHIA))
             amb.Risposte.Enqueue(DialogResult.Yes)
             frm.tlbSalva_ItemClick(frm, Nothing)
             Assert.Equal(4, Conta(amb, "SELECT COUNT(*) FROM attprevcd d JOIN attprevc p ON p.ap_codattp = d.apd_codattp WHERE p.ap_codchia = @p0 AND d.apd_tiporiga = 'O' AND d.apd_quant = 4 AND d.apd_valore = 80", CHIA))
@@ -170,6 +172,93 @@ Public Class AttivitaTests
             NessunErrore()
             Assert.True(bChiesto)
             Assert.Contains("selection {nnchiam.codditt} = 'PROVA' And {nnchiam.op_codchia} = " & CHIA & " And {attprevc.ap_codattp} = 40", msg.Testo)
+        End Using
+    End Sub
+
+    ' An executed activity of call 5 with its executed labour line, invoiced (S) or not.
+    Private Shared Sub AttivitaEseguita(ByVal amb As Ambiente, ByVal lCodattp As Integer, ByVal lCodattc As Integer, ByVal dValorefa As Decimal, ByVal strFatturato As String)
+        AttivitaPrevista(amb, lCodattp, "")
+        amb.Esegui("UPDATE attprevc SET ap_flevas = 'S' WHERE ap_codattp = @p0", lCodattp)
+        amb.Esegui("INSERT INTO attconsc (codditt, ac_codattc, ac_codattp, ac_codchia, ac_dataesec, ac_opinc, ac_fatturato) " & _
+                   "VALUES (@p0, @p1, @p2, @p3, '2026-12-11 00:00:00', 1, @p4)", Ambiente.DITTA, lCodattc, lCodattp, CHIA, strFatturato)
+        amb.Esegui("INSERT INTO attconscd (codditt, acd_codattc, acd_codattp, acd_riga, acd_rigap, acd_tiporiga, acd_quant, acd_valorefa) " & _
+                   "VALUES (@p0, @p1, @p2, 1, 1, 'O', 2, @p3)", Ambiente.DITTA, lCodattc, lCodattp, dValorefa)
+    End Sub
+
+    <Fact>
+    Public Sub Gchi_EseguitaFatturata_RipristinoDopoLaSpuntaTolta_NonPerdeLeRighe()
+        Using amb As Ambiente = Prepara()
+            AttivitaEseguita(amb, 40, 1, 100D, "S")
+            Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;" & CHIA)
+            Pagine(frm).SelectedTabPageIndex = 1
+            Application.DoEvents()
+            frm.ckAp_flevas.Checked = False
+            Application.DoEvents()
+            Assert.Contains("risulta fatturata", msg.Testo)
+            amb.Risposte.Enqueue(DialogResult.Yes)
+            frm.tlbRecordRipristina_ItemClick(frm, Nothing)
+            Assert.True(frm.ckAp_flevas.Checked)
+            Assert.Equal(1, Conta(amb, "SELECT COUNT(*) FROM attprevcd WHERE apd_codattp = 40"))
+            Assert.Equal(1, Conta(amb, "SELECT COUNT(*) FROM attconscd WHERE acd_codattc = 1"))
+        End Using
+    End Sub
+
+    ' Sends a key to the activity's detail grid as if typed there.
+    Private Shared Sub Tasto(ByVal dgv As DataGridView, ByVal k As Keys)
+        GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New KeyEventArgs(k)})
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub Gchi_RigaNuovaDelDettaglio_SiSalvaConNumeroEValore_VuotaNo()
+        Using amb As Ambiente = Prepara()
+            AttivitaPrevista(amb, 40, "")
+            Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;" & CHIA)
+            Pagine(frm).SelectedTabPageIndex = 1
+            Application.DoEvents()
+            Dim dgv As DataGridView = CType(Membro(frm, "grAttivitd"), Control).Controls.OfType(Of DataGridView)().First
+            Dim dttD As DataTable = frm.oCleGchi.dsShared.Tables("ATTIVITD")
+            dgv.Focus()
+            ' Down from the last line opens the new-item row; left as it came, it goes again
+            Tasto(dgv, Keys.Down)
+            Assert.Equal(2, dttD.Rows.Count)
+            Tasto(dgv, Keys.Up)
+            Assert.Equal(1, dttD.Rows.Count)
+            Tasto(dgv, Keys.Down)
+            For Each a As String() In {New String() {"xx_quant", "3"}, New String() {"apd_prezzo", "12.5"}}
+                dgv.CurrentCell = dgv(dgv.Columns(a(0)).Index, 1)
+                dgv.BeginEdit(True)
+                dgv.EditingControl.Text = a(1)
+                dgv.EndEdit()
+            Next
+            Tasto(dgv, Keys.Up)
+            NessunErrore()
+            Assert.Equal(37.5, CDbl(amb.Valore("SELECT apd_valore FROM attprevcd WHERE apd_codattp = 40 AND apd_riga = 2")))
+            Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevcd WHERE apd_codattp = 40"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Gchi_StampaConsuntivo_TotaliDellAttivitaSelezionataNellElenco()
+        Using amb As Ambiente = Prepara()
+            amb.Esegui("UPDATE tabpecs SET tb_codiva = 22")
+            amb.Esegui("INSERT INTO tabciva (codditt, tb_codciva, tb_aliq) VALUES (@p0, 22, 22)", Ambiente.DITTA)
+            AttivitaEseguita(amb, 40, 1, 50D, "N")
+            AttivitaEseguita(amb, 41, 2, 100D, "N")
+            Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;" & CHIA)
+            ' 41 is the activity last opened on tab 2, 40 the one focused in the list
+            frm.grvVisAttprevc.FocusedRowHandle = 1
+            Pagine(frm).SelectedTabPageIndex = 1
+            Application.DoEvents()
+            Pagine(frm).SelectedTabPageIndex = 0
+            frm.grvVisAttprevc.FocusedRowHandle = 0
+            amb.Risposte.Enqueue(DialogResult.Yes)
+            frm.tlbStampaConVideo_ItemClick(frm, Nothing)
+            NessunErrore()
+            Assert.Contains("{attconsc.ac_codattc} = 1", msg.Testo)
+            Assert.Contains("XX_TOTALE = 50.00", msg.Testo)
+            Assert.Contains("XX_IVA = 11.00", msg.Testo)
+            Assert.Contains("XX_TOTIVA = 61.00", msg.Testo)
         End Using
     End Sub
 
