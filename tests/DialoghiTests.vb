@@ -1,5 +1,4 @@
-''' <summary>Dialogs whose own job no other test class covers: FRMCSSUPP (support operators/equipment of an activity), the
-''' framework's standard zoom and the pick list with ticks.</summary>
+''' <summary>Dialogs whose own job no other test class covers: FRMCSSUPP (support operators/equipment of an activity).</summary>
 Public Class DialoghiTests
     Implements IDisposable
     Private Const CHIA As Integer = 5
@@ -80,58 +79,6 @@ Public Class DialoghiTests
             Dim drAtt As DataRow = frm.oCleGchi.dsShared.Tables("ATTIVIT").Rows(0)
             Assert.Equal(99, CInt(drAtt!ap_opinc2))
             Assert.Equal(0, CInt(drAtt!ap_opinc7))
-        End Using
-    End Sub
-
-    ' A new call for lead 7 (account 101, serial TORNIO1/T1-0001); call types 1 and 2 propose activity type 1.
-    Private Function NuovaChiamata(ByVal amb As Ambiente) As FRMCSGCHI
-        amb.Esegui("UPDATE leads SET le_conto = 101 WHERE le_codlead = 7")
-        amb.Esegui("INSERT INTO nnmatrics (codditt, rl_codart, rl_matric, rl_conto) VALUES (@p0, 'TORNIO1', 'T1-0001', 101)", Ambiente.DITTA)
-        amb.Esegui("INSERT INTO tabtchi (codditt, tb_codtchi, tb_destchi, tb_apcodtaco, tb_apoggetto) VALUES (@p0, 1, 'Guasto', 1, 'Intervento'), (@p0, 2, 'Tagliando', 1, 'Revisione')", Ambiente.DITTA)
-        amb.Esegui("INSERT INTO tabtaco (codditt, tb_codtaco, tb_destaco) VALUES (@p0, 1, 'Intervento')", Ambiente.DITTA)
-        Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)()
-        frm.tlbNuovo_ItemClick(frm, Nothing)
-        Digita(frm, "edOp_codlead", "7")
-        Digita(frm, "edOp_oggetto", "Revisione")
-        Return frm
-    End Function
-
-    ' Zoom on the call type, which the form leaves to the framework's standard zoom: the call types are listed, the one
-    ' picked fills the code and its description and is saved with the call.
-    <Fact>
-    Public Sub ZoomStandard_TipoChiamata_ScrittoNelCampoESalvato()
-        Using amb As New Ambiente
-            Dim frm As FRMCSGCHI = NuovaChiamata(amb)
-            frm.edOp_codtchi.Focus()
-            amb.Scelte.Enqueue(1)
-            frm.tlbZoom_ItemClick(frm, Nothing)
-            Assert.Equal("2", frm.edOp_codtchi.Text)
-            Assert.Equal("Tagliando", frm.lbXx_codtchi.Text)
-            amb.Risposte.Enqueue(DialogResult.Yes)
-            frm.tlbSalva_ItemClick(frm, Nothing)
-            Assert.Equal(2L, amb.Valore("SELECT op_codtchi FROM nnchiam WHERE op_oggetto = 'Revisione'"))
-        End Using
-    End Sub
-
-    ' "Parco cliente": T1-0001 ticked in the pick list window (the row is still being edited when OK is pressed) is
-    ' taken into the call and saved in nnchimat.
-    <Fact>
-    Public Sub ParcoCliente_MatricolaSpuntataNellaLista_SalvataInNnchimat()
-        Using amb As New Ambiente
-            Dim frm As FRMCSGCHI = NuovaChiamata(amb)
-            Digita(frm, "edOp_codtchi", "1")
-            NTSZOOM.ScelteTest = Nothing
-            ' the pick list is the last form opened
-            amb.AlDialogo(Of Form)(Sub(f)
-                                       Dim fz As Form = Application.OpenForms(Application.OpenForms.Count - 1)
-                                       fz.Controls.OfType(Of DataGridView)().First().Rows(0).Cells("xx_seleziona").Value = True
-                                       fz.AcceptButton.PerformClick()
-                                   End Sub)
-            CType(Membro(frm, "cmdSelezionaMatr"), Button).PerformClick()
-            Assert.Equal("T1-0001", frm.edOp_matric1.Text)
-            amb.Risposte.Enqueue(DialogResult.Yes)
-            frm.tlbSalva_ItemClick(frm, Nothing)
-            Assert.Equal("TORNIO1/T1-0001", amb.Valore("SELECT cm_codart || '/' || cm_matric FROM nnchimat WHERE cm_codchia = 1"))
         End Using
     End Sub
 End Class

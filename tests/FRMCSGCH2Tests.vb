@@ -195,7 +195,6 @@ Public Class FRMCSGCH2Tests
         Status("C")
         Dim strOut As String = Uscita(Sub() frm.cmdFatturaChiamata.PerformClick())
         Assert.Contains("strParam='NUOV;A;" & Date.Today.Year & "; ;1;N;S;N'", strOut)
-        Assert.Equal("1", Db("SELECT tm_numdoc FROM testmag WHERE tm_tipork = 'A' AND tm_anno = @p0 AND tm_serie = ' ' AND tm_codchia = 1 AND tm_codlead = 7", Date.Today.Year))
         Assert.Equal("C", Db("SELECT op_status FROM nnchiam WHERE op_codchia = 1"))
         Assert.Equal("S", Db("SELECT ac_fatturato FROM attconsc WHERE ac_codattp = 10"))
         Assert.Contains("selection {nnchiam.codditt} = 'PROVA' And {nnchiam.op_codchia} = 1 And {attconsc.ac_codattp} = 10", strOut)

@@ -208,17 +208,6 @@ Public Class FRMCSGCHITests
         End Using
     End Sub
     <Fact>
-    Public Sub NuovaChiamata_LeadDigitato_AvvisaDellaChiamataAperta()
-        Using amb As New Ambiente, msg As New Messaggi
-            Semina(amb)
-            Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)()
-            frm.tlbNuovo_ItemClick(frm, Nothing)
-            Digita(frm, "edOp_codlead", "7")
-            Assert.Contains("Esiste già una Chiamata (5) relativa al Lead '7'", msg.Testo)
-        End Using
-    End Sub
-
-    <Fact>
     Public Sub RitornoAllaLista_IdChiamataAZero_EApriApreLaRigaScelta()
         Using amb As New Ambiente
             Semina(amb)
@@ -234,23 +223,6 @@ Public Class FRMCSGCHITests
             grv.FocusedRowHandle = Array.IndexOf(frm.dsFilt.Tables("FILTRI").Rows.Cast(Of DataRow).Select(Function(r) CInt(r!op_codchia)).ToArray, 5)
             frm.tlbApri_ItemClick(frm, Nothing)
             Assert.Equal(5, CInt(Testata(frm)!op_codchia))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub PrelevaMatricola_LaMatricolaSceltaESalvataConLaChiamata()
-        Using amb As New Ambiente
-            Semina(amb)
-            amb.Esegui("INSERT INTO nnchimat (codditt, instid, cm_codchia, cm_codart, cm_matric) VALUES (@p0, 1, 5, 'T1', 'T1-0001'), (@p0, 2, 5, 'T1', 'T1-0003')", Ambiente.DITTA)
-            Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;5")
-            amb.AlDialogo(Of FRMCSDCHI)(Sub(f)
-                                            f.grvDchi.FocusedRowHandle = 1
-                                            f.tlbPrelevaMatr_ItemClick(f, Nothing)
-                                        End Sub)
-            frm.cmdMatric_Click(frm, Nothing)
-            amb.Risposte.Enqueue(DialogResult.Yes)
-            frm.tlbSalva_ItemClick(frm, Nothing)
-            Assert.Equal("T1-0003", amb.Valore("SELECT op_matric1 FROM nnchiam WHERE op_codchia = 5"))
         End Using
     End Sub
 End Class

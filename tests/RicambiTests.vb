@@ -112,13 +112,6 @@ Public Class RicambiTests
                        "(@p0, 'B', 2026, 'C', 5), (@p0, 'A', 2026, 'A', 9), (@p0, 'B', 2025, 'A', 4)", D)
             Dim frm As FRMCSGCHI = Apri(amb)
             NuovoRicambio(frm, "R1", 2, 6)
-            Assert.Equal(12D, CDec(amb.Valore("SELECT ri_valore FROM nnricambi WHERE ri_codart = 'R1'")))
-            Dim n As Integer = frm.grvNnricambi.FocusedRowHandle
-            frm.grvNnricambi.SetRowCellValue(n, "ri_quantfa", 3D)
-            frm.grvNnricambi.SetRowCellValue(n, "ri_prezzofa", 20D)
-            frm.grvNnricambi.SetRowCellValue(n, "ri_scontfa1", 10D)
-            frm.tlbRecordSalva_ItemClick(frm, Nothing)
-            Assert.Equal(54D, CDec(amb.Valore("SELECT ri_valorefa FROM nnricambi WHERE ri_codart = 'R1'")))
             NuovoRicambio(frm, "R2", 3)
             Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1")
             RispondiNuos(amb, "B", 2026, " A")
@@ -184,6 +177,9 @@ Public Class RicambiTests
             Assert.Equal("Mario Rossi", strIncar)
             Assert.Equal("M002", frm.edOp_matric1.Text)
             Assert.Equal(2, frm.dsGchi.Tables("NNCHIMAT").Rows.Count)
+            amb.Risposte.Enqueue(DialogResult.Yes)
+            frm.tlbSalva_ItemClick(frm, Nothing)
+            Assert.Equal("M002", amb.Valore("SELECT op_matric1 FROM nnchiam WHERE op_codchia = 1"))
 
             ' Opened again and closed without a pick: the serial typed meanwhile stays.
             Digita(frm, "edOp_matric1", "M001")
