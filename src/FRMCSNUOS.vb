@@ -114,7 +114,7 @@ Public Class FRMCSNUOS
             End If
             oCleGchi.strNuosTipork = NTSCStr(cbTipork.SelectedValue)
             oCleGchi.nNuosAnno = NTSCInt(edAnno.Text)
-            oCleGchi.strNuosSerie = If(edSerie.Text.Trim = "", " ", edSerie.Text.Trim)
+            oCleGchi.strNuosSerie = If(edSerie.Text.Trim = "", " ", UCase(edSerie.Text.Trim))
             Close()
         Catch ex As Exception
             GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)

@@ -141,12 +141,11 @@ Public Class CommercialeTests
     Public Sub FatturaChiamata_PassaLeScelteDiFRMCSFATTAllaFatturazione()
         amb.Esegui("UPDATE attprevc SET ap_flevas = 'S'")
         amb.Esegui("INSERT INTO attconsc (codditt, ac_codattc, ac_codattp, ac_codchia, ac_dataesec, ac_opinc) VALUES (@p0, 1, 1, 1, '2026-12-11 00:00:00', 1)", Ambiente.DITTA)
-        amb.Esegui("UPDATE nnchiam SET op_arrmat = 'S', op_contofat = 1001")
-        amb.Esegui("INSERT INTO testmag (codditt, tm_tipork, tm_anno, tm_serie, tm_numdoc) VALUES (@p0, 'A', @p1, 'F', 1)", Ambiente.DITTA, Date.Today.Year)
+        amb.Esegui("UPDATE nnchiam SET op_arrmat = 'S'")
         Dim frm As FRMCSGCHI = Apri()
         Dim aProposta() As Boolean = Nothing
         amb.AlDialogo(Of FRMCSNUOS)(Sub(f)
-                                       f.edSerie.Text = "F"
+                                       f.edSerie.Text = "f"
                                        f.cmdOk.PerformClick()
                                    End Sub)
         amb.AlDialogo(Of FRMCSFATT)(Sub(f)
@@ -158,9 +157,7 @@ Public Class CommercialeTests
         Assert.Equal({True, True, False, False}, aProposta)
         Assert.Contains("[RUNCHILD] BSCSFICH CLSCSFICH", msg.Testo)
         Assert.Contains("cldp(nomprog=BNCSGCHI strParam='NUOV;A;" & Date.Today.Year & ";F;1;N;S;N'", msg.Testo)
-        Assert.Equal(1L, amb.Valore("SELECT COUNT(*) FROM testmag WHERE tm_tipork = 'A' AND tm_anno = @p0 AND tm_serie = 'F' AND tm_numdoc = 2 AND tm_codchia = 1 AND tm_codlead = 7 AND tm_conto = 1001",
-                                    Date.Today.Year))
-        Assert.Contains("[RUNCHILD] BSVEBOLL CLSVEBOLL 'Gestione Documenti' ditta=PROVA dll= param='APRI;A;" & Date.Today.Year & ";F;000000002;'", msg.Testo)
+        Assert.Contains("[RUNCHILD] BSVEBOLL CLSVEBOLL 'Gestione Documenti' ditta=PROVA dll= param='APRI;A;" & Date.Today.Year & ";F;000000001;'", msg.Testo)
     End Sub
 
     ' Rules

@@ -50,9 +50,8 @@ Namespace SytaVan
     Public Class CLE__MENU
         Public ReadOnly Property App As CLE__APP
         Public ReadOnly Property oCleComm As Object = Nothing
-        ''' <summary>Licensed optional modules (bit mask); 0 = none. Only a test sets them.</summary>
+        ''' <summary>Licensed optional modules (bit mask); 0 = none. Only a test sets it.</summary>
         Public Shared Property ModuliTest As Integer
-        Public Shared Property ModuliSupTest As Integer
         Private nJob As Integer
 
         Public Sub New(ByVal oApp As CLE__APP)
@@ -196,8 +195,9 @@ Namespace SytaVan
         Public Function ModuliDittaDitt(ByVal strDitta As String) As Integer
             Return ModuliTest
         End Function
+        ' Licensed supplementary modules: none.
         Public Function ModuliSupDittaDitt(ByVal strDitta As String) As Integer
-            Return ModuliSupTest
+            Return 0
         End Function
 
         ' Decimals of amounts and of unit prices, as the host's formats (FormatImporti, FormatPrzUn) show them.

@@ -174,12 +174,12 @@ Namespace SytaVan
             Return If(c, NTSLastControlFocussed)
         End Function
 
-        ' The zoom of the table holding a field's code, by the field's bound column (the calendar code by its editor,
-        ' an activity type by its table number 268).
+        ' The zoom of the table holding a field's code, by the field's bound column (an activity type by its table
+        ' number 268).
         Private Shared ReadOnly dicZoomStd As New Dictionary(Of String, String) From {
             {"op_codlead", "ZOOMLEADS"}, {"op_codart", "ZOOMARTICO"}, {"op_matric1", "ZOOMSCHEDEARTMATR"}, {"op_codtchi", "ZOOMTABTCHI"},
             {"op_codprob", "ZOOMTABPROB"}, {"op_codperv", "ZOOMTABPERV"}, {"op_codmsos", "ZOOMTABMSOS"}, {"op_commeca", "ZOOMCOMMESS"},
-            {"op_contofat", "ZOOMANAGRA"}, {"op_codcena", "ZOOMTABCENA"}, {"op_codcfam", "ZOOMTABCFAM"}, {"edCodcal", "ZOOMCALOP"}, {"268", "ZOOMTABTACO"}}
+            {"op_contofat", "ZOOMANAGRA"}, {"op_codcena", "ZOOMTABCENA"}, {"op_codcfam", "ZOOMTABCFAM"}, {"268", "ZOOMTABTACO"}}
 
         ''' <summary>The look-up list of the table holding the focused field's code; the code chosen is written into the
         ''' field and validated, which fills its description. A serial is listed for the article of the field's row.</summary>
