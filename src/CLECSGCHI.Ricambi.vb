@@ -410,10 +410,11 @@ Partial Public Class CLECSGCHI
         Return drs
     End Function
 
-    Private Function RicRighe(ByVal drs() As DataRow) As List(Of Object())
+    ' strFa "fa": the billed quantity, price and value (the charge to the customer); "": the cost side.
+    Private Function RicRighe(ByVal drs() As DataRow, Optional ByVal strFa As String = "") As List(Of Object())
         Dim lst As New List(Of Object())
         For Each dr As DataRow In drs
-            lst.Add(New Object() {dr("ri_codart"), dr("ri_descr"), dr("ri_unmis"), dr("ri_quant"), dr("ri_prezzo"), dr("ri_valore"), dr("ri_codmaga"), dr("ri_matric")})
+            lst.Add(New Object() {dr("ri_codart"), dr("ri_descr"), dr("ri_unmis"), dr("ri_quant" & strFa), dr("ri_prezzo" & strFa), dr("ri_valore" & strFa), dr("ri_codmaga"), dr("ri_matric")})
         Next
         Return lst
     End Function
@@ -457,7 +458,7 @@ Partial Public Class CLECSGCHI
         Dim nNum As Integer
         ' The document and its link on the parts are written together, or not at all.
         RicInTrans(Sub()
-                       nNum = RicCreaDoc(False, strNuosTipork, nNuosAnno, strSer, Today, RicRighe(drs), If(bAddebita, 0, lContoScarico))
+                       nNum = RicCreaDoc(False, strNuosTipork, nNuosAnno, strSer, Today, RicRighe(drs, If(bAddebita, "fa", "")), If(bAddebita, 0, lContoScarico))
                        If bAddebita Then
                            RicambiCollega(drs, New String() {"ri_fatturato", "ri_mmtiporkf", "ri_mmannof", "ri_mmserief", "ri_mmnumdocf"}, New Object() {"S", strNuosTipork, nNuosAnno, strSer, nNum}, "ri_mmrigaf")
                        Else

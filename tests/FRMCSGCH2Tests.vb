@@ -177,10 +177,14 @@ Public Class FRMCSGCH2Tests
         Dim frm As FRMCSGCH2 = Avvia()
         FinoAiRicambi(frm)
         NuovoRicambio(frm, 1D)
-        frm.grvNnricambi.NTSGetCurrentDataRow()!xx_seleziona = "S"
+        Dim dtr As DataRow = frm.grvNnricambi.NTSGetCurrentDataRow()
+        dtr!ri_quantfa = 3D : dtr!ri_prezzofa = 15D
+        dtr!xx_seleziona = "S"
         amb.Risposte.Enqueue(DialogResult.Yes)
         Nuos("A")
         frm.cmdAddebitaMateriali.PerformClick()
+        ' The customer's lines carry the billed quantity and price, not the cost side.
+        Assert.Equal("TONER:3:15", Db("SELECT group_concat(mm_codart || ':' || mm_quant || ':' || mm_prezzo) FROM movmag WHERE mm_tipork = 'A'"))
         Assert.Equal("S", Db("SELECT ri_fatturato FROM nnricambi WHERE ri_codchia = 1"))
         Assert.Equal("A", Db("SELECT ri_mmtiporkf FROM nnricambi WHERE ri_codchia = 1"))
     End Sub
