@@ -177,6 +177,8 @@ Partial Public Class CLECSGCHI
         Dim dttC As DataTable = DbTable("ATTCONSC", "SELECT * FROM attconsc WHERE codditt = @p0 AND ac_codattp = @p1", strDittaCorrente, lCodattp)
         Dim dtt As DataTable = ds.Tables("ATTIVIT")
         Dim bOld As Boolean = bAttInterno
+        ' Another activity: the current one's pending changes are stored first (a reload of the same one drops them)
+        If bAttivitHasChanges AndAlso dtt.Rows.Count > 0 AndAlso NTSCInt(dtt.Rows(0)!ap_codattp) <> lCodattp AndAlso Not AttivitSalva(False) Then Return False
         ' Reset before ATTIVITD is emptied: the form's check box on ap_flevas flips during the reload and saves pending changes,
         ' which would write this activity with no lines.
         bAttNuova = (dttP.Rows.Count = 0)
@@ -286,11 +288,11 @@ Partial Public Class CLECSGCHI
         Dim lCodattp As Integer = NTSCInt(dtr!ap_codattp)
 
         If NTSCStr(dtr!ap_flevas) = "S" OrElse NTSCInt(DbScalar("SELECT COUNT(*) FROM attconsc WHERE codditt = @p0 AND ac_codattp = @p1", strDittaCorrente, lCodattp)) > 0 Then
-            oApp.MsgBoxErr("L'attività |" & lCodattp & "| risulta eseguita: cancellazione non consentita.")
+            oApp.MsgBoxErr("L'attività " & lCodattp & " risulta eseguita: cancellazione non consentita.")
             Return False
         End If
         If (NTSCStr(dtr!ap_conferm).Trim <> "" AndAlso NTSCStr(dtr!ap_conferm) <> "N") OrElse NTSCInt(DbScalar("SELECT COUNT(*) FROM testoff WHERE codditt = @p0 AND td_codattp = @p1", strDittaCorrente, lCodattp)) > 0 Then
-            oApp.MsgBoxErr("All'attività |" & lCodattp & "| è collegata un'offerta: cancellazione non consentita.")
+            oApp.MsgBoxErr("All'attività " & lCodattp & " è collegata un'offerta: cancellazione non consentita.")
             Return False
         End If
         Dim bRicambi As Boolean = NTSCInt(DbScalar("SELECT COUNT(*) FROM nnricambi WHERE codditt = @p0 AND ri_codattp = @p1", strDittaCorrente, lCodattp)) > 0
@@ -298,7 +300,7 @@ Partial Public Class CLECSGCHI
             bRicambi = bRicambi OrElse dsShared.Tables("RICAMBI").Select("ri_codattp = " & lCodattp).Length > 0
         End If
         If bRicambi Then
-            oApp.MsgBoxErr("All'attività |" & lCodattp & "| sono collegati dei materiali: cancellazione non consentita.")
+            oApp.MsgBoxErr("All'attività " & lCodattp & " sono collegati dei materiali: cancellazione non consentita.")
             Return False
         End If
         Return True

@@ -420,9 +420,9 @@ Partial Public Class FRMCSGCHI
 					oCleGchi.RicambiSalva(True)
 				Else
 					' Any other focus on this page deletes the whole activity. The top panel's
-					' bindings are cleared first.
+					' bindings are cleared first, and added back when the delete is refused or declined.
 					NTSFormClearDataBinding(pnTabPag2Top)
-					AttivitCancella()
+					If Not AttivitCancella() Then NTSFormAddDataBinding(dcAttivit, pnTabPag2Top)
 				End If
 			End If
 

@@ -127,6 +127,10 @@ Public Class AttivitaTests
             Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevc WHERE ap_codchia = @p0 AND ap_oraprev = 14", CHIA))
             ' 8.30 is half past eight: 8.5 hours
             Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevc WHERE ap_codchia = @p0 AND ap_oraprev = 8.5", CHIA))
+            ' another activity opened before the call is saved
+            frm.grvVisAttprevc.FocusedRowHandle = 0
+            frm.grVisAttprevc_DoubleClick(frm, EventArgs.Empty)
+            Application.DoEvents()
             amb.Risposte.Enqueue(DialogResult.Yes)
             frm.tlbSalva_ItemClick(frm, Nothing)
             Assert.Equal(4, Conta(amb, "SELECT COUNT(*) FROM attprevcd d JOIN attprevc p ON p.ap_codattp = d.apd_codattp WHERE p.ap_codchia = @p0 AND d.apd_tiporiga = 'O' AND d.apd_quant = 4 AND d.apd_valore = 80", CHIA))
@@ -315,10 +319,15 @@ Public Class AttivitaTests
                 frm.tlbRecordCancella_ItemClick(frm, Nothing)
             Next
             Assert.Equal(3, Conta(amb, "SELECT COUNT(*) FROM attprevc"))
-            Assert.Contains("|40| sono collegati dei materiali", msg.Testo)
-            Assert.Contains("|41| è collegata un'offerta", msg.Testo)
-            Assert.Contains("|42| risulta eseguita", msg.Testo)
+            Assert.Contains("All'attività 40 sono collegati dei materiali", msg.Testo)
+            Assert.Contains("All'attività 41 è collegata un'offerta", msg.Testo)
+            Assert.Contains("L'attività 42 risulta eseguita", msg.Testo)
             Assert.DoesNotContain("Cancellare l'intera", msg.Testo)
+            ' the header stays bound after the refusal
+            Digita(frm, "edAp_note", "Rifiutata")
+            amb.Risposte.Enqueue(DialogResult.Yes)
+            frm.tlbSalva_ItemClick(frm, Nothing)
+            Assert.Equal("Rifiutata", amb.Valore("SELECT ap_note FROM attprevc WHERE ap_codattp = 42"))
         End Using
     End Sub
 End Class
