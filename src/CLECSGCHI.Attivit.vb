@@ -432,13 +432,12 @@ Partial Public Class CLECSGCHI
         End Try
     End Sub
 
-    ''' <summary>Totals of the executed activity lCodattp (0 = the current one, ATTIVIT): billed value of its lines and of its spare parts, VAT
+    ''' <summary>Totals of the executed activity lCodattp: billed value of its lines and of its spare parts, VAT
     ''' (TABCIVA rate of TABPECS.tb_codiva for the lines, of ri_codiva for the parts) and total with VAT. False (after a message) when it is not executed.</summary>
-    Public Overridable Function CalcolaTotaleConsAtt(ByRef dTotale As Decimal, ByRef dImposta As Decimal, ByRef dTotaleImposta As Decimal, Optional ByVal lCodattp As Integer = 0) As Boolean
+    Public Overridable Function CalcolaTotaleConsAtt(ByRef dTotale As Decimal, ByRef dImposta As Decimal, ByRef dTotaleImposta As Decimal, ByVal lCodattp As Integer) As Boolean
         Dim dIva As Decimal = 0
         Dim dAliq As Decimal
         dTotale = 0 : dImposta = 0 : dTotaleImposta = 0
-        If lCodattp = 0 AndAlso dsShared.Tables("ATTIVIT").Rows.Count > 0 Then lCodattp = NTSCInt(dsShared.Tables("ATTIVIT").Rows(0)!ap_codattp)
         Dim drC() As DataRow = dsShared.Tables("ATTCONSC").Select("ac_codattp = " & lCodattp)
         If drC.Length = 0 Then
             oApp.MsgBoxErr("Non esiste un'attività eseguita di cui calcolare il totale.")

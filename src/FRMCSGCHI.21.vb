@@ -36,7 +36,7 @@ Partial Public Class FRMCSGCHI
             ' activity's detail rows.
             lCodattp = NTSCInt(!ap_codattp)
             !ap_dataprev = NTSCStr(oCleGchi.dttAsatDate.Rows(i)!data)
-            !ap_oraprev = CDec(ConvOra60Ora100(NTSCDec(oCleGchi.dttAsatDate.Rows(i)!oriniz), 2))
+            !ap_oraprev = NTSCDec(oCleGchi.dttAsatDate.Rows(i)!oriniz)
             !xx_oraprev = NTSCDec(oCleGchi.dttAsatDate.Rows(i)!oriniz)
             ' A zero operator keeps the value set by AttivitNuovo.
             If oCleGchi.lAsatOpinc <> 0 Then !ap_opinc = oCleGchi.lAsatOpinc
