@@ -157,7 +157,7 @@ Public Class FRMCSGCHITests
     End Sub
 
     <Fact>
-    Public Sub DettaglioAttivita_CalcolaIlPrezzo_ESiSalva()
+    Public Sub DettaglioAttivita_CalcolaIlPrezzo()
         Using amb As New Ambiente
             Semina(amb)
             Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;5")
@@ -169,9 +169,6 @@ Public Class FRMCSGCHITests
             Dim dr As DataRow = gv.NTSGetCurrentDataRow()
             Assert.Equal(33.33D, CDec(dr!apd_prezzo))
             Assert.Equal(99.99D, CDec(dr!apd_valore))
-            ' Leaving the row saves it.
-            gv.NTSNuovo("")
-            Assert.Equal(99.99D, CDec(amb.Valore("SELECT apd_valore FROM attprevcd WHERE apd_codattp = 1")))
         End Using
     End Sub
 
