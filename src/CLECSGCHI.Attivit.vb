@@ -775,9 +775,9 @@ Partial Public Class CLECSGCHI
         AttdMostra(dtr)
     End Sub
 
-    ' Executed line proposed from the planned one while it has no type of its own.
+    ' Executed line proposed from the planned one while it has no type, charge type or price of its own (a line added on the grid has no type).
     Private Sub AttdPrecompila(ByVal dtr As DataRow)
-        If NTSCStr(dtr!acd_tiporiga).Trim <> "" Then Return
+        If NTSCStr(dtr!acd_tiporiga).Trim <> "" OrElse NTSCStr(dtr!acd_tipoadde).Trim <> "" OrElse NTSCDec(dtr!acd_prezzo) <> 0 OrElse NTSCDec(dtr!acd_prezzofa) <> 0 Then Return
         dtr!acd_tiporiga = dtr!apd_tiporiga
         dtr!acd_tipoadde = dtr!apd_tipoadde
         dtr!acd_prezzo = dtr!apd_prezzo

@@ -212,7 +212,7 @@ Public Class AttivitaTests
     <Fact>
     Public Sub Gchi_RigaNuovaDelDettaglio_SiSalvaConNumeroEValore_VuotaNo()
         Using amb As Ambiente = Prepara()
-            AttivitaPrevista(amb, 40, "")
+            AttivitaEseguita(amb, 40, 1, 100D, "N")
             Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;" & CHIA)
             Pagine(frm).SelectedTabPageIndex = 1
             Application.DoEvents()
@@ -222,7 +222,8 @@ Public Class AttivitaTests
             Tasto(dgv, Keys.Down)
             Tasto(dgv, Keys.Up)
             Tasto(dgv, Keys.Down)
-            For Each a As String() In {New String() {"xx_quant", "3"}, New String() {"apd_prezzo", "12.5"}}
+            For Each a As String() In {New String() {"xx_quant", "3"}, New String() {"apd_prezzo", "12.5"}, New String() {"xxx_quant", "2"},
+                                       New String() {"acd_prezzo", "25"}, New String() {"xxx_quantfa", "2"}, New String() {"acd_prezzofa", "45"}}
                 dgv.CurrentCell = dgv(dgv.Columns(a(0)).Index, 1)
                 dgv.BeginEdit(True)
                 dgv.EditingControl.Text = a(1)
@@ -231,6 +232,9 @@ Public Class AttivitaTests
             Tasto(dgv, Keys.Up)
             NessunErrore()
             Assert.Equal(37.5, CDbl(amb.Valore("SELECT apd_valore FROM attprevcd WHERE apd_codattp = 40 AND apd_riga = 2")))
+            ' the executed part keeps what was typed on the line
+            Assert.Equal(50.0, CDbl(amb.Valore("SELECT acd_valore FROM attconscd WHERE acd_codattc = 1 AND acd_riga = 2")))
+            Assert.Equal(90.0, CDbl(amb.Valore("SELECT acd_valorefa FROM attconscd WHERE acd_codattc = 1 AND acd_riga = 2")))
             Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevcd WHERE apd_codattp = 40"))
         End Using
     End Sub
