@@ -189,11 +189,26 @@ Public Class AttivitaTests
     Public Sub Gchi_EseguitaFatturata_RipristinoDopoLaSpuntaTolta_NonPerdeLeRighe()
         Using amb As Ambiente = Prepara()
             AttivitaEseguita(amb, 40, 1, 100D, "S")
+            AttivitaEseguita(amb, 41, 2, 50D, "N")
             Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;" & CHIA)
+            ' not invoiced: the tick taken off reaches the database only with Salva, Ripristina puts it back
+            frm.grvVisAttprevc.FocusedRowHandle = 1
             Pagine(frm).SelectedTabPageIndex = 1
             Application.DoEvents()
             frm.ckAp_flevas.Checked = False
             Application.DoEvents()
+            Assert.Equal(1, Conta(amb, "SELECT COUNT(*) FROM attconscd WHERE acd_codattc = 2"))
+            amb.Risposte.Enqueue(DialogResult.Yes)
+            frm.tlbRecordRipristina_ItemClick(frm, Nothing)
+            Assert.True(frm.ckAp_flevas.Checked)
+            ' invoiced: Salva refuses it
+            Pagine(frm).SelectedTabPageIndex = 0
+            frm.grvVisAttprevc.FocusedRowHandle = 0
+            Pagine(frm).SelectedTabPageIndex = 1
+            Application.DoEvents()
+            frm.ckAp_flevas.Checked = False
+            Application.DoEvents()
+            frm.tlbRecordSalva_ItemClick(frm, Nothing)
             Assert.Contains("risulta fatturata", msg.Testo)
             amb.Risposte.Enqueue(DialogResult.Yes)
             frm.tlbRecordRipristina_ItemClick(frm, Nothing)

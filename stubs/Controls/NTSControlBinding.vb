@@ -1,7 +1,7 @@
 ' Stand-in for the host framework's form data binding (behind CLN__STD.NTSFormAddDataBinding /
 ' NTSFormClearDataBinding): binds the NTS controls whose NTSDbField is "table.column" to a BindingSource.
-' A control shows its column again whenever the column changes in the current row; editors write back
-' themselves when they are validated or set by code (NTSTextEditBase), check boxes and combos when they change.
+' A control shows its column again whenever the column changes in the current row; editors and check boxes write
+' back themselves when they are validated or set by code (NTSTextEditBase, NTSCheckBox), combos when they change.
 Namespace SytaVan
     Public NotInheritable Class NTSControlBinding
         Private Sub New()
@@ -20,7 +20,7 @@ Namespace SytaVan
                        (dt Is Nothing OrElse dt.Columns.Contains(strCol)) Then
                         If dt IsNot Nothing Then strCol = dt.Columns(strCol).ColumnName
                         RemoveBinding(c)
-                        Dim bMode As DataSourceUpdateMode = If(TypeOf c Is NTSLabel OrElse TypeOf c Is NTSTextEditBase,
+                        Dim bMode As DataSourceUpdateMode = If(TypeOf c Is NTSLabel OrElse TypeOf c Is NTSTextEditBase OrElse TypeOf c Is NTSCheckBox,
                             DataSourceUpdateMode.Never, DataSourceUpdateMode.OnPropertyChanged)
                         Dim b As New NTSBinding(strProp, bs, strCol, bMode, dt)
                         AddHandler b.Parse, AddressOf Binding_Parse

@@ -298,10 +298,14 @@ Namespace SytaVan
         Public Property NTSDbField As String = ""
     End Class
 
-    ' Check box whose bound value is NTSCheckValue when checked and NTSUnCheckValue when not.
+    ' Check box whose bound value is NTSCheckValue when checked and NTSUnCheckValue when not. Like the framework's bound
+    ' editors it hands a change to the bound row after its change events (the row read back meanwhile is not shown): when it
+    ' is validated (the user leaves it), at once when code sets it while it has no focus.
     Public Class NTSCheckBox
         Inherits CheckBox
-        Public Event EditValueChanged As EventHandler
+        Private bDaScrivere As Boolean
+        Private bLegge As Boolean
+        Private bInEventi As Boolean
         Public ReadOnly Property Properties As New RepositoryItemCheckEdit
         Public ReadOnly Property NTSText As New NTSCheckBoxNTSText
         Public Property NTSCheckValue As String = "S"
@@ -313,11 +317,18 @@ Namespace SytaVan
                 Return If(Checked, NTSCheckValue, NTSUnCheckValue)
             End Get
             Set(ByVal value As Object)
-                If TypeOf value Is Boolean Then
-                    Checked = CBool(value)
-                Else
-                    Checked = value IsNot Nothing AndAlso Not IsDBNull(value) AndAlso value.ToString = NTSCheckValue
-                End If
+                If bInEventi Then Return
+                bLegge = True
+                Try
+                    If TypeOf value Is Boolean Then
+                        Checked = CBool(value)
+                    Else
+                        Checked = value IsNot Nothing AndAlso Not IsDBNull(value) AndAlso value.ToString = NTSCheckValue
+                    End If
+                Finally
+                    bLegge = False
+                End Try
+                bDaScrivere = False
             End Set
         End Property
 
@@ -326,10 +337,29 @@ Namespace SytaVan
             NTSUnCheckValue = strUnCheckValue
         End Sub
 
-        ' The bound column takes the value before the form's CheckedChanged handlers run (they may re-read the row).
         Protected Overrides Sub OnCheckedChanged(ByVal e As EventArgs)
-            RaiseEvent EditValueChanged(Me, EventArgs.Empty)
-            MyBase.OnCheckedChanged(e)
+            If bLegge Then MyBase.OnCheckedChanged(e) : Return
+            Dim bOld As Boolean = bInEventi
+            bInEventi = True
+            Try
+                MyBase.OnCheckedChanged(e)
+            Finally
+                bInEventi = bOld
+            End Try
+            bDaScrivere = True
+            If Not Focused Then ScriviRiga()
+        End Sub
+
+        Protected Overrides Sub OnValidated(ByVal e As EventArgs)
+            MyBase.OnValidated(e)
+            If bDaScrivere Then ScriviRiga()
+        End Sub
+
+        Private Sub ScriviRiga()
+            bDaScrivere = False
+            For Each b As Binding In DataBindings
+                If b.PropertyName = "EditValue" Then b.WriteValue()
+            Next
         End Sub
 
         Protected Overrides Sub OnCreateControl()
