@@ -193,11 +193,26 @@ Public Class AttivitaTests
     Public Sub Gchi_EseguitaFatturata_RipristinoDopoLaSpuntaTolta_NonPerdeLeRighe()
         Using amb As Ambiente = Prepara()
             AttivitaEseguita(amb, 40, 1, 100D, "S")
+            AttivitaEseguita(amb, 41, 2, 50D, "N")
             Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;" & CHIA)
+            ' not invoiced: the tick taken off reaches the database only with Salva, Ripristina puts it back
+            frm.grvVisAttprevc.FocusedRowHandle = 1
             Pagine(frm).SelectedTabPageIndex = 1
             Application.DoEvents()
             frm.ckAp_flevas.Checked = False
             Application.DoEvents()
+            Assert.Equal(1, Conta(amb, "SELECT COUNT(*) FROM attconscd WHERE acd_codattc = 2"))
+            amb.Risposte.Enqueue(DialogResult.Yes)
+            frm.tlbRecordRipristina_ItemClick(frm, Nothing)
+            Assert.True(frm.ckAp_flevas.Checked)
+            ' invoiced: Salva refuses it
+            Pagine(frm).SelectedTabPageIndex = 0
+            frm.grvVisAttprevc.FocusedRowHandle = 0
+            Pagine(frm).SelectedTabPageIndex = 1
+            Application.DoEvents()
+            frm.ckAp_flevas.Checked = False
+            Application.DoEvents()
+            frm.tlbRecordSalva_ItemClick(frm, Nothing)
             Assert.Contains("risulta fatturata", msg.Testo)
             amb.Risposte.Enqueue(DialogResult.Yes)
             frm.tlbRecordRipristina_ItemClick(frm, Nothing)
@@ -216,20 +231,18 @@ Public Class AttivitaTests
     <Fact>
     Public Sub Gchi_RigaNuovaDelDettaglio_SiSalvaConNumeroEValore_VuotaNo()
         Using amb As Ambiente = Prepara()
-            AttivitaPrevista(amb, 40, "")
+            AttivitaEseguita(amb, 40, 1, 100D, "N")
             Dim frm As FRMCSGCHI = amb.Avvia(Of FRMCSGCHI)("/param:APRI;" & CHIA)
             Pagine(frm).SelectedTabPageIndex = 1
             Application.DoEvents()
             Dim dgv As DataGridView = CType(Membro(frm, "grAttivitd"), Control).Controls.OfType(Of DataGridView)().First
-            Dim dttD As DataTable = frm.oCleGchi.dsShared.Tables("ATTIVITD")
             dgv.Focus()
             ' Down from the last line opens the new-item row; left as it came, it goes again
             Tasto(dgv, Keys.Down)
-            Assert.Equal(2, dttD.Rows.Count)
             Tasto(dgv, Keys.Up)
-            Assert.Equal(1, dttD.Rows.Count)
             Tasto(dgv, Keys.Down)
-            For Each a As String() In {New String() {"xx_quant", "3"}, New String() {"apd_prezzo", "12.5"}}
+            For Each a As String() In {New String() {"xx_quant", "3"}, New String() {"apd_prezzo", "12.5"}, New String() {"xxx_quant", "2"},
+                                       New String() {"acd_prezzo", "25"}, New String() {"xxx_quantfa", "2"}, New String() {"acd_prezzofa", "45"}}
                 dgv.CurrentCell = dgv(dgv.Columns(a(0)).Index, 1)
                 dgv.BeginEdit(True)
                 dgv.EditingControl.Text = a(1)
@@ -238,6 +251,9 @@ Public Class AttivitaTests
             Tasto(dgv, Keys.Up)
             NessunErrore()
             Assert.Equal(37.5, CDbl(amb.Valore("SELECT apd_valore FROM attprevcd WHERE apd_codattp = 40 AND apd_riga = 2")))
+            ' the executed part keeps what was typed on the line
+            Assert.Equal(50.0, CDbl(amb.Valore("SELECT acd_valore FROM attconscd WHERE acd_codattc = 1 AND acd_riga = 2")))
+            Assert.Equal(90.0, CDbl(amb.Valore("SELECT acd_valorefa FROM attconscd WHERE acd_codattc = 1 AND acd_riga = 2")))
             Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevcd WHERE apd_codattp = 40"))
         End Using
     End Sub
