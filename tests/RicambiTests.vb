@@ -34,6 +34,15 @@ Public Class RicambiTests
         frm.tlbRecordSalva_ItemClick(frm, Nothing)
     End Sub
 
+    ' A press of the mouse on the parts grid's new-item row ("*"), in column strCol.
+    Private Shared Sub ClicRigaNuova(ByVal frm As FRMCSGCHI, ByVal strCol As String)
+        Dim dgv As DataGridView = frm.grNnricambi.Controls.OfType(Of DataGridView)().First
+        Dim nY As Integer = If(dgv.Rows.Count = 0, dgv.ColumnHeadersHeight, dgv.GetRowDisplayRectangle(dgv.Rows.Count - 1, False).Bottom) + 2
+        Dim nX As Integer = dgv.GetColumnDisplayRectangle(dgv.Columns(strCol).Index, False).Left + 2
+        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(dgv, {New MouseEventArgs(MouseButtons.Left, 1, nX, nY, 0)})
+        Application.DoEvents()
+    End Sub
+
     Private Function Righe(ByVal amb As Ambiente, ByVal strWhere As String) As Integer
         Return CInt(amb.Valore("SELECT COUNT(*) FROM nnricambi WHERE codditt = @p0 AND ri_codchia = 1 AND " & strWhere, D))
     End Function
@@ -119,7 +128,12 @@ Public Class RicambiTests
             frm.grvNnricambi.SetRowCellValue(n, "ri_scontfa1", 10D)
             frm.tlbRecordSalva_ItemClick(frm, Nothing)
             Assert.Equal(54D, CDec(amb.Valore("SELECT ri_valorefa FROM nnricambi WHERE ri_codart = 'R1'")))
-            NuovoRicambio(frm, "R2", 3)
+            ' R2 through a press on the new-item row's "Selezione" cell: the press adds the row and ticks nothing
+            ClicRigaNuova(frm, "xx_seleziona")
+            n = frm.grvNnricambi.FocusedRowHandle
+            frm.grvNnricambi.SetRowCellValue(n, "ri_codart", "R2")
+            frm.grvNnricambi.SetRowCellValue(n, "ri_quant", 3D)
+            frm.tlbRecordSalva_ItemClick(frm, Nothing)
             Seleziona(frm.dsGchi.Tables("RICAMBI"), "R1")
             RispondiNuos(amb, "B", 2026, " A")
             frm.tlbScaricaRicambi_ItemClick(frm, Nothing)

@@ -24,7 +24,7 @@ Namespace DevExpress.XtraGrid
         Inherits UserControl
         Implements ISupportInitialize
 
-        Friend ReadOnly Dgv As New DataGridView
+        Friend ReadOnly Dgv As DataGridView = New GridDgv
         Private m_oDataSource As Object
         Private m_oMainView As BaseView
         Private m_bInit As Boolean
@@ -90,6 +90,29 @@ Namespace DevExpress.XtraGrid
             m_bInit = False
             Rebind()
         End Sub
+
+        ' Mono's DataGridView, but a press on the view's new-item row is the view's alone (Mono would go on to open an editor
+        ' on, or click, the cell then under the pointer), and the form previews the keys a cell editor wants too (Mono gives
+        ' them to the editor alone), so that the form's shortcuts, Salva riga among them, work while a cell is edited.
+        Private Class GridDgv
+            Inherits DataGridView
+
+            Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+                Dim v As ColumnView = TryCast(DirectCast(Parent, GridControl).MainView, ColumnView)
+                If v Is Nothing OrElse Not v.ClicRigaNuova(e) Then MyBase.OnMouseDown(e)
+            End Sub
+
+            Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
+                Dim ec As IDataGridViewEditingControl = TryCast(EditingControl, IDataGridViewEditingControl)
+                If m.Msg = &H100 AndAlso ec IsNot Nothing AndAlso ec.EditingControlWantsInputKey(CType(m.WParam.ToInt32(), Keys) Or ModifierKeys, False) AndAlso
+                    DirectCast(Parent, GridControl).AnteprimaTasto(m) Then Return True
+                Return MyBase.ProcessKeyPreview(m)
+            End Function
+        End Class
+
+        Private Function AnteprimaTasto(ByRef m As Message) As Boolean
+            Return MyBase.ProcessKeyPreview(m)
+        End Function
     End Class
 End Namespace
 
@@ -453,7 +476,6 @@ Namespace DevExpress.XtraGrid.Views.Base
                 AddHandler .CellFormatting, AddressOf Dgv_CellFormatting
                 AddHandler .CellPainting, AddressOf Dgv_CellPainting
                 AddHandler .Paint, AddressOf Dgv_Paint
-                AddHandler .MouseDown, AddressOf Dgv_MouseDown
                 AddHandler .KeyDown, AddressOf Dgv_KeyDown
             End With
         End Sub
@@ -634,7 +656,13 @@ Namespace DevExpress.XtraGrid.Views.Base
         End Function
 
         Private Sub RigaNuova(ByVal c As GridColumn)
-            If Not AllowNewItemRow() OrElse (m_drNuova IsNot Nothing AndAlso GetDataRow(FocusedRowHandle) Is m_drNuova) Then Exit Sub
+            If Not AllowNewItemRow() Then Exit Sub
+            ' On the new-item row still as it came, only the column moves.
+            Dim drFoc As DataRow = GetDataRow(FocusedRowHandle)
+            If drFoc IsNot Nothing AndAlso drFoc Is m_drNuova AndAlso drFoc.ItemArray.SequenceEqual(m_aNuova) Then
+                If c IsNot Nothing Then FocusedColumn = c
+                Exit Sub
+            End If
             Dim dr As DataRow = AggiungiRiga(c)
             If dr Is Nothing Then Exit Sub
             m_drNuova = dr
@@ -673,11 +701,13 @@ Namespace DevExpress.XtraGrid.Views.Base
             If Dgv.RowHeadersVisible Then TextRenderer.DrawText(e.Graphics, "*", Dgv.Font, New Rectangle(0, rc.Top, Dgv.RowHeadersWidth, rc.Height), SystemColors.ControlText)
         End Sub
 
-        Private Sub Dgv_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
-            If Not RigaNuovaRect().Contains(e.Location) Then Exit Sub
+        ' A press on the new-item row adds the row, its pressed column focused, and goes no further; False when it is elsewhere.
+        Friend Function ClicRigaNuova(ByVal e As MouseEventArgs) As Boolean
+            If Not RigaNuovaRect().Contains(e.Location) Then Return False
             Dim dc As DataGridViewColumn = Dgv.Columns.Cast(Of DataGridViewColumn).FirstOrDefault(Function(x) Dgv.GetColumnDisplayRectangle(x.Index, False).Contains(e.X, Dgv.ColumnHeadersHeight))
-            RigaNuova(If(dc Is Nothing, Nothing, TryCast(dc.Tag, GridColumn)))
-        End Sub
+            If Dgv.EndEdit() Then RigaNuova(If(dc Is Nothing, Nothing, TryCast(dc.Tag, GridColumn)))
+            Return True
+        End Function
 
         Private Sub Dgv_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
             If e.KeyCode <> Keys.Down OrElse e.Modifiers <> Keys.None OrElse Bs Is Nothing OrElse Bs.Position <> Bs.Count - 1 OrElse Not AllowNewItemRow() Then Exit Sub
