@@ -520,7 +520,7 @@ Partial Public Class CLECSGCHI
 #Region "Serial numbers"
     ' Query of the ZOOMMATRICOLE zoom; it binds @p0 company, @p1 account (lContoCF), @p2 article (strCodart),
     ' @p3 destination (lCoddest, 0 = any).
-    Private Function RicCondMatr(ByVal nDest As Integer) As String
+    Private Function RicCondMatr() As String
         Return "SELECT rl_codart, rl_matric, rl_matrprod, COALESCE(ar_descr, '') AS ar_descr, rl_conto, rl_coddest, rl_dtrilascio FROM nnmatrics " &
             "LEFT JOIN artico ON artico.codditt = nnmatrics.codditt AND ar_codart = rl_codart " &
             "WHERE nnmatrics.codditt = @p0 AND rl_conto = @p1 AND (@p3 = 0 OR rl_coddest = @p3)" &
@@ -528,11 +528,11 @@ Partial Public Class CLECSGCHI
     End Function
 
     Public Overridable Function GetQuerySelezMatricole(ByVal nConto As Integer, ByVal nDest As Integer, ByVal strCodart As String) As String
-        Return RicCondMatr(nDest)
+        Return RicCondMatr()
     End Function
 
     Public Overridable Function GetQueryMatricoleFromContoCoddestcodart(ByVal lConto As Integer, ByVal lCoddest As Integer, ByVal strCodart As String) As String
-        Return RicCondMatr(lCoddest)
+        Return RicCondMatr()
     End Function
 
     ' Serials of the register held by a customer.
