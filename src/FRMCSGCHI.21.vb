@@ -106,6 +106,8 @@ Partial Public Class FRMCSGCHI
           dtrT(0).AcceptChanges()
           dsGchi.Tables("ATTPREVCD").AcceptChanges()
         Next
+        ' Each AttivitNuovo above stored the activity before it: the last one's hours are stored here.
+        oCleGchi.AttivitSalva(False)
 
         SetStato1()
         Me.Cursor = Cursors.Default

@@ -127,8 +127,8 @@ Public Class AttivitaTests
             Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevc WHERE ap_codchia = @p0 AND ap_oraprev = 14", CHIA))
             ' 8.30 is half past eight: 8.5 hours
             Assert.Equal(2, Conta(amb, "SELECT COUNT(*) FROM attprevc WHERE ap_codchia = @p0 AND ap_oraprev = 8.5", CHIA))
-            ' another activity opened before the call is saved
-            frm.grvVisAttprevc.FocusedRowHandle = 0
+            ' the last activity made opened before the call is saved keeps its hours
+            frm.grvVisAttprevc.FocusedRowHandle = 3
             frm.grVisAttprevc_DoubleClick(frm, EventArgs.Empty)
             Application.DoEvents()
             amb.Risposte.Enqueue(DialogResult.Yes)
