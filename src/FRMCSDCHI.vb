@@ -289,7 +289,8 @@ Public Class FRMCSDCHI
                                                             "Pertanto l'importazione delle matricole NON è stata effettuata." & vbCrLf & _
                                                             "Ripetre la selezione delle matricole?")) = DialogResult.No Then Exit Sub
 
-                    Exit For
+                    tlbSelezionaMatr_ItemClick(sender, e)
+                    Exit Sub
                 End If
             Next
 

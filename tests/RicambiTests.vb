@@ -200,6 +200,21 @@ Public Class RicambiTests
             amb.AlDialogo(Of FRMCSDCHI)(Sub(f) f.Close())
             frm.cmdMatric_Click(frm, Nothing)
             Assert.Equal("M001", frm.edOp_matric1.Text)
+
+            ' With no article on the call, serials of two articles are not imported: Yes picks again.
+            Digita(frm, "edOp_codart", "")
+            Dim strImport As String = ""
+            amb.AlDialogo(Of FRMCSDCHI)(Sub(f)
+                                            amb.Scelte.Enqueue(New Integer() {0, 1})
+                                            amb.Scelte.Enqueue(New Integer() {1})
+                                            amb.Risposte.Enqueue(DialogResult.Yes)
+                                            amb.Risposte.Enqueue(DialogResult.Yes)
+                                            f.tlbSelezionaMatr_ItemClick(f, Nothing)
+                                            strImport = String.Join(",", f.oCleGchi.dsShared.Tables("NNCHIMAT").Select().Select(Function(r) CStr(r!cm_matric)))
+                                            f.Close()
+                                        End Sub)
+            frm.cmdMatric_Click(frm, Nothing)
+            Assert.Equal("M001", strImport)
         End Using
     End Sub
 
