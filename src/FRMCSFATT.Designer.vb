@@ -127,7 +127,7 @@ Partial Class FRMCSFATT
         '
         'ckFatturaAttconsc
         '
-        Me.ckFatturaAttconsc.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.ckFatturaAttconsc.Cursor = System.Windows.Forms.Cursors.Default
         Me.ckFatturaAttconsc.EditValue = True
         Me.ckFatturaAttconsc.Enabled = False
         Me.ckFatturaAttconsc.Location = New System.Drawing.Point(12, 29)
