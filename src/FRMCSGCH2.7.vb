@@ -484,10 +484,10 @@ Partial Public Class FRMCSGCH2
         Try
             ValidaLastControl()
 
-            ' The memo text is written into row 0 of ATTIVIT before saving. This returns True even
+            ' The memo text is written into row 0 of ATTIVIT before saving. This returns False
             ' when AttivitSalva reports a failure.
             dsChia.Tables("ATTIVIT").Rows(0)!ac_note = edAttconscNote.Text
-            oCleGchi.AttivitSalva(False)
+            If Not oCleGchi.AttivitSalva(False) Then Return False
 
             Return True
         Catch ex As Exception
