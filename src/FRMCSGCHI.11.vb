@@ -361,6 +361,8 @@ Partial Public Class FRMCSGCHI
 
         Catch ex As Exception
             Errore = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+        Finally
+            If FrmVeVdmg IsNot Nothing Then FrmVeVdmg.Dispose() : FrmVeVdmg = Nothing
         End Try
     End Sub
     '-------------------------------------------------------------
@@ -431,7 +433,7 @@ Partial Public Class FRMCSGCHI
         Dim FrmDaCo As FRMCSDACO = Nothing
         Dim oMainCle As New CLE__CLDP
         Try
-            If CLng(edOp_numcontr.Text) = 0 Then
+            If NTSCInt(edOp_numcontr.Text) = 0 Then
                 oApp.MsgBoxErr(oApp.Tr(Me, 129483000137563924, "Attenzione!" & vbCrLf & _
                     "Indicare un numero di contratto valido," & vbCrLf & _
                     "prima di passare alla visualizzazione dei dati relativi."))
@@ -456,6 +458,8 @@ Partial Public Class FRMCSGCHI
             FrmDaCo.ShowDialog()
         Catch ex As Exception
             Dim ErrStr As String = GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+        Finally
+            If FrmDaCo IsNot Nothing Then FrmDaCo.Dispose() : FrmDaCo = Nothing
         End Try
     End Sub
 

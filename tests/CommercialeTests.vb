@@ -100,6 +100,13 @@ Public Class CommercialeTests
                                    End Sub)
         frm.tlbDatiContratto_ItemClick(frm, Nothing)
         Assert.NotNull(aVisti)
+        ' The number erased, and the menu item picked while the field still has the focus.
+        Dim edNumcontr As TextBox = Membro(frm, "edOp_numcontr")
+        edNumcontr.Focus()
+        edNumcontr.SelectAll()
+        edNumcontr.SelectedText = ""
+        frm.tlbDatiContratto_ItemClick(frm, Nothing)
+        Assert.Contains("Indicare un numero di contratto valido", msg.Testo)
         Assert.EndsWith("N° 3", aVisti(0))
         Assert.Equal({"2", "Full service", "4", "Intervento in 8 ore", "Ricambi inclusi", "Integrativo", "Sospeso", "Nota contratto"}, aVisti.Skip(1).Take(8).ToArray)
         Assert.Equal(New Date(2026, 6, 30), CDate(aVisti(9)))
