@@ -264,20 +264,23 @@ Partial Public Class FRMCSGCHI
       '' Finestra
       frmD = NTSNewFormModal("FRMDBMSGB")
       frmD.Init(oMenu, oPar, DittaCorrente, Nothing)
-      ' The note row is picked by the binding source position, which is the same index used to
-      ' write it back below.
-      frmD.edMess.Text = NTSCStr(dsGchi.Tables("RICAMBI").Rows(dcNnricambi.Position).Item("ri_note"))
+      ' The note row is the grid's focused row, which is the same row written back below.
+      Dim dtrRic As DataRow = grvNnricambi.NTSGetCurrentDataRow()
+      Dim nRowHandle As Integer = grvNnricambi.FocusedRowHandle
+      frmD.edMess.Text = NTSCStr(dtrRic.Item("ri_note"))
       frmD.Text = "Note riga ricambi"
       frmD.ShowDialog()
       ' On cancel the note is left unchanged.
       If frmD.bOk Then
-        dsGchi.Tables("RICAMBI").Rows(dcNnricambi.Position).Item("ri_note") = frmD.edMess.Text
+        dtrRic.Item("ri_note") = frmD.edMess.Text
         ' The new text goes both into the table row and into the grid cell, so the grid shows it
         ' without reloading.
-        grvNnricambi.SetRowCellValue(dcNnricambi.Position, ri_note.Name, frmD.edMess.Text)
+        grvNnricambi.SetRowCellValue(nRowHandle, ri_note.Name, frmD.edMess.Text)
       End If
     Catch excErr As Exception
       Dim strMsgErr As String = GestError(excErr, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+    Finally
+      If frmD IsNot Nothing Then frmD.Dispose()
     End Try
   End Sub
 
