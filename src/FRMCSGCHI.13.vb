@@ -94,7 +94,7 @@ Partial Public Class FRMCSGCHI
       End If
 
       strNumOFF = CStrSQL(CLN__STD.NTSCStr(CType(oParAll.oParam, DataTable).Rows(0).Item("td_numord"))) & _
-        CLN__STD.NTSCStr(IIf(Trim(CLN__STD.NTSCStr(CType(oParAll.oParam, DataTable).Rows(0).Item("td_serie"))) <> "", "/", ""))
+        CLN__STD.NTSCStr(IIf(Trim(CLN__STD.NTSCStr(CType(oParAll.oParam, DataTable).Rows(0).Item("td_serie"))) <> "", "/" & CLN__STD.NTSCStr(CType(oParAll.oParam, DataTable).Rows(0).Item("td_serie")), ""))
 
       strVersOFF = CStrSQL(CLN__STD.NTSCStr(CType(oParAll.oParam, DataTable).Rows(0).Item("td_vers")))
 
