@@ -287,6 +287,8 @@ Partial Public Class FRMCSGCHI
                 SettaMatrProd()
                 CheckOfferteAperte()
 
+                Return True
+
             End If
 
         Catch Err As Exception
