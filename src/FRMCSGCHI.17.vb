@@ -400,6 +400,8 @@ Partial Public Class FRMCSGCHI
 
         Catch ex As Exception
             Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+        Finally
+            If Not fz Is Nothing Then fz.Dispose()
         End Try
 
     End Sub
@@ -487,6 +489,8 @@ Partial Public Class FRMCSGCHI
 
         Catch ex As Exception
             Dim strErr As String = CLN__STD.GestError(ex, Me, "", oApp.InfoError, oApp.ErrorLogFile, True)
+        Finally
+            If Not fz Is Nothing Then fz.Dispose()
         End Try
 
     End Sub
