@@ -319,7 +319,8 @@ Partial Public Class FRMCSGCHI
                                                                                         "Pertanto l'importazione delle matricole NON è stata effettuata." & vbCrLf & _
                                                                                         "Ripetre la selezione delle matricole?"))
                             If nRes = DialogResult.No Then Exit Sub
-                            Exit For
+                            cmdSelezionaMatr_Click(sender, e)
+                            Exit Sub
                         End If
                         ' With the article field empty and mixed articles selected, the lowest
                         ' article code from row 0 is proposed. All selected serials are still
