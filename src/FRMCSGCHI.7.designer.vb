@@ -622,7 +622,7 @@ Partial Class FRMCSGCHI
         '
         'edOp_codmsos
         '
-        Me.edOp_codmsos.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.edOp_codmsos.Cursor = System.Windows.Forms.Cursors.Default
         Me.edOp_codmsos.EditValue = "0"
         Me.edOp_codmsos.Location = New System.Drawing.Point(123, 5)
         Me.edOp_codmsos.Name = "edOp_codmsos"
