@@ -133,8 +133,9 @@ Partial Public Class FRMCSHLRI
         Dim i As Integer = 0
 
         Try
-            ' Group rows have negative handles, so 0 to RowCount - 1 covers only the data rows.
-            For i = 0 To grvHlri.RowCount - 1
+            ' Group rows have negative handles, so 0 to DataRowCount - 1 covers only the data rows,
+            ' whether their groups are expanded or collapsed.
+            For i = 0 To grvHlri.DataRowCount - 1
                 grvHlri.SetRowCellValue(i, "xx_seleziona", "S")
             Next
         Catch ex As Exception
@@ -147,7 +148,7 @@ Partial Public Class FRMCSHLRI
         Dim i As Integer = 0
 
         Try
-            For i = 0 To grvHlri.RowCount - 1
+            For i = 0 To grvHlri.DataRowCount - 1
                 grvHlri.SetRowCellValue(i, "xx_seleziona", "N")
             Next
         Catch ex As Exception

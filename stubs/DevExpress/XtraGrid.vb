@@ -723,6 +723,13 @@ Namespace DevExpress.XtraGrid.Views.Base
             End Get
         End Property
 
+        ' Groups are shown flat, so every data row is a visible row.
+        Public ReadOnly Property DataRowCount As Integer
+            Get
+                Return RowCount
+            End Get
+        End Property
+
         Public Property FocusedRowHandle As Integer
             Get
                 Return If(Bs Is Nothing, -1, Bs.Position)
