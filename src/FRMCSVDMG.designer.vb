@@ -138,7 +138,7 @@ Partial Class FRMCSVDMG
         '
         'edDtrilascio
         '
-        Me.edDtrilascio.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.edDtrilascio.Cursor = System.Windows.Forms.Cursors.Default
         Me.edDtrilascio.Location = New System.Drawing.Point(210, 52)
         Me.edDtrilascio.Name = "edDtrilascio"
         Me.edDtrilascio.NTSDbField = ""
