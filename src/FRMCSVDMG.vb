@@ -168,6 +168,7 @@ Partial Public Class FRMCSVDMG
             '
             If Not oCleGchi.VdmgApri(DittaCorrente, dsVdmg) Then
                 Me.Close()
+                Exit Sub
             End If
             ' The grid shows only the NNCONTRAS table of the loaded dataset.
             Me.dcVdmg.DataSource = dsVdmg.Tables("NNCONTRAS")
