@@ -273,7 +273,7 @@ Partial Class FRMCSGCHI
         Me.lbOp_orascad.Text = "/"
         Me.lbOp_orascad.Tooltip = ""
         Me.lbOp_orascad.UseMnemonic = False
-        Me.edXx_orascad.Cursor = System.Windows.Forms.Cursors.SizeNWSE
+        Me.edXx_orascad.Cursor = System.Windows.Forms.Cursors.Default
         Me.edXx_orascad.EditValue = "0"
         Me.edXx_orascad.Location = New System.Drawing.Point(703, 187)
         Me.edXx_orascad.Name = "edXx_orascad"
