@@ -578,7 +578,7 @@ uscita:
         dsGchi.Tables("RICAMBI").Rows(nX)("xx_seleziona") = "N"
       Next
       ' AcceptChanges marks every row of RICAMBI as unchanged, including edits made before this
-      ' click, so row states no longer show them as pending; select-all at 555 leaves its changes
+      ' click, so row states no longer show them as pending; select-all leaves its changes
       ' pending.
       dsGchi.Tables("RICAMBI").AcceptChanges()
     Catch ex As Exception

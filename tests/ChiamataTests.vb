@@ -1,4 +1,4 @@
-' The call itself (issue [entity-call]): FRMCSGCHI new/save/open/change/delete, and the filter list.
+' The call itself: FRMCSGCHI new/save/open/change/delete, and the filter list.
 Public Class ChiamataTests
 
     ' Call type 1 proposes activity type 1 with its subject, so saving a new call needs no dialog.

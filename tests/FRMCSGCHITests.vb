@@ -1,4 +1,4 @@
-' FRMCSGCHI started through the program's start: launch parameters, the items wired by the issue, the blinking
+' FRMCSGCHI started through the program's start: launch parameters, the items wired to their handlers, the blinking
 ' deadline caption and the bound header fields.
 Public Class FRMCSGCHITests
     Private Shared Sub Semina(ByVal amb As Ambiente, Optional ByVal strDatscad As Object = Nothing)
