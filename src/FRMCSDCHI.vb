@@ -233,7 +233,7 @@ Public Class FRMCSDCHI
     End Sub
 
     Public Overridable Sub tlbSelezionaMatr_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles tlbSelezionaMatr.ItemClick
-        Dim oParam As New CLE__PATB, strCodart As String, ds As DataSet = Nothing, i As Int32, strErrMess As String = "", strCodartSele As String = ""
+        Dim oParam As New CLE__PATB, ds As DataSet = Nothing, i As Int32, strErrMess As String = "", strCodartSele As String = ""
         Dim Righe() As DataRow, oDtLead As New DataTable, lConto As Int32, lCoddest As Int32
         Try
             Cursor = Cursors.WaitCursor

@@ -29,8 +29,6 @@ Partial Public Class FRMCSGCHI
         ' Viene richiamato dalla voce di menu "Zoom"
         ' -------------------------------------------------------------
 
-        Dim dr() As DataRow
-
         Dim s As String
         Dim oCtl As Windows.Forms.Control
 		Dim dt As New DataTable

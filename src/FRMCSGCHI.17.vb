@@ -108,12 +108,6 @@ Partial Public Class FRMCSGCHI
 
     Public Overridable Function AttivitApri() As Boolean
 
-        Dim tr As CLE__APP
-        Dim tb As System.Data.DataTable
-        Dim dr As System.Data.DataRow
-        Dim bTrovato As Boolean
-        Dim i As Integer
-
         Try
             ' The flag stays raised while the activity is opened or created, and Finally always
             ' lowers it.
@@ -186,11 +180,6 @@ Partial Public Class FRMCSGCHI
         End Try
     End Function
     Public Overridable Function AttivitCancella() As Boolean
-
-        Dim tb As System.Data.DataTable
-        Dim tr As CLE__APP
-        Dim rowF As System.Data.DataRow
-        Dim dr As System.Data.DataRow()
 
         Try
 

@@ -52,7 +52,6 @@ Partial Public Class FRMCSGCHI
 
         Dim oRs As Object
         Dim MsgErr As String
-        Dim RefLogo As Object
 
         ' Menu must not be Nothing, because its App is read on the next line.
         oMenu = Menu
