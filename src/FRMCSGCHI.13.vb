@@ -31,7 +31,7 @@ Partial Public Class FRMCSGCHI
     Try
 
       ' With nStato = 0 the button does nothing and shows no message.
-      If oCleGchi.nStato = 0 Then
+      If oCleGchi.nStato = GchiStati.GchiNuovo Then
         Exit Sub
       End If
 
@@ -134,7 +134,7 @@ uscita:
 
     Try
 
-      If oCleGchi.nStato = 0 Then
+      If oCleGchi.nStato = GchiStati.GchiNuovo Then
         Exit Sub
       End If
 

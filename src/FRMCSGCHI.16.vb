@@ -162,7 +162,7 @@ Partial Public Class FRMCSGCHI
                 Me.GctlSetVisEnab(Me.fmFilt, True)
             End If
 
-            oCleGchi.nStato = 0
+            oCleGchi.nStato = GchiStati.GchiNuovo
 
             Me.cmdOfferteAperte.Enabled = False
             Me.GctlSetVisEnab(Me.edOp_codtchi, False)

@@ -243,7 +243,7 @@ Partial Public Class FRMCSGCHI
         Try
 
             ' When nStato is 0, changes to the checkbox are ignored.
-            If oCleGchi.nStato = 0 Then Exit Sub
+            If oCleGchi.nStato = GchiStati.GchiNuovo Then Exit Sub
 
             If ckOp_assegnato.Checked Then
                 ' --- Se non è abilitato, lo abilito e propongo l'operatore
