@@ -23,7 +23,7 @@ Partial Public Class FRMCSGCHI
     Dim dsOfferte As DataSet = Nothing
     Dim nApOpinc As Integer
     Dim oParAll As New CLE__PATB
-    Dim LastDrDel() As DataRow
+    Dim drAttprevc() As DataRow
     Dim strNumOFF As String
     Dim strVersOFF As String
     Dim strAnnoOFF As String
@@ -58,12 +58,12 @@ Partial Public Class FRMCSGCHI
         GoTo uscita
       End If
 
-      LastDrDel = dsGchi.Tables("ATTPREVC").Select("ap_codattp = " & nApOpinc)
+      drAttprevc = dsGchi.Tables("ATTPREVC").Select("ap_codattp = " & nApOpinc)
 
       ' An activity accepts a quote only while ap_conferm is "N"; with no matching ATTPREVC row
       ' the action ends without a message.
-      If LastDrDel.Length > 0 Then
-        If CLN__STD.NTSCStr(LastDrDel(0)("ap_conferm")) <> "N" Then
+      If drAttprevc.Length > 0 Then
+        If CLN__STD.NTSCStr(drAttprevc(0)("ap_conferm")) <> "N" Then
 
           oApp.MsgBoxErr(oApp.Tr(Me, 129483661474075357, "Attenzione!" & vbCrLf & _
           "All'attività da svolgere corrente è già stata agganciata un'offerta." & vbCrLf & _
@@ -285,7 +285,7 @@ uscita:
     Dim oPar As CLE__CLDP = Nothing
     Dim strQuery As String = ""
     Dim rifParam As String = ""
-    Dim nDrDel() As DataRow
+    Dim drAttconsc() As DataRow
     Dim oPdfPar As New CLE__CLDP
     Dim strRepo As String = ""
     Dim niCodattc As Integer = 0
@@ -348,12 +348,12 @@ uscita:
       bChiudiAfterStampa = True
 
       niCodattc = 0
-      ' Report 3 needs the ATTCONSC row of the current activity; if none matches, nDrDel(0) throws
+      ' Report 3 needs the ATTCONSC row of the current activity; if none matches, drAttconsc(0) throws
       ' and GestError handles it, so nothing is printed.
       Select Case frmTsta.nTstaReport
         Case 3
-          nDrDel = dsGchi.Tables("ATTCONSC").Select("ac_codattp = " & CLN__STD.NTSCStr(grvVisAttprevc.NTSGetCurrentDataRow("ap_codattp")))
-          niCodattc = CLN__STD.NTSCInt(nDrDel(0).Item("ac_codattc"))
+          drAttconsc = dsGchi.Tables("ATTCONSC").Select("ac_codattp = " & CLN__STD.NTSCStr(grvVisAttprevc.NTSGetCurrentDataRow("ap_codattp")))
+          niCodattc = CLN__STD.NTSCInt(drAttconsc(0).Item("ac_codattc"))
       End Select
 
       ' The current grid row is always present here, because both branches of the check above exit
@@ -371,8 +371,8 @@ uscita:
         Case 1 'Offerta e Ordine
           rifParam &= " AND {ATTPREVC.ap_codattp} = " & CLN__STD.NTSCInt(grvVisAttprevc.NTSGetCurrentDataRow("ap_codattp"))
         Case 3
-          nDrDel = dsGchi.Tables("ATTCONSC").Select("ac_codattp = " & CLN__STD.NTSCStr(grvVisAttprevc.NTSGetCurrentDataRow("ap_codattp")))
-          rifParam &= " AND {ATTCONSC.ac_codattc} = " & CLN__STD.NTSCStr(nDrDel(0).Item("ac_codattc"))
+          drAttconsc = dsGchi.Tables("ATTCONSC").Select("ac_codattp = " & CLN__STD.NTSCStr(grvVisAttprevc.NTSGetCurrentDataRow("ap_codattp")))
+          rifParam &= " AND {ATTCONSC.ac_codattc} = " & CLN__STD.NTSCStr(drAttconsc(0).Item("ac_codattc"))
       End Select
 
       strQuery = rifParam
