@@ -85,7 +85,7 @@ Partial Class FRMCSDAAP
         Me.pnDaco.NTSActiveTrasparency = True
         Me.pnDaco.Size = New System.Drawing.Size(715, 113)
         Me.pnDaco.TabIndex = 1
-        Me.pnDaco.Text = "SolnonexPanel1"
+        Me.pnDaco.Text = "NtsPanel1"
         '
         'pnControlli
         '
@@ -99,7 +99,7 @@ Partial Class FRMCSDAAP
         Me.pnControlli.NTSActiveTrasparency = True
         Me.pnControlli.Size = New System.Drawing.Size(81, 23)
         Me.pnControlli.TabIndex = 116
-        Me.pnControlli.Text = "SolnonexPanel1"
+        Me.pnControlli.Text = "NtsPanel1"
         Me.pnControlli.Visible = False
         '
         'lbOggetto
@@ -146,7 +146,7 @@ Partial Class FRMCSDAAP
         Me.pnPulsanti.NTSActiveTrasparency = True
         Me.pnPulsanti.Size = New System.Drawing.Size(154, 61)
         Me.pnPulsanti.TabIndex = 113
-        Me.pnPulsanti.Text = "SolnonexPanel1"
+        Me.pnPulsanti.Text = "NtsPanel1"
         '
         'cmdOk
         '

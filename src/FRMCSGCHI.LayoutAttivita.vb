@@ -143,7 +143,7 @@ Partial Public Class FRMCSGCHI
 		Me.pnTabPag2Top.NTSActiveTrasparency = True
 		Me.pnTabPag2Top.Size = New System.Drawing.Size(771, 184)
 		Me.pnTabPag2Top.TabIndex = 1
-		Me.pnTabPag2Top.Text = "SolnonexPanel1"
+		Me.pnTabPag2Top.Text = "NtsPanel1"
 		'lbAp_codtaco
 		Me.lbAp_codtaco.AutoSize = True
 		Me.lbAp_codtaco.BackColor = System.Drawing.Color.Transparent
